@@ -1,0 +1,9 @@
+Namespace Kakuro
+Partial Public Class frmKakuro
+    Inherits System.Windows.Forms.Form
+#Region " Windows Form Designer generated code "
+
+#End Region
+
+End Class
+End Namespace
