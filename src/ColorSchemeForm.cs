@@ -9,6 +9,7 @@ namespace Kakuro
 		private System.Windows.Forms.Label label1;
 		private System.Windows.Forms.ComboBox comboBox1;
 		private System.Windows.Forms.Button button1;
+		private System.Windows.Forms.Button button2;
 		private System.Windows.Forms.Label label2;
 		private System.Windows.Forms.MainMenu mainMenu1;
 		private System.Windows.Forms.Label label3;
@@ -41,6 +42,7 @@ namespace Kakuro
             comboBox1 = new System.Windows.Forms.ComboBox();
             label1 = new System.Windows.Forms.Label();
             button1 = new System.Windows.Forms.Button();
+            button2 = new System.Windows.Forms.Button();
             label2 = new System.Windows.Forms.Label();
             mainMenu1 = new System.Windows.Forms.MainMenu();
             label3 = new System.Windows.Forms.Label();
@@ -64,6 +66,13 @@ namespace Kakuro
             button1.Text = "Cancel";
             button1.Click += new System.EventHandler(button1_Click);
             // 
+            // button2
+            // 
+            button2.Location = new System.Drawing.Point(72, 160);
+            button2.Size = new System.Drawing.Size(72, 24);
+            button2.Text = "OK";
+            button2.DialogResult = DialogResult.OK;
+            // 
             // label2
             // 
             label2.Location = new System.Drawing.Point(16, 200);
@@ -80,6 +89,7 @@ namespace Kakuro
             // 
             this.Controls.Add(label3);
             this.Controls.Add(label2);
+            this.Controls.Add(button2);
             this.Controls.Add(button1);
             this.Controls.Add(label1);
             this.Controls.Add(comboBox1);

@@ -498,7 +498,7 @@ namespace Kakuro
 		{
 			Form1.gameRunning = false;
 			this.lblTime.Text = "0:00:00";
-			foreach(Control c in Controls)
+			foreach(Control c in new System.Collections.ArrayList(Controls))
 			{
 				if(c.GetType().Equals(typeof(InfoCell)))
 				{

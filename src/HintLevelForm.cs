@@ -19,6 +19,7 @@ namespace Kakuro
 		private System.Windows.Forms.RadioButton radioLevel2;
 		private System.Windows.Forms.Label label5;
 		private System.Windows.Forms.RadioButton radioLevel3;
+		private System.Windows.Forms.Button button1;
 
 		/// <summary>
 		/// Holds 0 to 3. It is set from the constructor and overwritten from the checked radio
@@ -60,6 +61,7 @@ namespace Kakuro
 			this.radioLevel2 = new System.Windows.Forms.RadioButton();
 			this.label5 = new System.Windows.Forms.Label();
 			this.radioLevel3 = new System.Windows.Forms.RadioButton();
+			this.button1 = new System.Windows.Forms.Button();
 			// 
 			// label1
 			// 
@@ -120,9 +122,17 @@ namespace Kakuro
 			this.radioLevel3.Size = new System.Drawing.Size(224, 24);
 			this.radioLevel3.Text = "Level 3";
 			// 
+			// button1
+			// 
+			this.button1.Location = new System.Drawing.Point(160, 296);
+			this.button1.Size = new System.Drawing.Size(72, 24);
+			this.button1.Text = "OK";
+			this.button1.DialogResult = System.Windows.Forms.DialogResult.OK;
+			// 
 			// HintLevelForm
 			// 
-			this.ClientSize = new System.Drawing.Size(240, 295);
+			this.ClientSize = new System.Drawing.Size(240, 328);
+			this.Controls.Add(this.button1);
 			this.Controls.Add(this.label5);
 			this.Controls.Add(this.radioLevel3);
 			this.Controls.Add(this.label4);
