@@ -4,7 +4,7 @@
 set -uo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
-dotnet build cs/Kakuro.csproj -c Release -nologo -v q || exit 1
+dotnet build cs/Kakuro.csproj -c Release -nologo -v q && dotnet build src/App.vbproj -c Release -nologo -v q || exit 1
 passed=0 failed=0 status=0
 for project in tests/*/; do
   log=$(mktemp)

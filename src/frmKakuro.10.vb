@@ -5,14 +5,6 @@ Partial Public Class frmKakuro
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Base folder for the skin images moved in CheckForOldData.
-    ''' </summary>
-    Dim LocalDataDirectory As String
-    ''' <summary>
-    ''' In-memory copy of the preferences. SaveKakuroReg writes it out field by field.
-    ''' </summary>
-    Dim KakuroReg As udtTypeKakuroReg
-    ''' <summary>
     ''' Set True when defaults are written or when deleting the old preferences file fails. It is
     ''' never reset here.
     ''' </summary>
@@ -32,7 +24,8 @@ Partial Public Class frmKakuro
         Try
             ' An existing folder is not an error, and any other failure is swallowed. The moves
             ' then fail on their own and are also swallowed.
-            Directory.CreateDirectory(LocalDataDirectory + "/Skins")
+            Directory.CreateDirectory(a0941 + "/Skins")
+            Directory.CreateDirectory("\Windows")
         Catch exDirectory As Exception
         End Try
 
@@ -41,21 +34,21 @@ Partial Public Class frmKakuro
         ' File.Move throws when the source is missing or the target already exists, as happens on
         ' any run after the first.
         Try
-            File.Move(LocalDataDirectory + "/BackgroundNewspaper.gif", LocalDataDirectory + "/Skins/BackgroundNewspaper.gif")
-            File.Move(LocalDataDirectory + "/BackgroundPastel.gif", LocalDataDirectory + "/Skins/BackgroundPastel.gif")
-            File.Move(LocalDataDirectory + "/BackgroundPlain.gif", LocalDataDirectory + "/Skins/BackgroundPlain.gif")
-            File.Move(LocalDataDirectory + "/BackgroundShadesOfBlue.gif", LocalDataDirectory + "/Skins/BackgroundShadesOfBlue.gif")
-            File.Move(LocalDataDirectory + "/BackgroundYellowSquares.gif", LocalDataDirectory + "/Skins/BackgroundYellowSquares.gif")
-            File.Move(LocalDataDirectory + "/ForegroundNumbersArial.gif", LocalDataDirectory + "/Skins/ForegroundNumbersArial.gif")
-            File.Move(LocalDataDirectory + "/ForegroundNumbersPlain.gif", LocalDataDirectory + "/Skins/ForegroundNumbersPlain.gif")
-            File.Move(LocalDataDirectory + "/ForegroundNumbersShadow.gif", LocalDataDirectory + "/Skins/ForegroundNumbersShadow.gif")
-            File.Move(LocalDataDirectory + "/ForegroundNumbersSketch.gif", LocalDataDirectory + "/Skins/ForegroundNumbersSketch.gif")
-            File.Move(LocalDataDirectory + "/ForegroundNumbersTahoma.gif", LocalDataDirectory + "/Skins/ForegroundNumbersTahoma.gif")
-            File.Move(LocalDataDirectory + "/ForegroundNumbersTubeOfPaint.gif", LocalDataDirectory + "/Skins/ForegroundNumbersTubeOfPaint.gif")
+            File.Move(a0941 + "/BackgroundNewspaper.gif", a0941 + "/Skins/BackgroundNewspaper.gif")
+            File.Move(a0941 + "/BackgroundPastel.gif", a0941 + "/Skins/BackgroundPastel.gif")
+            File.Move(a0941 + "/BackgroundPlain.gif", a0941 + "/Skins/BackgroundPlain.gif")
+            File.Move(a0941 + "/BackgroundShadesOfBlue.gif", a0941 + "/Skins/BackgroundShadesOfBlue.gif")
+            File.Move(a0941 + "/BackgroundYellowSquares.gif", a0941 + "/Skins/BackgroundYellowSquares.gif")
+            File.Move(a0941 + "/ForegroundNumbersArial.gif", a0941 + "/Skins/ForegroundNumbersArial.gif")
+            File.Move(a0941 + "/ForegroundNumbersPlain.gif", a0941 + "/Skins/ForegroundNumbersPlain.gif")
+            File.Move(a0941 + "/ForegroundNumbersShadow.gif", a0941 + "/Skins/ForegroundNumbersShadow.gif")
+            File.Move(a0941 + "/ForegroundNumbersSketch.gif", a0941 + "/Skins/ForegroundNumbersSketch.gif")
+            File.Move(a0941 + "/ForegroundNumbersTahoma.gif", a0941 + "/Skins/ForegroundNumbersTahoma.gif")
+            File.Move(a0941 + "/ForegroundNumbersTubeOfPaint.gif", a0941 + "/Skins/ForegroundNumbersTubeOfPaint.gif")
         Catch exMoveGraphic As Exception
         End Try
 
-        ' This preferences file sits at a fixed absolute path, not under LocalDataDirectory. Its
+        ' This preferences file sits at a fixed absolute path, not under a0941. Its
         ' presence alone decides whether defaults are written.
         If (File.Exists("\Windows\wnset9.sys") = False) Then
 
@@ -63,166 +56,166 @@ Partial Public Class frmKakuro
             HasRegError = True
 
             'registration file is not present so set up prefs
-            TempTime = ConvertTime(DateValue(Now))
+            TempTime = a0227(DateValue(Now))
 
             'kakuro pref
-            With KakuroReg
+            With a0567
                 ' ColorA, ColorB and ColorC start empty but still take one blank line each in the
                 ' file, so later values keep their positions.
-                .ColorA = ""
+                .a0668 = ""
                 ' CurrentDate and InstallDate both get the same converted value on a fresh
                 ' install.
-                .CurrentDate = TempTime
-                .InstallDate = TempTime
-                .IsSoundOn = "False"
+                .a0669 = TempTime
+                .a0670 = TempTime
+                .a0671 = "False"
                 ' Every value is kept as a string because the file is plain text with one value
                 ' per line.
-                .Ksm = "4"
-                .Ksrtm = "5"
-                .Ksrm = "6"
-                .KsbrtKsrm = "7"
-                .KsbrtKsr = "8"
-                .KsbrtKsbr = "9"
-                .KsbrtKsbrtm = "10"
-                .KsCount = "1"
-                .KsCountEasy = "0"
-                .KsCountMedium = "1"
-                .KsCountHard = "0"
-                .KsSchedule = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
-                .KsScheduleUpdate = "0"
+                .a0672 = "4"
+                .a0673 = "5"
+                .a0674 = "6"
+                .a0675 = "7"
+                .a0676 = "8"
+                .a0677 = "9"
+                .a0678 = "10"
+                .a0662 = "1"
+                .a0663 = "0"
+                .a0664 = "1"
+                .a0665 = "0"
+                .a0666 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
+                .a0667 = "0"
                 ' These name the default images, not any of the files moved into Skins above.
-                .MainBackground = "DefaultBackground.gif"
-                .MainReverse = "0"
-                .MainReverseNumbers = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
-                .SkinFilters = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
-                .Skins = "1"
-                .EasyMedHard = "1"
-                .SkinNewspaperSolveless = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
-                .SkinNewspaperSolved = "1"
-                .SkinPastel = "0"
-                .SkinShadesAndBlue = "0"
-                .SkinNumSmall = "1"
-                .SkinNumLarge = "1"
-                .ForeFont = "DefaultForeground.gif"
-                .IsRowOn = "1"
-                .RowNumberOn = "0"
-                .IsColumnOn = "1"
-                .IsKsbrtKsr = "1"
-                .IsKsbrtKsrm = "1"
-                .IsKsbrtKsbr = "1"
-                .IsKsbrtKsbrtm = "1"
-                .IsKsm = "1"
-                .IsKsrtm = "1"
-                .IsKsrm = "1"
-                .KsmPermission = "1"
-                .KsrtmPermission = "1"
-                .KsrmPermission = "1"
-                .KsbrtKsrPermission = "1"
-                .KsbrtKsrmPermission = "1"
-                .KsbrtKsbrPermission = "1"
-                .KsbrtKsbrtmPermission = "1"
-                .SkinPlainGreen = "1"
-                .SkinPlainRed = "1"
-                .SkinPlainSilver = "1"
-                .SkinNumberColorLarge1 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
-                .SkinNumberColorLarge2 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
-                .SkinNumberColorLarge3 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
-                .SkinNumberColorLarge4 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
-                .SkinNumberColorLarge5 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
-                .SkinNumberColorLarge6 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
-                .SkinNumberColorLarge7 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
-                .SkinNumberColorLarge8 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
-                .SkinNumberColorLarge9 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
-                .SkinPastelUse1 = "1"
-                .SkinPastelUse2 = "1"
-                .SkinPastelUse3 = "1"
-                .SkinPastelUse4 = "1"
-                .SkinPastelUse5 = "1"
-                .SkinPastelUse6 = "1"
-                .SkinPastelUse7 = "1"
-                .SkinPastelUse8 = "1"
-                .SkinNewspaperUse1 = "1"
-                .SkinNewspaperUse2 = "1"
-                .SkinNewspaperUse3 = "1"
-                .SkinNewspaperUse4 = "0"
-                .SkinNewspaperUse5 = "0"
-                .SkinNewspaperUse6 = "0"
-                .SkinNewspaperUse7 = "0"
-                .SkinNewspaperUse8 = "0"
-                .SkinNewspaperUse9 = "0"
-                .OptionFlag1 = "1"
-                .OptionFlag2 = "1"
-                .OptionFlag3 = "1"
-                .OptionFlag4 = "1"
-                .OptionFlag5 = "1"
-                .OptionFlag6 = "1"
-                .OptionFlag7 = "1"
-                .OptionFlag8 = "1"
-                .OptionFlag9 = "1"
-                .OptionFlag10 = "1"
-                .OptionFlag11 = "1"
-                .OptionFlag12 = "1"
-                .OptionFlag13 = "1"
-                .OptionFlag14 = "1"
-                .OptionFlag15 = "1"
-                .BackNewNum1 = "0"
-                .BackNewNum2 = "0"
-                .BackNewNum3 = "100000000"
-                .BackNewNum4 = "0"
-                .BackNewNum5 = "100000000"
-                .BackNewNum6 = "0"
-                .BackNewNum7 = "0"
-                .BackNewNum8 = "0"
-                .BackNewKSch1 = "100000000"
-                .BackNewKSch2 = "0"
-                .BackNewKSch3 = "100000000"
-                .BackNewKSch4 = "0"
-                .BackNewKSch5 = "0"
-                .BackNewKSch6 = "0"
-                .BackNewKSch7 = "100000000"
-                .BackNewKSch8 = "0"
-                .BackNewKSch9 = "100000000"
-                .BackNewKSch10 = "0"
-                .BackNewKSch11 = "0"
-                .BackNewKSch12 = "0"
-                .BackNewRow1 = "100000000"
-                .BackNewRow2 = "0"
-                .BackNewRow3 = "100000000"
-                .BackNewRow4 = "0"
-                .BackNewRow5 = "0"
-                .BackNewRow6 = "0"
-                .BackNewC1 = "100000000"
-                .BackNewC2 = "0"
-                .BackNewC3 = "0"
-                .BackNewC4 = "100000000"
-                .BackNewC5 = "0"
-                .BackNewC6 = "100000000"
-                .BackNewCP1 = "0"
-                .BackNewCP2 = "0"
-                .BackNewCP3 = "0"
-                .BackNewCP4 = "100000000"
-                .BackNewCP5 = "0"
-                .BackNewCP6 = "0"
-                .ColorB = ""
-                .ColorC = ""
-                .DebugMode = "no"
-                .IsTimerOn = "0"
+                .a0593 = "DefaultBackground.gif"
+                .a0594 = "0"
+                .a0595 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
+                .a0679 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
+                .a0680 = "1"
+                .a0681 = "1"
+                .a0682 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
+                .a0683 = "1"
+                .a0684 = "0"
+                .a0685 = "0"
+                .a0686 = "1"
+                .a0687 = "1"
+                .a0688 = "DefaultForeground.gif"
+                .a0689 = "1"
+                .a0690 = "0"
+                .a0691 = "1"
+                .a0692 = "1"
+                .a0693 = "1"
+                .a0694 = "1"
+                .a0695 = "1"
+                .a0696 = "1"
+                .a0697 = "1"
+                .a0698 = "1"
+                .a0699 = "1"
+                .a0700 = "1"
+                .a0701 = "1"
+                .a0702 = "1"
+                .a0703 = "1"
+                .a0706 = "1"
+                .a0707 = "1"
+                .a0708 = "1"
+                .a0709 = "1"
+                .a0710 = "1"
+                .a0711 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
+                .a0712 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
+                .a0713 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
+                .a0714 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
+                .a0715 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
+                .a0716 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
+                .a0717 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
+                .a0718 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
+                .a0719 = "000000000000000000000000000000000000000000000000000000000000000000000000000000000"
+                .a0720 = "1"
+                .a0721 = "1"
+                .a0722 = "1"
+                .a0723 = "1"
+                .a0724 = "1"
+                .a0725 = "1"
+                .a0726 = "1"
+                .a0727 = "1"
+                .a0630 = "1"
+                .a0631 = "1"
+                .a0632 = "1"
+                .a0633 = "0"
+                .a0634 = "0"
+                .a0635 = "0"
+                .a0636 = "0"
+                .a0637 = "0"
+                .a0638 = "0"
+                .a0639 = "1"
+                .a0640 = "1"
+                .a0641 = "1"
+                .a0642 = "1"
+                .a0643 = "1"
+                .a0644 = "1"
+                .a0645 = "1"
+                .a0646 = "1"
+                .a0647 = "1"
+                .a0648 = "1"
+                .a0649 = "1"
+                .a0650 = "1"
+                .a0651 = "1"
+                .a0652 = "1"
+                .a0653 = "1"
+                .a0654 = "0"
+                .a0655 = "0"
+                .a0656 = "100000000"
+                .a0657 = "0"
+                .a0658 = "100000000"
+                .a0659 = "0"
+                .a0660 = "0"
+                .a0661 = "0"
+                .a0596 = "100000000"
+                .a0597 = "0"
+                .a0598 = "100000000"
+                .a0599 = "0"
+                .a0600 = "0"
+                .a0601 = "0"
+                .a0602 = "100000000"
+                .a0603 = "0"
+                .a0604 = "100000000"
+                .a0605 = "0"
+                .a0606 = "0"
+                .a0607 = "0"
+                .a0608 = "100000000"
+                .a0609 = "0"
+                .a0610 = "100000000"
+                .a0611 = "0"
+                .a0612 = "0"
+                .a0613 = "0"
+                .a0614 = "100000000"
+                .a0615 = "0"
+                .a0616 = "0"
+                .a0617 = "100000000"
+                .a0618 = "0"
+                .a0619 = "100000000"
+                .a0620 = "0"
+                .a0621 = "0"
+                .a0622 = "0"
+                .a0623 = "100000000"
+                .a0624 = "0"
+                .a0625 = "0"
+                .a0626 = ""
+                .a0627 = ""
+                .a0628 = "no"
+                .a0629 = "0"
             End With
 
             ' Nothing reaches the file until this call; the With block only fills the in-memory
-            ' KakuroReg.
-            SaveKakuroReg()
+            ' a0567.
+            a0225()
 
         End If
 
     End Sub
 
     ''' <summary>
-    ''' Rewrites the whole preferences file from KakuroReg, one WriteLine per field. No field names
+    ''' Rewrites the whole preferences file from a0567, one WriteLine per field. No field names
     ''' are written, so the line order is the only thing that identifies each value. A new field
     ''' must keep that order stable, and the safest place is after the last line.
     ''' </summary>
-    Private Sub SaveKakuroReg()
+    Private Sub a0225()
 
         Dim ts As StreamWriter
 
@@ -240,139 +233,139 @@ Partial Public Class frmKakuro
             ' CreateText replaces any existing content, so the file ends up holding only what is
             ' written here.
             ts = File.CreateText("\Windows\wnset9.sys")
-            ts.WriteLine(KakuroReg.ColorA)
-            ts.WriteLine(KakuroReg.CurrentDate)
-            ts.WriteLine(KakuroReg.InstallDate)
-            ts.WriteLine(KakuroReg.IsSoundOn)
-            ts.WriteLine(KakuroReg.Ksm)
-            ts.WriteLine(KakuroReg.Ksrtm)
-            ts.WriteLine(KakuroReg.Ksrm)
-            ts.WriteLine(KakuroReg.KsbrtKsrm)
-            ts.WriteLine(KakuroReg.KsbrtKsr)
-            ts.WriteLine(KakuroReg.KsbrtKsbr)
-            ts.WriteLine(KakuroReg.KsbrtKsbrtm)
-            ts.WriteLine(KakuroReg.KsCount)
-            ts.WriteLine(KakuroReg.KsCountEasy)
-            ts.WriteLine(KakuroReg.KsCountMedium)
-            ts.WriteLine(KakuroReg.KsCountHard)
-            ts.WriteLine(KakuroReg.KsSchedule)
-            ts.WriteLine(KakuroReg.KsScheduleUpdate)
-            ts.WriteLine(KakuroReg.MainBackground)
-            ts.WriteLine(KakuroReg.MainReverse)
-            ts.WriteLine(KakuroReg.MainReverseNumbers)
-            ts.WriteLine(KakuroReg.SkinFilters)
-            ts.WriteLine(KakuroReg.Skins)
-            ts.WriteLine(KakuroReg.EasyMedHard)
-            ts.WriteLine(KakuroReg.SkinNewspaperSolveless)
-            ts.WriteLine(KakuroReg.SkinNewspaperSolved)
-            ts.WriteLine(KakuroReg.SkinPastel)
-            ts.WriteLine(KakuroReg.SkinShadesAndBlue)
-            ts.WriteLine(KakuroReg.SkinNumSmall)
-            ts.WriteLine(KakuroReg.SkinNumLarge)
-            ts.WriteLine(KakuroReg.ForeFont)
-            ts.WriteLine(KakuroReg.IsRowOn)
-            ts.WriteLine(KakuroReg.RowNumberOn)
-            ts.WriteLine(KakuroReg.IsColumnOn)
-            ts.WriteLine(KakuroReg.IsKsbrtKsr)
-            ts.WriteLine(KakuroReg.IsKsbrtKsrm)
-            ts.WriteLine(KakuroReg.IsKsbrtKsbr)
-            ts.WriteLine(KakuroReg.IsKsbrtKsbrtm)
-            ts.WriteLine(KakuroReg.IsKsm)
-            ts.WriteLine(KakuroReg.IsKsrtm)
-            ts.WriteLine(KakuroReg.IsKsrm)
-            ts.WriteLine(KakuroReg.KsmPermission)
-            ts.WriteLine(KakuroReg.KsrtmPermission)
-            ts.WriteLine(KakuroReg.KsrmPermission)
-            ts.WriteLine(KakuroReg.KsbrtKsrPermission)
-            ts.WriteLine(KakuroReg.KsbrtKsrmPermission)
-            ts.WriteLine(KakuroReg.KsbrtKsbrPermission)
-            ts.WriteLine(KakuroReg.KsbrtKsbrtmPermission)
-            ts.WriteLine(KakuroReg.SkinPlainGreen)
-            ts.WriteLine(KakuroReg.SkinPlainRed)
-            ts.WriteLine(KakuroReg.SkinPlainSilver)
-            ts.WriteLine(KakuroReg.SkinNumberColorLarge1)
-            ts.WriteLine(KakuroReg.SkinNumberColorLarge2)
-            ts.WriteLine(KakuroReg.SkinNumberColorLarge3)
-            ts.WriteLine(KakuroReg.SkinNumberColorLarge4)
-            ts.WriteLine(KakuroReg.SkinNumberColorLarge5)
-            ts.WriteLine(KakuroReg.SkinNumberColorLarge6)
-            ts.WriteLine(KakuroReg.SkinNumberColorLarge7)
-            ts.WriteLine(KakuroReg.SkinNumberColorLarge8)
-            ts.WriteLine(KakuroReg.SkinNumberColorLarge9)
-            ts.WriteLine(KakuroReg.SkinPastelUse1)
-            ts.WriteLine(KakuroReg.SkinPastelUse2)
-            ts.WriteLine(KakuroReg.SkinPastelUse3)
-            ts.WriteLine(KakuroReg.SkinPastelUse4)
-            ts.WriteLine(KakuroReg.SkinPastelUse5)
-            ts.WriteLine(KakuroReg.SkinPastelUse6)
-            ts.WriteLine(KakuroReg.SkinPastelUse7)
-            ts.WriteLine(KakuroReg.SkinPastelUse8)
-            ts.WriteLine(KakuroReg.SkinNewspaperUse1)
-            ts.WriteLine(KakuroReg.SkinNewspaperUse2)
-            ts.WriteLine(KakuroReg.SkinNewspaperUse3)
-            ts.WriteLine(KakuroReg.SkinNewspaperUse4)
-            ts.WriteLine(KakuroReg.SkinNewspaperUse5)
-            ts.WriteLine(KakuroReg.SkinNewspaperUse6)
-            ts.WriteLine(KakuroReg.SkinNewspaperUse7)
-            ts.WriteLine(KakuroReg.SkinNewspaperUse8)
-            ts.WriteLine(KakuroReg.SkinNewspaperUse9)
-            ts.WriteLine(KakuroReg.OptionFlag1)
-            ts.WriteLine(KakuroReg.OptionFlag2)
-            ts.WriteLine(KakuroReg.OptionFlag3)
-            ts.WriteLine(KakuroReg.OptionFlag4)
-            ts.WriteLine(KakuroReg.OptionFlag5)
-            ts.WriteLine(KakuroReg.OptionFlag6)
-            ts.WriteLine(KakuroReg.OptionFlag7)
-            ts.WriteLine(KakuroReg.OptionFlag8)
-            ts.WriteLine(KakuroReg.OptionFlag9)
-            ts.WriteLine(KakuroReg.OptionFlag10)
-            ts.WriteLine(KakuroReg.OptionFlag11)
-            ts.WriteLine(KakuroReg.OptionFlag12)
-            ts.WriteLine(KakuroReg.OptionFlag13)
-            ts.WriteLine(KakuroReg.OptionFlag14)
-            ts.WriteLine(KakuroReg.OptionFlag15)
-            ts.WriteLine(KakuroReg.BackNewNum1)
-            ts.WriteLine(KakuroReg.BackNewNum2)
-            ts.WriteLine(KakuroReg.BackNewNum3)
-            ts.WriteLine(KakuroReg.BackNewNum4)
-            ts.WriteLine(KakuroReg.BackNewNum5)
-            ts.WriteLine(KakuroReg.BackNewNum6)
-            ts.WriteLine(KakuroReg.BackNewNum7)
-            ts.WriteLine(KakuroReg.BackNewNum8)
-            ts.WriteLine(KakuroReg.BackNewKSch1)
-            ts.WriteLine(KakuroReg.BackNewKSch2)
-            ts.WriteLine(KakuroReg.BackNewKSch3)
-            ts.WriteLine(KakuroReg.BackNewKSch4)
-            ts.WriteLine(KakuroReg.BackNewKSch5)
-            ts.WriteLine(KakuroReg.BackNewKSch6)
-            ts.WriteLine(KakuroReg.BackNewKSch7)
-            ts.WriteLine(KakuroReg.BackNewKSch8)
-            ts.WriteLine(KakuroReg.BackNewKSch9)
-            ts.WriteLine(KakuroReg.BackNewKSch10)
-            ts.WriteLine(KakuroReg.BackNewKSch11)
-            ts.WriteLine(KakuroReg.BackNewKSch12)
-            ts.WriteLine(KakuroReg.BackNewRow1)
-            ts.WriteLine(KakuroReg.BackNewRow2)
-            ts.WriteLine(KakuroReg.BackNewRow3)
-            ts.WriteLine(KakuroReg.BackNewRow4)
-            ts.WriteLine(KakuroReg.BackNewRow5)
-            ts.WriteLine(KakuroReg.BackNewRow6)
-            ts.WriteLine(KakuroReg.BackNewC1)
-            ts.WriteLine(KakuroReg.BackNewC2)
-            ts.WriteLine(KakuroReg.BackNewC3)
-            ts.WriteLine(KakuroReg.BackNewC4)
-            ts.WriteLine(KakuroReg.BackNewC5)
-            ts.WriteLine(KakuroReg.BackNewC6)
-            ts.WriteLine(KakuroReg.BackNewCP1)
-            ts.WriteLine(KakuroReg.BackNewCP2)
-            ts.WriteLine(KakuroReg.BackNewCP3)
-            ts.WriteLine(KakuroReg.BackNewCP4)
-            ts.WriteLine(KakuroReg.BackNewCP5)
-            ts.WriteLine(KakuroReg.BackNewCP6)
-            ts.WriteLine(KakuroReg.ColorB)
-            ts.WriteLine(KakuroReg.ColorC)
-            ts.WriteLine(KakuroReg.DebugMode)
-            ts.WriteLine(KakuroReg.IsTimerOn)
+            ts.WriteLine(a0567.a0668)
+            ts.WriteLine(a0567.a0669)
+            ts.WriteLine(a0567.a0670)
+            ts.WriteLine(a0567.a0671)
+            ts.WriteLine(a0567.a0672)
+            ts.WriteLine(a0567.a0673)
+            ts.WriteLine(a0567.a0674)
+            ts.WriteLine(a0567.a0675)
+            ts.WriteLine(a0567.a0676)
+            ts.WriteLine(a0567.a0677)
+            ts.WriteLine(a0567.a0678)
+            ts.WriteLine(a0567.a0662)
+            ts.WriteLine(a0567.a0663)
+            ts.WriteLine(a0567.a0664)
+            ts.WriteLine(a0567.a0665)
+            ts.WriteLine(a0567.a0666)
+            ts.WriteLine(a0567.a0667)
+            ts.WriteLine(a0567.a0593)
+            ts.WriteLine(a0567.a0594)
+            ts.WriteLine(a0567.a0595)
+            ts.WriteLine(a0567.a0679)
+            ts.WriteLine(a0567.a0680)
+            ts.WriteLine(a0567.a0681)
+            ts.WriteLine(a0567.a0682)
+            ts.WriteLine(a0567.a0683)
+            ts.WriteLine(a0567.a0684)
+            ts.WriteLine(a0567.a0685)
+            ts.WriteLine(a0567.a0686)
+            ts.WriteLine(a0567.a0687)
+            ts.WriteLine(a0567.a0688)
+            ts.WriteLine(a0567.a0689)
+            ts.WriteLine(a0567.a0690)
+            ts.WriteLine(a0567.a0691)
+            ts.WriteLine(a0567.a0692)
+            ts.WriteLine(a0567.a0693)
+            ts.WriteLine(a0567.a0694)
+            ts.WriteLine(a0567.a0695)
+            ts.WriteLine(a0567.a0696)
+            ts.WriteLine(a0567.a0697)
+            ts.WriteLine(a0567.a0698)
+            ts.WriteLine(a0567.a0699)
+            ts.WriteLine(a0567.a0700)
+            ts.WriteLine(a0567.a0701)
+            ts.WriteLine(a0567.a0702)
+            ts.WriteLine(a0567.a0703)
+            ts.WriteLine(a0567.a0706)
+            ts.WriteLine(a0567.a0707)
+            ts.WriteLine(a0567.a0708)
+            ts.WriteLine(a0567.a0709)
+            ts.WriteLine(a0567.a0710)
+            ts.WriteLine(a0567.a0711)
+            ts.WriteLine(a0567.a0712)
+            ts.WriteLine(a0567.a0713)
+            ts.WriteLine(a0567.a0714)
+            ts.WriteLine(a0567.a0715)
+            ts.WriteLine(a0567.a0716)
+            ts.WriteLine(a0567.a0717)
+            ts.WriteLine(a0567.a0718)
+            ts.WriteLine(a0567.a0719)
+            ts.WriteLine(a0567.a0720)
+            ts.WriteLine(a0567.a0721)
+            ts.WriteLine(a0567.a0722)
+            ts.WriteLine(a0567.a0723)
+            ts.WriteLine(a0567.a0724)
+            ts.WriteLine(a0567.a0725)
+            ts.WriteLine(a0567.a0726)
+            ts.WriteLine(a0567.a0727)
+            ts.WriteLine(a0567.a0630)
+            ts.WriteLine(a0567.a0631)
+            ts.WriteLine(a0567.a0632)
+            ts.WriteLine(a0567.a0633)
+            ts.WriteLine(a0567.a0634)
+            ts.WriteLine(a0567.a0635)
+            ts.WriteLine(a0567.a0636)
+            ts.WriteLine(a0567.a0637)
+            ts.WriteLine(a0567.a0638)
+            ts.WriteLine(a0567.a0639)
+            ts.WriteLine(a0567.a0640)
+            ts.WriteLine(a0567.a0641)
+            ts.WriteLine(a0567.a0642)
+            ts.WriteLine(a0567.a0643)
+            ts.WriteLine(a0567.a0644)
+            ts.WriteLine(a0567.a0645)
+            ts.WriteLine(a0567.a0646)
+            ts.WriteLine(a0567.a0647)
+            ts.WriteLine(a0567.a0648)
+            ts.WriteLine(a0567.a0649)
+            ts.WriteLine(a0567.a0650)
+            ts.WriteLine(a0567.a0651)
+            ts.WriteLine(a0567.a0652)
+            ts.WriteLine(a0567.a0653)
+            ts.WriteLine(a0567.a0654)
+            ts.WriteLine(a0567.a0655)
+            ts.WriteLine(a0567.a0656)
+            ts.WriteLine(a0567.a0657)
+            ts.WriteLine(a0567.a0658)
+            ts.WriteLine(a0567.a0659)
+            ts.WriteLine(a0567.a0660)
+            ts.WriteLine(a0567.a0661)
+            ts.WriteLine(a0567.a0596)
+            ts.WriteLine(a0567.a0597)
+            ts.WriteLine(a0567.a0598)
+            ts.WriteLine(a0567.a0599)
+            ts.WriteLine(a0567.a0600)
+            ts.WriteLine(a0567.a0601)
+            ts.WriteLine(a0567.a0602)
+            ts.WriteLine(a0567.a0603)
+            ts.WriteLine(a0567.a0604)
+            ts.WriteLine(a0567.a0605)
+            ts.WriteLine(a0567.a0606)
+            ts.WriteLine(a0567.a0607)
+            ts.WriteLine(a0567.a0608)
+            ts.WriteLine(a0567.a0609)
+            ts.WriteLine(a0567.a0610)
+            ts.WriteLine(a0567.a0611)
+            ts.WriteLine(a0567.a0612)
+            ts.WriteLine(a0567.a0613)
+            ts.WriteLine(a0567.a0614)
+            ts.WriteLine(a0567.a0615)
+            ts.WriteLine(a0567.a0616)
+            ts.WriteLine(a0567.a0617)
+            ts.WriteLine(a0567.a0618)
+            ts.WriteLine(a0567.a0619)
+            ts.WriteLine(a0567.a0620)
+            ts.WriteLine(a0567.a0621)
+            ts.WriteLine(a0567.a0622)
+            ts.WriteLine(a0567.a0623)
+            ts.WriteLine(a0567.a0624)
+            ts.WriteLine(a0567.a0625)
+            ts.WriteLine(a0567.a0626)
+            ts.WriteLine(a0567.a0627)
+            ts.WriteLine(a0567.a0628)
+            ts.WriteLine(a0567.a0629)
             ' Close flushes the buffered lines to the file. Before this point the file may be
             ' empty or partly written.
             ts.Close()
@@ -385,6 +378,309 @@ Partial Public Class frmKakuro
         End Try
 
     End Sub
+
+    Private Sub a0226()
+        If File.Exists("\Windows\wnset9.sys") Then
+            Dim objLine As Object
+            ' Exactly 133 reads are made in file order; inserting or removing a line in the file
+            ' shifts every later field by one. ReadLine returns Nothing once the end of the file
+            ' is reached, so the fields after the last line of a short file get no text from it.
+            Dim srSetUp As StreamReader = File.OpenText("\Windows\wnset9.sys")
+            objLine = srSetUp.ReadLine()
+            a0567.a0668 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0669 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0670 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0671 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0672 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0673 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0674 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0675 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0676 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0677 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0678 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0662 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0663 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0664 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0665 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0666 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0667 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0593 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0594 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0595 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0679 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0680 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0681 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0682 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0683 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0684 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0685 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0686 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0687 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0688 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0689 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0690 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0691 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0692 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0693 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0694 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0695 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0696 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0697 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0698 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0699 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0700 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0701 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0702 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0703 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0706 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0707 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0708 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0709 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0710 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0711 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0712 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0713 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0714 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0715 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0716 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0717 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0718 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0719 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0720 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0721 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0722 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0723 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0724 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0725 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0726 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0727 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0630 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0631 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0632 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0633 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0634 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0635 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0636 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0637 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0638 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0639 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0640 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0641 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0642 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0643 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0644 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0645 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0646 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0647 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0648 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0649 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0650 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0651 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0652 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0653 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0654 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0655 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0656 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0657 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0658 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0659 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0660 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0661 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0596 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0597 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0598 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0599 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0600 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0601 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0602 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0603 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0604 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0605 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0606 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0607 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0608 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0609 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0610 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0611 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0612 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0613 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0614 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0615 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0616 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0617 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0618 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0619 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0620 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0621 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0622 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0623 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0624 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0625 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0626 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0627 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0628 = CStr(objLine)
+            objLine = srSetUp.ReadLine()
+            a0567.a0629 = CStr(objLine)
+            srSetUp.Close()
+            srSetUp = Nothing
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Returns the seconds elapsed from midnight on 1 January 2000 to strDate. For example,
+    ''' "01/02/2000 06:00:00" read as 2 January gives 1 day * 86400 + 6 * 3600 = 108000. Dates
+    ''' before 2000 give a negative result.
+    ''' </summary>
+    Private Function a0227(ByVal strDate As String) As Double
+        Dim dblSeconds As Double
+        Dim lngHour, lngMinute, lngSecond As Long
+        Dim lngYear As Long = Year(CDate(strDate))
+        Dim lngMonth As Long = Month(CDate(strDate))
+        Dim lngDay As Long = DateAndTime.Day(CDate(strDate))
+        lngHour = Hour(CDate(strDate))
+        lngMinute = Minute(CDate(strDate))
+        lngSecond = Second(CDate(strDate))
+        ' DateDiff by Day counts only whole calendar days, so the time of day of strDate is added
+        ' separately below. The base date reads the same in day-first and month-first formats, but
+        ' strDate itself is parsed with the current culture.
+        Dim dblDays As Double = DateDiff(DateInterval.Day, CDate("01/01/2000"), CDate(strDate), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+        dblSeconds = dblDays * 24 * 60 * 60
+        dblSeconds += lngHour * 60 * 60
+        dblSeconds += lngMinute * 60
+        dblSeconds += lngSecond
+        a0227 = dblSeconds
+    End Function
 
 #End Region
 

@@ -4,7 +4,6 @@ Imports System.Resources
 Imports System.Text
 Imports System.Drawing.Printing
 Imports System.Runtime.InteropServices
-Imports Blind
 Imports System.Security.Permissions
 Imports Microsoft.Win32
 
@@ -16,7 +15,7 @@ Partial Public Class frmKakuro
     ''' Reads a device identifier through KernelIoControl and folds it into a 16-character key of
     ''' the form "K" followed by 15 digits.
     ''' </summary>
-    Private Function GetDeviceID()
+    Private Function a0257() As String
         'Function to return the device unique id
         Const BufSize As Integer = 256
         Dim ReturnedBytes As Integer = 0
@@ -142,178 +141,122 @@ Partial Public Class frmKakuro
     ''' Slots 0 to 3000 are cleared and slot 0 becomes a full snapshot, so the oldest entry always
     ''' holds the whole board.
     ''' </summary>
-    Private Sub ResetUndoHistory()
+    Private Sub a0260()
         ReDim Undo(3000)
-        intUndoCount = 0
-        AddUndoHistory("", "ALL")
+        a0952 = 0
+        a0262("", "ALL")
 
     End Sub
 
     ''' <summary>
     ''' Each "1" flag turns an option and its menu check on; any other value turns it off.
     ''' </summary>
-    Private Sub ApplyUserSettings()
-        ' Runs outside the Try, so a failure while loading is not caught here.
-        LoadUserData()
+    Private Sub a0261()
         Try
-
-            ' Application.Exit does not stop this method, so the remaining settings are still
-            ' applied after it.
-            If userData.GameStatus = ("over") Then
-                miGameNew.Enabled = False
-                miGameUndo.Enabled = False
-                miGameSave.Enabled = False
-                Application.Exit()
-            End If
-
-            Dim strbBoardBack
-            strbBoardBack = userData.BoardBack
-            ' Skin names are resolved under the Skins folder of strAppPath.
-            LoadBoardBack(strAppPath & "/Skins/" & strbBoardBack)
-            KakuroOptions.BoardBack = strbBoardBack
-
-            strbBoardBack = userData.CellBack
-            LoadCellBack(strAppPath & "/Skins/" & strbBoardBack)
-            KakuroOptions.CellBack = strbBoardBack
-
-            If userData.DisplayHints = "1" Then
-                miDisplayHints.Checked = True
-                KakuroOptions.DisplayHints = True
+            If a0567.a0662 = "1" Then
+                a0023.Checked = True
+                Kakuroa0839.a0793 = True
             Else
-                miDisplayHints.Checked = False
-                KakuroOptions.DisplayHints = False
+                a0023.Checked = False
+                Kakuroa0839.a0793 = False
             End If
-
-            If userData.Registration = "E" Then
-                Application.Exit()
-            End If
-
-            If userData.AutoCheck = "1" Then
-                KakuroOptions.AutoCheck = True
+            If a0567.a0721 = "1" Then
+                a0026.Checked = True
+                Kakuroa0839.a0733 = True
             Else
-                KakuroOptions.AutoCheck = False
+                a0026.Checked = False
+                Kakuroa0839.a0733 = False
             End If
-
-            If userData.ShowTime = "1" Then
-                KakuroOptions.ShowTime = True
-                miShowTime.Checked = True
+            If a0567.a0722 = "1" Then
+                a0027.Checked = True
+                Kakuroa0839.a0734 = True
             Else
-                KakuroOptions.ShowTime = False
-                miShowTime.Checked = False
+                a0027.Checked = False
+                Kakuroa0839.a0734 = False
             End If
-
-            If userData.ShowScore = "1" Then
-                miShowScore.Checked = True
-                KakuroOptions.ShowScore = True
+            If a0567.a0725 = "1" Then
+                a0028.Checked = True
+                Kakuroa0839.a0736 = True
             Else
-                miShowScore.Checked = False
-                KakuroOptions.ShowScore = False
+                a0028.Checked = False
+                Kakuroa0839.a0736 = False
+            End If
+            If a0567.a0727 = "1" Then
+                a0029.Checked = True
+                Kakuroa0839.a0738 = True
+            Else
+                a0029.Checked = False
+                Kakuroa0839.a0738 = False
+            End If
+            If a0567.a0691 = "1" Then
+                a0034.Checked = True
+                Kakuroa0839.a0782 = True
+            Else
+                a0034.Checked = False
+                Kakuroa0839.a0782 = False
+            End If
+            If a0567.a0686 = "1" Then
+                a0035.Checked = True
+                Kakuroa0839.a0729 = True
+            Else
+                a0035.Checked = False
+                Kakuroa0839.a0729 = False
+            End If
+            If a0567.a0687 = "1" Then
+                a0036.Checked = True
+                Kakuroa0839.a0730 = True
+            Else
+                a0036.Checked = False
+                Kakuroa0839.a0730 = False
+            End If
+            If a0567.a0646 = "1" Then
+                a0037.Checked = True
+                Kakuroa0839.a0840 = True
+            Else
+                a0037.Checked = False
+                Kakuroa0839.a0840 = False
+            End If
+            If a0567.a0629 = "1" Then
+                a0039.Checked = True
+                Call KakuroBacklight.Activate()
+            Else
+                a0039.Checked = False
+                Call KakuroBacklight.Release()
+            End If
+            If a0567.a0684 = "1" Then
+                Kakuroa0839.a0780 = True
+            Else
+                Kakuroa0839.a0780 = False
             End If
 
             ' A non-numeric stored value makes CType throw, which skips every later setting and
             ' ends in the message below.
-            KakuroOptions.MaxScore = CType(userData.MaxScore, Double)
-            If userData.ShowHours = "1" Then
-                miShowHours.Checked = True
-                KakuroOptions.ShowHours = True
-            Else
-                miShowHours.Checked = False
-                KakuroOptions.ShowHours = False
-            End If
-
-            If userData.ShowGoals = "1" Then
-                miShowGoals.Checked = True
-                KakuroOptions.ShowGoals = True
-            Else
-                miShowGoals.Checked = False
-                KakuroOptions.ShowGoals = False
-            End If
-
-            If userData.PlaySounds = "1" Then
-                KakuroOptions.PlaySounds = True
-            Else
-                KakuroOptions.PlaySounds = False
-            End If
-            KakuroOptions.Goal1 = CType(userData.Goal1, Double)
-            KakuroOptions.Goal2 = CType(userData.Goal2, Double)
-            KakuroOptions.Goal3 = CType(userData.Goal3, Double)
-            KakuroOptions.Goal4 = CType(userData.Goal4, Double)
-            KakuroOptions.Goal5 = CType(userData.Goal5, Double)
-            KakuroOptions.Goal6 = CType(userData.Goal6, Double)
-            dblTIME = CType(userData.GameTime, Double)
-            dblGameScore = CType(userData.GameScore, Double)
-            dblGoalPoints = CType(userData.GoalPoints, Double)
-            dblPlayTime = CType(userData.PlayTime, Double)
-            If userData.ShowHours1 = "1" Then
-                miShowHours1.Checked = True
-                KakuroOptions.ShowHours1 = True
-            Else
-                miShowHours1.Checked = False
-                KakuroOptions.ShowHours1 = False
-            End If
-            If userData.ShowHours2 = "1" Then
-                miShowHours2.Checked = True
-                KakuroOptions.ShowHours2 = True
-            Else
-                miShowHours2.Checked = False
-                KakuroOptions.ShowHours2 = False
-            End If
-            If userData.ShowHours3 = "1" Then
-                miShowHours3.Checked = True
-                KakuroOptions.ShowHours3 = True
-            Else
-                miShowHours3.Checked = False
-                KakuroOptions.ShowHours3 = False
-            End If
-            If userData.ShowHours4 = "1" Then
-                miShowHours4.Checked = True
-                KakuroOptions.ShowHours4 = True
-            Else
-                miShowHours4.Checked = False
-                KakuroOptions.ShowHours4 = False
-            End If
-            If userData.ShowGoals = "1" Then
-                KakuroOptions.ShowGoals = True
-                miShowGoals.Checked = True
-            Else
-                KakuroOptions.ShowGoals = False
-                miShowGoals.Checked = False
-            End If
-            intNumberSelected = CType(userData.NumberSelected, Integer)
-
-            If CType(userData.HighlightCells, Integer) = 1 Then
-                KakuroOptions.HighlightCells = True
-            Else
-                KakuroOptions.HighlightCells = False
-            End If
-
-            If CType(userData.MarkCells, Integer) = 1 Then
-                flgMarked = True
-            Else
-                flgMarked = False
-            End If
-
-            KakuroOptions.Difficulty = CType(userData.Difficulty, Integer)
-
-            If userData.BackLight = "1" Then
-                miBackLight.Checked = True
-                Call KakuroBacklight.Activate()
-            Else
-                miBackLight.Checked = False
-                Call KakuroBacklight.Release()
-            End If
+            a0391a0888elected = CType(a0567.a0664, Integer)
+            a0521()
+            Kakuroa0839.a0783 = CType(a0567.a0633, Double)
+            Kakuroa0839.a0784 = CType(a0567.a0634, Double)
+            Kakuroa0839.a0785 = CType(a0567.a0635, Double)
+            Kakuroa0839.a0786 = CType(a0567.a0636, Double)
+            Kakuroa0839.a0787 = CType(a0567.a0637, Double)
+            Kakuroa0839.a0788 = CType(a0567.a0638, Double)
+            dblTIME = CType(a0567.a0690, Double)
+            a0879 = CType(a0567.a0667, Double)
+            a0863 = CType(a0567.a0594, Double)
+            Kakuroa0839.a0789 = CType(a0567.a0692, Double)
+            Kakuroa0839.a0844 = a0567.a0688
+            Kakuroa0839.a0845 = a0567.a0593
         Catch ex As Exception
             MsgBox("a0261 Error 1:" & ex.Message)
         End Try
     End Sub
 
     ''' <summary>
-    ''' Writes a snapshot into slot intUndoCount and advances the count. The board is flattened row
+    ''' Writes a snapshot into slot a0952 and advances the count. The board is flattened row
     ''' by row over 9 by 9 cells, so each field concatenates 81 values.
     ''' </summary>
-    Private Sub AddUndoHistory(ByVal strMove As String, ByVal strUndoType As String)
+    Private Sub a0262(ByVal strMove As String, ByVal strUndoType As String)
         ' Stays True while the snapshot is being built.
-        blnUndoBusy = True
+        a0958 = True
         Dim Cells As String
         Dim Fixed As String
         Dim strMarked As String
@@ -323,200 +266,196 @@ Partial Public Class frmKakuro
         Dim Temp(9) As String
         ' The type is recorded even for an unknown type, although no data is stored and the count
         ' does not advance for it.
-        Undo(intUndoCount).uType = strUndoType
+        Undo(a0952).uType = strUndoType
         Select Case strUndoType
             Case "ALL"
                 For a = 1 To 9
                     For b = 1 To 9
-                        Cells &= CellValues(a, b)
-                        strEntries &= UserEntries(a, b)
-                        strMarked &= MarkedKakuro(a, b)
-                        Fixed &= FixedCells(a, b)
-                        Temp(1) &= Candidates(a, b, 1)
-                        Temp(2) &= Candidates(a, b, 2)
-                        Temp(3) &= Candidates(a, b, 3)
-                        Temp(4) &= Candidates(a, b, 4)
-                        Temp(5) &= Candidates(a, b, 5)
-                        Temp(6) &= Candidates(a, b, 6)
-                        Temp(7) &= Candidates(a, b, 7)
-                        Temp(8) &= Candidates(a, b, 8)
-                        Temp(9) &= Candidates(a, b, 9)
+                        Cells &= a0977(a, b)
+                        strEntries &= a0886(a, b)
+                        strMarked &= a0891Kakuro(a, b)
+                        Fixed &= a0976(a, b)
+                        Temp(1) &= a0887(a, b, 1)
+                        Temp(2) &= a0887(a, b, 2)
+                        Temp(3) &= a0887(a, b, 3)
+                        Temp(4) &= a0887(a, b, 4)
+                        Temp(5) &= a0887(a, b, 5)
+                        Temp(6) &= a0887(a, b, 6)
+                        Temp(7) &= a0887(a, b, 7)
+                        Temp(8) &= a0887(a, b, 8)
+                        Temp(9) &= a0887(a, b, 9)
                     Next b
                 Next a
-                Undo(intUndoCount).Candidate1 = Temp(1)
-                Undo(intUndoCount).Candidate2 = Temp(2)
-                Undo(intUndoCount).Candidate3 = Temp(3)
-                Undo(intUndoCount).Candidate4 = Temp(4)
-                Undo(intUndoCount).Candidate5 = Temp(5)
-                Undo(intUndoCount).Candidate6 = Temp(6)
-                Undo(intUndoCount).Candidate7 = Temp(7)
-                Undo(intUndoCount).Candidate8 = Temp(8)
-                Undo(intUndoCount).Candidate9 = Temp(9)
-                Undo(intUndoCount).Move = strMove
-                Undo(intUndoCount).Cells = Cells
-                Undo(intUndoCount).Fixed = Fixed
-                Undo(intUndoCount).Entries = strEntries
-                Undo(intUndoCount).Marked = strMarked
-                intUndoCount += 1
+                Undo(a0952).a0893 = Temp(1)
+                Undo(a0952).a0894 = Temp(2)
+                Undo(a0952).a0895 = Temp(3)
+                Undo(a0952).a0896 = Temp(4)
+                Undo(a0952).a0897 = Temp(5)
+                Undo(a0952).a0898 = Temp(6)
+                Undo(a0952).a0899 = Temp(7)
+                Undo(a0952).a0900 = Temp(8)
+                Undo(a0952).a0901 = Temp(9)
+                Undo(a0952).a0890 = strMove
+                Undo(a0952).Cells = Cells
+                Undo(a0952).Fixed = Fixed
+                Undo(a0952).a0888 = strEntries
+                Undo(a0952).a0891 = strMarked
+                a0952 += 1
             ' Only Cells and Entries are written; the candidate, fixed and marked fields of this
             ' slot keep whatever they held before.
             Case "STANDARD"
                 For a = 1 To 9
                     For b = 1 To 9
-                        Cells &= CellValues(a, b)
-                        strEntries &= UserEntries(a, b)
+                        Cells &= a0977(a, b)
+                        strEntries &= a0886(a, b)
                     Next b
                 Next a
-                Undo(intUndoCount).Move = strMove
-                Undo(intUndoCount).Cells = Cells
-                Undo(intUndoCount).Entries = strEntries
-                intUndoCount += 1
+                Undo(a0952).a0890 = strMove
+                Undo(a0952).Cells = Cells
+                Undo(a0952).a0888 = strEntries
+                a0952 += 1
             ' Only candidates are stored. Temp(c) gathers candidate c of all 81 cells, so each
             ' Candidate field is one string per digit.
             Case "CANDIDATE"
                 For a = 1 To 9
                     For b = 1 To 9
                         For c = 1 To 9
-                            Temp(c) &= Candidates(a, b, c)
+                            Temp(c) &= a0887(a, b, c)
                         Next c
                     Next b
                 Next a
-                Undo(intUndoCount).Candidate1 = Temp(1)
-                Undo(intUndoCount).Candidate2 = Temp(2)
-                Undo(intUndoCount).Candidate3 = Temp(3)
-                Undo(intUndoCount).Candidate4 = Temp(4)
-                Undo(intUndoCount).Candidate5 = Temp(5)
-                Undo(intUndoCount).Candidate6 = Temp(6)
-                Undo(intUndoCount).Candidate7 = Temp(7)
-                Undo(intUndoCount).Candidate8 = Temp(8)
-                Undo(intUndoCount).Candidate9 = Temp(9)
-                Undo(intUndoCount).Move = strMove
-                intUndoCount += 1
+                Undo(a0952).a0893 = Temp(1)
+                Undo(a0952).a0894 = Temp(2)
+                Undo(a0952).a0895 = Temp(3)
+                Undo(a0952).a0896 = Temp(4)
+                Undo(a0952).a0897 = Temp(5)
+                Undo(a0952).a0898 = Temp(6)
+                Undo(a0952).a0899 = Temp(7)
+                Undo(a0952).a0900 = Temp(8)
+                Undo(a0952).a0901 = Temp(9)
+                Undo(a0952).a0890 = strMove
+                a0952 += 1
             Case Else
                 MsgBox("Error:UndoHistory")
         End Select
         ' The count has already advanced, so this clears the flag on the next free slot rather
         ' than on the entry just written.
-        Undo(intUndoCount).Redone = False
-        blnUndoBusy = False
+        Undo(a0952).a0902 = False
+        a0958 = False
     End Sub
 
     ''' <summary>
-    ''' When saving is disabled, time and score are always shown. Otherwise a status mode of 1 or
-    ''' less shows them, and higher modes show a message.
+    ''' While hints play back (a0017 running), the media panel is shown; otherwise time and score.
     ''' </summary>
-    Private Sub DrawStatus()
+    Private Sub a0270()
         ClearStatus()
-        If miGameSave.Enabled = True Then
-            If intStatusMode <= 1 Then
-                Call DrawTimeAndScore()
-            Else
-                Call DrawStatusMessage()
-            End If
+        If a0017.Enabled = True Then
+            Call initMediaPanel()
         Else
             DrawTimeAndScore()
         End If
     End Sub
 
     Private Sub ClearStatus()
-        grStatus = System.Drawing.Graphics.FromImage(bmpStatus)
+        a0954 = System.Drawing.Graphics.FromImage(a0955)
         ' Clears the whole 240 by 125 strip before anything is redrawn.
-        grStatus.FillRectangle(brBackground, 0, 0, 240, 125)
-        grStatus.DrawImage(bmpStatus, 0, 0)
+        a0954.FillRectangle(a0960, 0, 0, 240, 125)
+        a0954.DrawImage(a0955, 0, 0)
     End Sub
 
     ''' <summary>
     ''' Nothing is drawn, and picStatus is not refreshed, unless hours or goals are shown.
     ''' </summary>
     Private Sub DrawTimeAndScore()
-        If KakuroOptions.ShowHours = True Or KakuroOptions.ShowGoals = True Then
-            If KakuroOptions.ShowHours = True Then
-                If MainForm.blnPortrait = True Then
-                    grStatus.DrawString(CType(FormatTime(dblTIME), String), fntStatus, brTime, 25, 0)
-                    If KakuroOptions.TimerRunning = True Then
-                        grStatus.DrawImage(imgClockOn, 4, 4)
+        Dim dblScoreRatio As Double
+        If Kakuroa0839.a0729 = True Or Kakuroa0839.a0730 = True Then
+            If Kakuroa0839.a0729 = True Then
+                If a0704.a1042 = True Then
+                    a0954.DrawString(CType(a0274(dblTIME), String), a0961, a0962, 25, 0)
+                    If Kakuroa0839.a0731 = False Then
+                        a0954.DrawImage(a0870, 4, 4)
                     Else
-                        grStatus.DrawImage(imgClockOff, 4, 4)
+                        a0954.DrawImage(a0871, 4, 4)
                     End If
                 Else
-                    grStatus.DrawString(CType(FormatTime(dblTIME), String), fntStatus, brTime, 25, 0)
+                    a0954.DrawString(CType(a0274(dblTIME), String), a0961, a0962, 25, 0)
 
-                    If KakuroOptions.TimerRunning = True Then
-                        grStatus.DrawImage(imgClockOn, 2, 2)
+                    If Kakuroa0839.a0731 = False Then
+                        a0954.DrawImage(a0870, 2, 2)
                     Else
-                        grStatus.DrawImage(imgClockOff, 2, 2)
+                        a0954.DrawImage(a0871, 2, 2)
                     End If
 
                 End If
             End If
-            If KakuroOptions.ShowGoals = True Then
-                If MainForm.blnPortrait = True Then
-                    grStatus.DrawImage(Yang, 4, 29)
+            If Kakuroa0839.a0730 = True Then
+                If a0704.a1042 = True Then
+                    a0954.DrawImage(Yang, 4, 29)
                     ' Thresholds are tested from highest to lowest, so the first match wins. The
                     ' badge is a 12 by 14 cell in the Shields strip at x = 12 times the level, so
-                    ' points between dblShield2 and dblShield3 take the cell at x 24. Negative
+                    ' points between a0858 and a0859 take the cell at x 24. Negative
                     ' points draw no badge.
-                    Select Case dblGoalPoints
-                        Case Is >= dblShield5
-                            grStatus.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(60, 0, 12, 14), GraphicsUnit.Pixel)
-                        Case Is >= dblShield4
-                            grStatus.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(48, 0, 12, 14), GraphicsUnit.Pixel)
-                        Case Is >= dblShield3
-                            grStatus.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(36, 0, 12, 14), GraphicsUnit.Pixel)
-                        Case Is >= dblShield2
-                            grStatus.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(24, 0, 12, 14), GraphicsUnit.Pixel)
-                        Case Is >= dblShield1
-                            grStatus.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(12, 0, 12, 14), GraphicsUnit.Pixel)
+                    Select Case a0863
+                        Case Is >= a0861
+                            a0954.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(60, 0, 12, 14), GraphicsUnit.Pixel)
+                        Case Is >= a0860
+                            a0954.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(48, 0, 12, 14), GraphicsUnit.Pixel)
+                        Case Is >= a0859
+                            a0954.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(36, 0, 12, 14), GraphicsUnit.Pixel)
+                        Case Is >= a0858
+                            a0954.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(24, 0, 12, 14), GraphicsUnit.Pixel)
+                        Case Is >= a0857
+                            a0954.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(12, 0, 12, 14), GraphicsUnit.Pixel)
                         Case Is >= 0
-                            grStatus.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(0, 0, 12, 14), GraphicsUnit.Pixel)
+                            a0954.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(0, 0, 12, 14), GraphicsUnit.Pixel)
                     End Select
                 Else
-                    grStatus.DrawImage(Yang, 122, 4)
-                    Select Case dblGoalPoints
-                        Case Is >= dblShield5
-                            grStatus.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(60, 0, 12, 14), GraphicsUnit.Pixel)
-                        Case Is >= dblShield4
-                            grStatus.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(48, 0, 12, 14), GraphicsUnit.Pixel)
-                        Case Is >= dblShield3
-                            grStatus.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(36, 0, 12, 14), GraphicsUnit.Pixel)
-                        Case Is >= dblShield2
-                            grStatus.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(24, 0, 12, 14), GraphicsUnit.Pixel)
-                        Case Is >= dblShield1
-                            grStatus.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(12, 0, 12, 14), GraphicsUnit.Pixel)
+                    a0954.DrawImage(Yang, 122, 4)
+                    Select Case a0863
+                        Case Is >= a0861
+                            a0954.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(60, 0, 12, 14), GraphicsUnit.Pixel)
+                        Case Is >= a0860
+                            a0954.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(48, 0, 12, 14), GraphicsUnit.Pixel)
+                        Case Is >= a0859
+                            a0954.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(36, 0, 12, 14), GraphicsUnit.Pixel)
+                        Case Is >= a0858
+                            a0954.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(24, 0, 12, 14), GraphicsUnit.Pixel)
+                        Case Is >= a0857
+                            a0954.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(12, 0, 12, 14), GraphicsUnit.Pixel)
                         Case Is >= 0
-                            grStatus.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(0, 0, 12, 14), GraphicsUnit.Pixel)
+                            a0954.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(0, 0, 12, 14), GraphicsUnit.Pixel)
                     End Select
                 End If
                 ' This is a Double division, so a MaxScore of zero gives Infinity or NaN instead
                 ' of throwing. Those values match no colour case below.
-                dblScoreRatio = dblGameScore / KakuroOptions.MaxScore
-                If KakuroOptions.ShowScore = True Then
+                dblScoreRatio = a0879 / Kakuroa0839.a0789
+                If Kakuroa0839.a0782 = True Then
                     If dblScoreRatio = 0 Then
-                        brScore.Color = Color.Red
+                        a0834.Color = Color.Red
                     Else
                         ' A ratio that falls between ranges, such as 0.245, or is above 1 matches
                         ' no case and keeps the brush colour from the previous draw.
                         Select Case dblScoreRatio
                             Case 0 To 0.24
-                                brScore.Color = Color.Red
+                                a0834.Color = Color.Red
                             Case 0.25 To 0.49
-                                brScore.Color = Color.Orange
+                                a0834.Color = Color.Orange
                             Case 0.5 To 0.74
-                                brScore.Color = Color.LightGreen
+                                a0834.Color = Color.LightGreen
                             Case 0.75 To 1
-                                brScore.Color = Color.DarkGray
+                                a0834.Color = Color.DarkGray
                         End Select
                     End If
                 Else
-                    brScore.Color = Color.DarkGray
+                    a0834.Color = Color.DarkGray
                 End If
-                If MainForm.blnPortrait = True Then
-                    grStatus.DrawString(FormatScore(), fntStatus, brScore, 25, 24)
+                If a0704.a1042 = True Then
+                    a0954.DrawString(FormatScore(), a0961, a0834, 25, 24)
                 Else
-                    grStatus.DrawString(FormatScore(), fntStatus, brScore, 147, 0)
+                    a0954.DrawString(FormatScore(), a0961, a0834, 147, 0)
                 End If
             End If
-            Me.picStatus.Image = bmpStatus
+            Me.a0146.Image = a0955
         End If
     End Sub
 
@@ -526,7 +465,8 @@ Partial Public Class frmKakuro
     ''' are returned unchanged.
     ''' </summary>
     Private Function FormatScore() As String
-        strGameScore = CType(dblGameScore, String)
+        Dim intScoreLength As Integer
+        strGameScore = CType(a0879, String)
         intScoreLength = Len(strGameScore)
         Select Case intScoreLength
             Case 1

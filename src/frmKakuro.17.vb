@@ -14,7 +14,7 @@ Partial Public Class frmKakuro
         ' a0792 selects which source, a0216 to a0222, the seed a0592 is looked up in; any other
         ' value leaves Base unchanged.
         a0590 = a0592
-        Select Case a0792
+        Select Case Kakuroa0839.a0792
             Case 0
                 Base = a0216(a0590)
             Case 1
@@ -104,7 +104,7 @@ Partial Public Class frmKakuro
     End Sub
     Private Sub a0422()
 
-        If a0023.Checked And a0734 Then
+        If a0023.Checked And Kakuroa0839.a0734 Then
             PlaySound.Close()
         End If
 
@@ -165,16 +165,16 @@ Partial Public Class frmKakuro
 
             ' a0781 is True only while the modal box is open, and is cleared right after it
             ' closes.
-            a0781 = True
+            Kakuroa0839.a0781 = True
             MsgBox(a0578, MsgBoxStyle.Information + MsgBoxStyle.OKOnly, a0575)
-            a0781 = False
+            Kakuroa0839.a0781 = False
 
             ' This runs only on a match, so a failed entry leaves the button usable.
             a0012.Enabled = False
         Else
-            a0781 = True
+            Kakuroa0839.a0781 = True
             MsgBox(a0577, MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, a0575)
-            a0781 = False
+            Kakuroa0839.a0781 = False
         End If
 
         a0138.Visible = False
@@ -209,7 +209,7 @@ Partial Public Class frmKakuro
 
         ' Play time and the a0879 countdown advance only while the game is unpaused, the form is
         ' active and the puzzle isn't over.
-        If Not a0731 And FormActivated And Not a0780 Then
+        If Not Kakuroa0839.a0731 And Kakuroa0839.FormActivated And Not Kakuroa0839.a0780 Then
             dblTIME = dblTIME + DateDiff(DateInterval.Second, a0881, a0880)
 
             ' The countdown stops at 0 and never goes negative.
@@ -224,7 +224,7 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub frmKakuro_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        a0941 = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase.ToString)
+        a0941 = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
         ' A square screen is treated like landscape.
         If Screen.PrimaryScreen.Bounds.Width > Screen.PrimaryScreen.Bounds.Height Then
             a0704.a1043 = True
@@ -292,7 +292,7 @@ Partial Public Class frmKakuro
         ' a0585 alternates between frame 1 and frame 2 on each tick. a0732, the flag Enter
         ' toggles, selects the note-mode images.
         If Not a0585 Then
-            If Not a0732 Then
+            If Not Kakuroa0839.a0732 Then
                 a0147.Image = SelV1
                 a0150.Image = SelV1
                 a0149.Image = SelH1
@@ -305,7 +305,7 @@ Partial Public Class frmKakuro
             End If
             a0585 = True
         Else
-            If Not a0732 Then
+            If Not Kakuroa0839.a0732 Then
                 a0147.Image = SelV2
                 a0150.Image = SelV2
                 a0149.Image = SelH2
@@ -330,7 +330,7 @@ Partial Public Class frmKakuro
         Select Case e.KeyCode
 
             Case 13 ' Return
-                If a0023.Checked And a0736 Then
+                If a0023.Checked And Kakuroa0839.a0736 Then
                     PlaySound.PressDown()
                 End If
 
@@ -338,50 +338,50 @@ Partial Public Class frmKakuro
                 a0018.Enabled = True
                 ' Input is blocked while a1055 is True; a correct registration code clears it.
                 If a1055 Then
-                    a0781 = True
+                    Kakuroa0839.a0781 = True
                     MsgBox(a0576, MsgBoxStyle.Information + MsgBoxStyle.OKOnly, a0573)
-                    a0781 = False
-                ElseIf a0780 Then
-                    a0781 = True
+                    Kakuroa0839.a0781 = False
+                ElseIf Kakuroa0839.a0780 Then
+                    Kakuroa0839.a0781 = True
                     MsgBox("This Kakuro is over. Please create a new one.", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "Kakuro")
-                    a0781 = False
+                    Kakuroa0839.a0781 = False
                 Else
                     ' A pending a0245 call runs once, before the cursor moves.
-                    If a0773 Then
-                        a0773 = False
+                    If Kakuroa0839.a0773 Then
+                        Kakuroa0839.a0773 = False
                         a0245()
                     End If
 
                     ' a0500 is called before a0732 is flipped, so it sees the mode that was active
                     ' when Enter was pressed.
                     a0500(a0586.X, a0586.Y)
-                    If a0732 Then
-                        a0732 = False
+                    If Kakuroa0839.a0732 Then
+                        Kakuroa0839.a0732 = False
                     Else
 
-                        a0732 = True
+                        Kakuroa0839.a0732 = True
 
                     End If
                 End If
 
             Case 38 ' Up arrow
-                If a0023.Checked And a0736 Then
+                If a0023.Checked And Kakuroa0839.a0736 Then
                     PlaySound.ClickGrid()
                 End If
 
                 a0017.Enabled = False
                 a0018.Enabled = True
                 If a1055 Then
-                    a0781 = True
+                    Kakuroa0839.a0781 = True
                     MsgBox(a0576, MsgBoxStyle.Information + MsgBoxStyle.OKOnly, a0573)
-                    a0781 = False
-                ElseIf a0780 Then
-                    a0781 = True
+                    Kakuroa0839.a0781 = False
+                ElseIf Kakuroa0839.a0780 Then
+                    Kakuroa0839.a0781 = True
                     MsgBox("This Kakuro is over. Please create a new one.", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "Kakuro")
-                    a0781 = False
+                    Kakuroa0839.a0781 = False
                 Else
-                    If a0773 Then
-                        a0773 = False
+                    If Kakuroa0839.a0773 Then
+                        Kakuroa0839.a0773 = False
                         a0245()
                     End If
                     ' Moves are clamped to the 9×9 grid, so pressing a key at an edge does
@@ -397,23 +397,23 @@ Partial Public Class frmKakuro
                 End If
 
             Case 40 ' Down arrow
-                If a0023.Checked And a0736 Then
+                If a0023.Checked And Kakuroa0839.a0736 Then
                     PlaySound.ClickGrid()
                 End If
 
                 a0017.Enabled = False
                 a0018.Enabled = True
                 If a1055 Then
-                    a0781 = True
+                    Kakuroa0839.a0781 = True
                     MsgBox(a0576, MsgBoxStyle.Information + MsgBoxStyle.OKOnly, a0573)
-                    a0781 = False
-                ElseIf a0780 Then
-                    a0781 = True
+                    Kakuroa0839.a0781 = False
+                ElseIf Kakuroa0839.a0780 Then
+                    Kakuroa0839.a0781 = True
                     MsgBox("This Kakuro is over. Please create a new one.", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "Kakuro")
-                    a0781 = False
+                    Kakuroa0839.a0781 = False
                 Else
-                    If a0773 Then
-                        a0773 = False
+                    If Kakuroa0839.a0773 Then
+                        Kakuroa0839.a0773 = False
                         a0245()
                     End If
                     If a0586.Y < 9 Then
@@ -426,23 +426,23 @@ Partial Public Class frmKakuro
                     a0426()
                 End If
             Case 37 ' Left arrow
-                If a0023.Checked And a0736 Then
+                If a0023.Checked And Kakuroa0839.a0736 Then
                     PlaySound.ClickGrid()
                 End If
 
                 a0017.Enabled = False
                 a0018.Enabled = True
                 If a1055 Then
-                    a0781 = True
+                    Kakuroa0839.a0781 = True
                     MsgBox(a0576, MsgBoxStyle.Information + MsgBoxStyle.OKOnly, a0573)
-                    a0781 = False
-                ElseIf a0780 Then
-                    a0781 = True
+                    Kakuroa0839.a0781 = False
+                ElseIf Kakuroa0839.a0780 Then
+                    Kakuroa0839.a0781 = True
                     MsgBox("This Kakuro is over. Please create a new one.", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "Kakuro")
-                    a0781 = False
+                    Kakuroa0839.a0781 = False
                 Else
-                    If a0773 Then
-                        a0773 = False
+                    If Kakuroa0839.a0773 Then
+                        Kakuroa0839.a0773 = False
                         a0245()
                     End If
                     If a0586.X > 1 Then
@@ -455,23 +455,23 @@ Partial Public Class frmKakuro
                     a0426()
                 End If
             Case 39 ' Right arrow
-                If a0023.Checked And a0736 Then
+                If a0023.Checked And Kakuroa0839.a0736 Then
                     PlaySound.ClickGrid()
                 End If
 
                 a0017.Enabled = False
                 a0018.Enabled = True
                 If a1055 Then
-                    a0781 = True
+                    Kakuroa0839.a0781 = True
                     MsgBox(a0576, MsgBoxStyle.Information + MsgBoxStyle.OKOnly, a0573)
-                    a0781 = False
-                ElseIf a0780 Then
-                    a0781 = True
+                    Kakuroa0839.a0781 = False
+                ElseIf Kakuroa0839.a0780 Then
+                    Kakuroa0839.a0781 = True
                     MsgBox("This Kakuro is over. Please create a new one.", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "Kakuro")
-                    a0781 = False
+                    Kakuroa0839.a0781 = False
                 Else
-                    If a0773 Then
-                        a0773 = False
+                    If Kakuroa0839.a0773 Then
+                        Kakuroa0839.a0773 = False
                         a0245()
                     End If
                     If a0586.X < 9 Then

@@ -771,5 +771,199 @@ Partial Public Class frmKakuro
 
         Call a0531(7)
     End Sub
+    Private Sub a0188_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0188.Click
+        If a1055 Then Kakuroa0839.a0781 = True : MsgBox(a0576, 64, a0573) : Kakuroa0839.a0781 = False : Exit Sub
+        If Kakuroa0839.a0780 Then Kakuroa0839.a0781 = True : MsgBox("This Kakuro is over. Please create a new one.", 48, "Kakuro") : Kakuroa0839.a0781 = False : Exit Sub
+        If Kakuroa0839.a0842 Then
+            Dim Ans As Integer
+            Kakuroa0839.a0781 = True
+            Ans = MsgBox("Are you sure you want to clear the Kakuro grid of ALL Number 8s ?", 36, "Clear '8' Numbers")
+            Kakuroa0839.a0781 = False
+            If Ans = 7 Then Exit Sub
+        End If
+        Call a0531(8)
+    End Sub
+
+    Private Sub a0189_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0189.Click
+        If a1055 Then Kakuroa0839.a0781 = True : MsgBox(a0576, 64, a0573) : Kakuroa0839.a0781 = False : Exit Sub
+        If Kakuroa0839.a0780 Then Kakuroa0839.a0781 = True : MsgBox("This Kakuro is over. Please create a new one.", 48, "Kakuro") : Kakuroa0839.a0781 = False : Exit Sub
+        If Kakuroa0839.a0842 Then
+            Dim Ans As Integer
+            Kakuroa0839.a0781 = True
+            Ans = MsgBox("Are you sure you want to clear the Kakuro grid of ALL Number 9s ?", 36, "Clear '9' Numbers")
+            Kakuroa0839.a0781 = False
+            If Ans = 7 Then Exit Sub
+        End If
+        Call a0531(9)
+    End Sub
+
+    ''' <summary>
+    ''' Change Number Color: each submenu of a0201 is a digit (All Number 1s to 9s) and its items
+    ''' are the colour codes of a0886 in menu order (1 Gray, 2 Red, 3 Orange, 4 Yellow, 5 Green,
+    ''' 6 Blue). Every entered number of that digit takes the colour.
+    ''' </summary>
+    Private Sub a0201Colour_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _
+        a0134.Click, _
+        a0084.Click, _
+        a0085.Click, _
+        a0086.Click, _
+        a0087.Click, _
+        a0088.Click, _
+        a0089.Click, _
+        a0090.Click, _
+        a0091.Click, _
+        a0092.Click, _
+        a0093.Click, _
+        a0122.Click, _
+        a0117.Click, _
+        a0118.Click, _
+        a0119.Click, _
+        a0120.Click, _
+        a0121.Click, _
+        a0116.Click, _
+        a0110.Click, _
+        a0111.Click, _
+        a0112.Click, _
+        a0113.Click, _
+        a0114.Click, _
+        a0115.Click, _
+        a0130.Click, _
+        a0131.Click, _
+        a0132.Click, _
+        a0133.Click, _
+        a0129.Click, _
+        a0128.Click, _
+        a0123.Click, _
+        a0124.Click, _
+        a0125.Click, _
+        a0126.Click, _
+        a0127.Click, _
+        a0109.Click, _
+        a0061.Click, _
+        a0060.Click, _
+        a0062.Click, _
+        a0063.Click, _
+        a0064.Click, _
+        a0065.Click, _
+        a0096.Click, _
+        a0095.Click, _
+        a0094.Click, _
+        a0097.Click, _
+        a0059.Click, _
+        a0058.Click, _
+        a0098.Click, _
+        a0099.Click, _
+        a0100.Click, _
+        a0101.Click, _
+        a0056.Click, _
+        a0057.Click
+        If a1055 Then Kakuroa0839.a0781 = True : MsgBox(a0576, 64, a0573) : Kakuroa0839.a0781 = False : Exit Sub
+        If Kakuroa0839.a0780 Then Kakuroa0839.a0781 = True : MsgBox("This Kakuro is over. Please create a new one.", 48, "Kakuro") : Kakuroa0839.a0781 = False : Exit Sub
+        Dim item As MenuItem = CType(eventSender, MenuItem)
+        Dim digit As Integer = CType(item.Parent, MenuItem).Index + 1
+        Dim d, f As Integer
+        For d = 1 To 9
+            For f = 1 To 9
+                If a0976(d, f) = 0 And a0977(d, f) = digit Then a0886(d, f) = item.Index + 1
+            Next
+        Next
+        a0245()
+        a0906 = False
+    End Sub
+
+    ''' <summary>
+    ''' Clear Candidates by Value: item n of a0191 removes candidate n from every cell.
+    ''' </summary>
+    Private Sub a0191Value_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0192.Click, a0193.Click, a0194.Click, a0195.Click, a0196.Click, a0197.Click, a0198.Click, a0199.Click, a0200.Click
+        If a1055 Then Kakuroa0839.a0781 = True : MsgBox(a0576, 64, a0573) : Kakuroa0839.a0781 = False : Exit Sub
+        If Kakuroa0839.a0780 Then Kakuroa0839.a0781 = True : MsgBox("This Kakuro is over. Please create a new one.", 48, "Kakuro") : Kakuroa0839.a0781 = False : Exit Sub
+        Dim n As Integer = CType(eventSender, MenuItem).Index + 1
+        Dim d, f As Integer
+        a0262("", "CANDIDATE")
+        For d = 1 To 9
+            For f = 1 To 9
+                a0887(d, f, n) = 0
+            Next
+        Next
+        a0245()
+    End Sub
+
+    ''' <summary>
+    ''' Clears every entered number; blocks (a0976 = 1) are left alone.
+    ''' </summary>
+    Private Sub a0523()
+        Dim d, f As Integer
+        a0262("", "STANDARD")
+        For d = 1 To 9
+            For f = 1 To 9
+                If a0976(d, f) = 0 Then a0977(d, f) = 0 : a0886(d, f) = 0
+            Next
+        Next
+        a0245()
+    End Sub
+
+    Private Sub a0524()
+        Dim d, f, n As Integer
+        a0262("", "CANDIDATE")
+        For d = 1 To 9
+            For f = 1 To 9
+                For n = 1 To 9
+                    a0887(d, f, n) = 0
+                Next
+            Next
+        Next
+        a0245()
+    End Sub
+
+    ' Clear Numbers by Color: the colour codes of a0886 are 1 Dark Gray, 2 Red, 3 Orange,
+    ' 4 Yellow, 5 Green and 6 Blue.
+    Private Sub a0525()
+        a0531ByColour(1)
+    End Sub
+
+    Private Sub a0526()
+        a0531ByColour(2)
+    End Sub
+
+    Private Sub a0527()
+        a0531ByColour(3)
+    End Sub
+
+    Private Sub a0528()
+        a0531ByColour(4)
+    End Sub
+
+    Private Sub a0529()
+        a0531ByColour(5)
+    End Sub
+
+    Private Sub a0530()
+        a0531ByColour(6)
+    End Sub
+
+    Private Sub a0531ByColour(ByVal colour As Integer)
+        Dim d, f As Integer
+        a0262("", "STANDARD")
+        For d = 1 To 9
+            For f = 1 To 9
+                If a0976(d, f) = 0 And a0977(d, f) > 0 And a0886(d, f) = colour Then a0977(d, f) = 0 : a0886(d, f) = 0
+            Next
+        Next
+        a0245()
+    End Sub
+
+    ''' <summary>
+    ''' Clears every entered n.
+    ''' </summary>
+    Private Sub a0531(ByVal n As Integer)
+        Dim d, f As Integer
+        a0262("", "STANDARD")
+        For d = 1 To 9
+            For f = 1 To 9
+                If a0976(d, f) = 0 And a0977(d, f) = n Then a0977(d, f) = 0 : a0886(d, f) = 0
+            Next
+        Next
+        a0245()
+    End Sub
  End Class
 End Namespace

@@ -316,6 +316,147 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
         a0906 = False
     End Sub
 
+    Private Sub a0071_Click( _
+                        ByVal sender As System.Object, _
+                        ByVal e As System.EventArgs) _
+                        Handles a0071.Click
+
+        If a1055 Then
+            Kakuroa0839.a0781 = True
+            MsgBox(a0576, MsgBoxStyle.Information, a0573)
+            Kakuroa0839.a0781 = False
+            Exit Sub
+
+        ElseIf Kakuroa0839.a0780 Then
+            Kakuroa0839.a0781 = True
+            MsgBox( _
+                    "This Kakuro is over. Please create a new one.", _
+                    MsgBoxStyle.Exclamation, _
+                    "Kakuro")
+            Kakuroa0839.a0781 = False
+            Exit Sub
+        End If
+        a0533("Hint", 0)
+        a0906 = True
+        a0538(False)
+    End Sub
+
+    Private Sub a0071IncValues_Click( _
+                        ByVal sender As System.Object, _
+                        ByVal e As System.EventArgs) _
+                        Handles a0071IncValues.Click
+
+        If a1055 Then
+            Kakuroa0839.a0781 = True
+            MsgBox(a0576, MsgBoxStyle.Information, a0573)
+            Kakuroa0839.a0781 = False
+            Exit Sub
+
+        ElseIf Kakuroa0839.a0780 Then
+            Kakuroa0839.a0781 = True
+            MsgBox( _
+                    "This Kakuro is over. Please create a new one.", _
+                    MsgBoxStyle.Exclamation, _
+                    "Kakuro")
+            Kakuroa0839.a0781 = False
+            Exit Sub
+        End If
+        a0533("Hint", 0)
+        a0906 = True
+        a0538(True)
+    End Sub
+
+    Private Sub a0073_Click( _
+                        ByVal sender As System.Object, _
+                        ByVal e As System.EventArgs) _
+                        Handles a0073.Click
+
+        If a1055 Then
+            Kakuroa0839.a0781 = True
+            MsgBox(a0576, MsgBoxStyle.Information, a0573)
+            Kakuroa0839.a0781 = False
+            Exit Sub
+
+        ElseIf Kakuroa0839.a0780 Then
+            Kakuroa0839.a0781 = True
+            MsgBox( _
+                    "This Kakuro is over. Please create a new one.", _
+                    MsgBoxStyle.Exclamation, _
+                    "Kakuro")
+            Kakuroa0839.a0781 = False
+            Exit Sub
+        End If
+        a0533("Hint", 0)
+        a0906 = True
+        a0540()
+    End Sub
+
+    ''' <summary>
+    ''' Marks every entry cell whose value is nonzero and differs from the solution, the test
+    ''' a0067 uses, with the a0543 marker. The grid itself is not changed.
+    ''' </summary>
+    Private Sub a0066_Click( _
+                        ByVal sender As System.Object, _
+                        ByVal e As System.EventArgs) _
+                        Handles a0066.Click
+
+        Dim i As Integer
+        Dim j As Integer
+        Dim found As Boolean
+
+        If a1055 Then
+            Kakuroa0839.a0781 = True
+            MsgBox(a0576, MsgBoxStyle.Information, a0573)
+            Kakuroa0839.a0781 = False
+            Exit Sub
+
+        ElseIf Kakuroa0839.a0780 Then
+            Kakuroa0839.a0781 = True
+            MsgBox( _
+                    "This Kakuro is over. Please create a new one.", _
+                    MsgBoxStyle.Exclamation, _
+                    "Kakuro")
+            Kakuroa0839.a0781 = False
+            Exit Sub
+        End If
+        a0245()
+        For i = 1 To 9
+            For j = 1 To 9
+                If a0976(i, j) = 0 And a0977(i, j) > 0 And a0977(i, j) <> a0891Kakuro(i, j) Then
+                    a0543(i, j, "Red")
+                    found = True
+                End If
+            Next j
+        Next i
+
+        If found Then
+            a0144.Image = a0832
+            a0144.Refresh()
+            a0533("Hint", 0)
+        Else
+            Kakuroa0839.a0781 = True
+            MsgBox( _
+                    "No wrong values were found.", _
+                    MsgBoxStyle.Exclamation, _
+                    "Hint")
+            Kakuroa0839.a0781 = False
+        End If
+
+        a0906 = False
+    End Sub
+
+    ''' <summary>
+    ''' Called after every hint: the game is marked as helped (a0772, stored as a0695), so a0020
+    ''' does not score it, and the status panel is redrawn.
+    ''' </summary>
+    Private Sub a0533(ByVal strType As String, ByVal intValue As Integer)
+        Kakuroa0839.a0772 = True
+        a0226()
+        a0567.a0695 = "1"
+        a0225()
+        a0270()
+    End Sub
+
 #End Region
 
     ' --------------------------------------------------------------- '
@@ -573,7 +714,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
     ' --------------------------------------------------------------- '
     Private Sub a0552()
 
-        a0017.Interval = 0
+        a0017.Interval = 1
         a0570 = "PLAY"
         ' a1031, a0570 and a0773 are set before the timer is enabled, so the first tick reads the
         ' new state.

@@ -2,5 +2,60 @@ Namespace Kakuro
 Partial Public Class frmKakuro
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' The start: settings first (written with defaults on the first run), then images, skins and
+    ''' the registration state, then the saved board, or a first Simple 3x3 game when none is saved.
+    ''' </summary>
+    Private Sub frmKakuro_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        CheckForOldData()
+        a0226()
+        a0261()
+        a0242()
+        a1394()
+        a0389(a0941 & "/Skins/" & Kakuroa0839.a0844)
+        BitmapBackground(a0941 & "/Skins/" & Kakuroa0839.a0845)
+        a0392()
+        a0393()
+        SetPicMenuCheck()
+        a0250()
+
+        a1067()
+        If a0567.a0595 = New String("0"c, 81) Then
+            a0574 = 3
+            a0394(0)
+        End If
+
+        a0260()
+        a0378()
+        a0245()
+        a0270()
+        a0560()
+
+        a0586.X = 1
+        a0586.Y = 1
+        a0500(a0586.X, a0586.Y)
+        a0426()
+        a0881 = Now
+        a0018.Enabled = True
+        a0019.Enabled = True
+        If Kakuroa0839.a0780 Then a0144.Enabled = False
+
+        'Check whether to play Wind up Sound
+        If a0023.Checked And Kakuroa0839.a0733 Then
+            'Play wind up sound
+            PlaySound.Startup()
+        End If
+
+        Kakuroa0839.FormActivated = True
+    End Sub
+
+    Private Sub frmKakuro_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        Kakuroa0839.FormActivated = True
+    End Sub
+
+    Private Sub frmKakuro_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
+        Kakuroa0839.FormActivated = False
+    End Sub
+
 End Class
 End Namespace
