@@ -771,30 +771,21 @@ Partial Public Class frmKakuro
 
         Call a0531(7)
     End Sub
-    Private Sub a0188_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0188.Click
+    ''' <summary>
+    ''' Clear All 8s and Clear All 9s, as their siblings above: item n of a0180 clears every n.
+    ''' </summary>
+    Private Sub a0188_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0188.Click, a0189.Click
+        Dim n As Integer = CType(eventSender, MenuItem).Index + 1
         If a1055 Then Kakuroa0839.a0781 = True : MsgBox(a0576, 64, a0573) : Kakuroa0839.a0781 = False : Exit Sub
         If Kakuroa0839.a0780 Then Kakuroa0839.a0781 = True : MsgBox("This Kakuro is over. Please create a new one.", 48, "Kakuro") : Kakuroa0839.a0781 = False : Exit Sub
         If Kakuroa0839.a0842 Then
             Dim Ans As Integer
             Kakuroa0839.a0781 = True
-            Ans = MsgBox("Are you sure you want to clear the Kakuro grid of ALL Number 8s ?", 36, "Clear '8' Numbers")
+            Ans = MsgBox("Are you sure you want to clear the Kakuro grid of ALL Number " & n & "s ?", 36, "Clear '" & n & "' Numbers")
             Kakuroa0839.a0781 = False
             If Ans = 7 Then Exit Sub
         End If
-        Call a0531(8)
-    End Sub
-
-    Private Sub a0189_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0189.Click
-        If a1055 Then Kakuroa0839.a0781 = True : MsgBox(a0576, 64, a0573) : Kakuroa0839.a0781 = False : Exit Sub
-        If Kakuroa0839.a0780 Then Kakuroa0839.a0781 = True : MsgBox("This Kakuro is over. Please create a new one.", 48, "Kakuro") : Kakuroa0839.a0781 = False : Exit Sub
-        If Kakuroa0839.a0842 Then
-            Dim Ans As Integer
-            Kakuroa0839.a0781 = True
-            Ans = MsgBox("Are you sure you want to clear the Kakuro grid of ALL Number 9s ?", 36, "Clear '9' Numbers")
-            Kakuroa0839.a0781 = False
-            If Ans = 7 Then Exit Sub
-        End If
-        Call a0531(9)
+        Call a0531(n)
     End Sub
 
     ''' <summary>

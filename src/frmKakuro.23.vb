@@ -316,10 +316,14 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
         a0906 = False
     End Sub
 
+    ''' <summary>
+    ''' Unique Combos, Unique Combos inc. Values and Naked Singles, guarded and counted as hints as
+    ''' their siblings a0069 and a0070 are.
+    ''' </summary>
     Private Sub a0071_Click( _
                         ByVal sender As System.Object, _
                         ByVal e As System.EventArgs) _
-                        Handles a0071.Click
+                        Handles a0071.Click, a0071IncValues.Click, a0073.Click
 
         If a1055 Then
             Kakuroa0839.a0781 = True
@@ -336,59 +340,14 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
             Kakuroa0839.a0781 = False
             Exit Sub
         End If
+
         a0533("Hint", 0)
         a0906 = True
-        a0538(False)
-    End Sub
-
-    Private Sub a0071IncValues_Click( _
-                        ByVal sender As System.Object, _
-                        ByVal e As System.EventArgs) _
-                        Handles a0071IncValues.Click
-
-        If a1055 Then
-            Kakuroa0839.a0781 = True
-            MsgBox(a0576, MsgBoxStyle.Information, a0573)
-            Kakuroa0839.a0781 = False
-            Exit Sub
-
-        ElseIf Kakuroa0839.a0780 Then
-            Kakuroa0839.a0781 = True
-            MsgBox( _
-                    "This Kakuro is over. Please create a new one.", _
-                    MsgBoxStyle.Exclamation, _
-                    "Kakuro")
-            Kakuroa0839.a0781 = False
-            Exit Sub
+        If sender Is a0073 Then
+            a0540()
+        Else
+            a0538(sender Is a0071IncValues)
         End If
-        a0533("Hint", 0)
-        a0906 = True
-        a0538(True)
-    End Sub
-
-    Private Sub a0073_Click( _
-                        ByVal sender As System.Object, _
-                        ByVal e As System.EventArgs) _
-                        Handles a0073.Click
-
-        If a1055 Then
-            Kakuroa0839.a0781 = True
-            MsgBox(a0576, MsgBoxStyle.Information, a0573)
-            Kakuroa0839.a0781 = False
-            Exit Sub
-
-        ElseIf Kakuroa0839.a0780 Then
-            Kakuroa0839.a0781 = True
-            MsgBox( _
-                    "This Kakuro is over. Please create a new one.", _
-                    MsgBoxStyle.Exclamation, _
-                    "Kakuro")
-            Kakuroa0839.a0781 = False
-            Exit Sub
-        End If
-        a0533("Hint", 0)
-        a0906 = True
-        a0540()
     End Sub
 
     ''' <summary>

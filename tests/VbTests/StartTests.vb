@@ -158,5 +158,46 @@ Namespace Kakuro.Tests
             Assert.True(File.Exists(CStr(GetField(form, "a0941")) & "/indexUK.htm"))
             Click(form, "a0010")
         End Sub
+        <Fact>
+        Public Sub ANewSimpleGameFromTheMenuHasTheChosenSize()
+            Dim form = FirstStart()
+            Click(form, "a0152")
+            Assert.Equal(4, CInt(GetField(form, "a0574")))
+            Dim blocks = CType(GetField(form, "a0976"), Byte(,))
+            Dim rows As New HashSet(Of Integer)
+            For x = 1 To 9
+                For y = 1 To 9
+                    If blocks(x, y) = 0 Then rows.Add(y)
+                Next
+            Next
+            Assert.Equal(4, rows.Count)
+            Assert.Equal(0, Cells(form).Cast(Of Integer).Sum())
+        End Sub
+
+        <Fact>
+        Public Sub SolvingTheBoardLocksItAndScoresIt()
+            Dim form = FirstStart()
+            Dim solution = CType(GetField(form, "a0891Kakuro"), Byte(,))
+            Dim blocks = CType(GetField(form, "a0976"), Byte(,))
+            Dim score = CDbl(GetField(form, "a0879"))
+            For x = 1 To 9
+                For y = 1 To 9
+                    If blocks(x, y) = 0 Then
+                        MoveTo(form, x, y)
+                        Type(form, CStr(solution(x, y))(0))
+                    End If
+                Next
+            Next
+            Assert.True(CBool(Member(form, "Kakuroa0839", "a0780")))
+            Assert.True(CType(GetField(form, "a0020"), Timer).Enabled)
+            Dim box = Dialogs(Sub() CallMethod(form, "a0020_Tick", form, EventArgs.Empty), AddressOf Ok)
+            Assert.Contains("Congratulations!", box(0))
+            Assert.Equal(score, CDbl(GetField(form, "a0863")))
+            Assert.Equal("1", Line(71))
+            Assert.Equal("1", Line(26))
+            box = Dialogs(Sub() Type(form, "5"c), AddressOf Ok)
+            Assert.Contains("This Kakuro is over", box(0))
+        End Sub
+
     End Class
 End Namespace
