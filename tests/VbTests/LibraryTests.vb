@@ -1,12 +1,6 @@
 Namespace Kakuro.Tests
     Public Class LibraryTests
-        Implements IDisposable
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                f.Dispose()
-            Next
-        End Sub
+        Inherits FormTest
 
         ''' <summary>Medium (2) 4x4 to 8x8, Hard (3) 5x5 to 8x8, Very Hard (4) 6x6 to 8x8.</summary>
         Public Shared Iterator Function Sizes() As IEnumerable(Of Object())

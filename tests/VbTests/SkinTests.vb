@@ -1,12 +1,6 @@
 Namespace Kakuro.Tests
     Public Class SkinTests
-        Implements IDisposable
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                f.Dispose()
-            Next
-        End Sub
+        Inherits FormTest
 
         Private Shared Function Items(ByVal form As Form, ByVal menu As String) As MenuItem()
             Return CType(GetField(form, menu), MenuItem())

@@ -1,12 +1,6 @@
 Namespace Kakuro.Tests
     Public Class StartTests
-        Implements IDisposable
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                f.Dispose()
-            Next
-        End Sub
+        Inherits FormTest
 
         Private Shared Function Cells(ByVal form As Form) As Integer(,)
             Return CType(GetField(form, "a0977"), Integer(,))

@@ -1,6 +1,6 @@
 Namespace Kakuro.Tests
     Public Class ToolTests
-        Implements IDisposable
+        Inherits FormTest
 
         Private ReadOnly form As frmKakuro = FirstStart()
         Private ReadOnly cells As Integer(,) = CType(GetField(form, "a0977"), Integer(,))
@@ -15,12 +15,6 @@ Namespace Kakuro.Tests
                 For y = 1 To 9
                     If blocks(x, y) = 0 Then white.Add(New Point(x, y))
                 Next
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                f.Dispose()
             Next
         End Sub
 

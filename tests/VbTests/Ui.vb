@@ -129,4 +129,15 @@ Namespace Kakuro.Tests
             Next
         End Sub
     End Module
+
+    ''' <summary>Closes every form a test opened.</summary>
+    Public MustInherit Class FormTest
+        Implements IDisposable
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                f.Dispose()
+            Next
+        End Sub
+    End Class
 End Namespace
