@@ -139,6 +139,21 @@ Namespace Kakuro.Tests
             Assert.Equal(score - 1, CDbl(GetField(form, "a0879")))
             Assert.Same(GetField(form, "a0955"), CType(GetField(form, "a0146"), PictureBox).Image)
 
+            ' The score and its badge are drawn below the time line, in the part of the image the panel shows.
+            Dim panel = CType(GetField(form, "a0146"), PictureBox)
+            Dim shown = Function()
+                            Dim pixels As New List(Of Integer)
+                            For x = 0 To panel.Width - 1
+                                For y = 20 To panel.Height - 1
+                                    pixels.Add(CType(panel.Image, Bitmap).GetPixel(x, y).ToArgb())
+                                Next
+                            Next
+                            Return pixels
+                        End Function
+            Dim withScore = shown()
+            Click(form, "a0036")
+            Assert.NotEqual(withScore, shown())
+
             Assert.Equal("00:01:02:05", CStr(CallMethod(form, "a0274", 3725.0)))
             SetMember(form, "Kakuroa0839", "a0840", False)
             Assert.Equal("01:02:05", CStr(CallMethod(form, "a0274", 3725.0)))
