@@ -325,6 +325,7 @@ namespace Kakuro
 			// Form1
 			// 
 			this.BackColor = System.Drawing.Color.FromArgb(((System.Byte)(255)), ((System.Byte)(251)), ((System.Byte)(255)));
+			this.ClientSize = new System.Drawing.Size(240, 268);
 			this.Controls.Add(this.pausePanel);
 			this.Controls.Add(this.lblTime);
 			this.Controls.Add(this.label1);
