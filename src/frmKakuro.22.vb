@@ -894,15 +894,8 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0524()
-        Dim d, f, n As Integer
         a0262("", "CANDIDATE")
-        For d = 1 To 9
-            For f = 1 To 9
-                For n = 1 To 9
-                    a0887(d, f, n) = 0
-                Next
-            Next
-        Next
+        a0398()
         a0245()
     End Sub
 
