@@ -67,9 +67,9 @@ namespace Kakuro
         }
 
         /// <summary>
-        /// Fills every cell with a digit from 1 to 9 that does not occur in the same horizontal or
-        /// vertical run, then writes each info cell's clue sums. On a dead end it clears all cells
-        /// and starts over by recursion, up to 100 retries.
+        /// Fills every player cell with a digit from 1 to 9 that does not occur in the same
+        /// horizontal or vertical run, then writes each info cell's clue sums. On a dead end it
+        /// clears all cells and starts over by recursion, up to 100 retries.
         /// </summary>
         private void initBoard(int size)
         {
@@ -79,14 +79,17 @@ namespace Kakuro
                 return;
             }
 
-            // A new Random on each retry is seeded from the clock; retries within the same tick
-            // get the same seed.
-            Random rand = new Random((int)DateTime.Now.Ticks);
+            // A new Random on each retry is seeded from the clock plus failcount, so retries
+            // within the same tick get different seeds.
+            Random rand = new Random((int)DateTime.Now.Ticks + failcount);
 
             for (int x = 0; x < size; x++)
             {
                 for (int y = 0; y < size; y++)
                 {
+                    if (infoArray[x][y])
+                        continue;
+
                     // Collects the digits already placed in this cell's run, walking outward each
                     // way until an info cell or the edge. Unfilled cells are 0, and 0 is never
                     // tested below, so they do not block anything.

@@ -76,6 +76,7 @@ namespace Kakuro.Tests
 				{
 					Assert.True(t[x][0] && t[0][y]);
 					if (!t[x][y]) continue;
+					Assert.Equal(0, b.keyValueArray[x][y]);
 					var right = Enumerable.Range(x + 1, size - x - 1).TakeWhile(i => !t[i][y]).Select(i => b.keyValueArray[i][y]).ToList();
 					var down = Enumerable.Range(y + 1, size - y - 1).TakeWhile(i => !t[x][i]).Select(i => b.keyValueArray[x][i]).ToList();
 					foreach (var run in new[] { right, down })
