@@ -104,8 +104,8 @@ Partial Public Class frmKakuro
 
             End Select
 
-            ' The result text is placed at (4, 4) or (113, 1) depending on a0704.a1043.
-            If a0704.a1043 Then
+            ' The result text is placed at (4, 4) or (113, 1) depending on Display.Landscape.
+            If Display.Landscape Then
                 a0954.DrawString("Result " & a1031 & "/" & a1030, a0912, a0837, 4, 4)
             Else
                 a0954.DrawString("Result " & a1031 & "/" & a1030, a0912, a0837, 113, 1)

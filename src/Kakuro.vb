@@ -284,9 +284,9 @@ Partial Public Class frmKakuro
             Dim a0628 As String
             Dim a0629 As String
         End Structure
-        Structure a0705
-            Dim a1042 As Boolean
-            Dim a1043 As Boolean
+        Structure DisplayMode
+            Dim Portrait As Boolean
+            Dim Landscape As Boolean
         End Structure
         ''' <summary>
         ''' Holds one cell's two clue sums. a1399 is drawn for the run to the right and Down for the
@@ -330,7 +330,7 @@ Partial Public Class frmKakuro
         Dim z As String
 
     Dim Kakuroa0839 As a0839
-    Dim a0704 As a0705
+    Dim Display As DisplayMode
 
     Friend WithEvents a0017 As System.Windows.Forms.Timer
     Friend WithEvents a0018 As System.Windows.Forms.Timer
@@ -387,9 +387,9 @@ Partial Public Class frmKakuro
         combos = combos & "43 in 8 = {1,3,4,5,6,7,8,9}" & vbNewLine
         combos = combos & "44 in 8 = {2,3,4,5,6,7,8,9}" & vbNewLine
         a0081.Text = combos
-        ' a0704.a1043 picks one of two fixed sizes: 320 by 240 when True, 260 by 285 otherwise. A
+        ' Display.Landscape picks one of two fixed sizes: 320 by 240 when True, 260 by 285 otherwise. A
         ' Left and Top of -1 place the box one pixel past the form's top-left edge.
-        If a0704.a1043 = True Then
+        If Display.Landscape = True Then
             a0081.Left = -1
             a0081.Top = -1
             a0081.Width = 320
@@ -614,9 +614,9 @@ Partial Public Class frmKakuro
                 If (a0976(col, row) = 1) Then
                     If (col < 9) Then
                         If (a0976(col + 1, row) = 0) Then
-                            If a0704.a1043 = True Then
+                            If Display.Landscape = True Then
                                 ' The image goes at the cell's top-left corner. With a1056 = 25
-                                ' and col = 3, x = 50, or 51 when a0704.a1043 is True.
+                                ' and col = 3, x = 50, or 51 when Display.Landscape is True.
                                 a1050.DrawImage(a0987, ((col - 1) * a1056) + 1, ((row - 1) * a1056) + 1)
                             Else
                                 a1050.DrawImage(a0987, (col - 1) * a1056, (row - 1) * a1056)
@@ -627,7 +627,7 @@ Partial Public Class frmKakuro
                 If (a0976(col, row) = 1) Then
                     If (row < 9) Then
                         If (a0976(col, row + 1) = 0) Then
-                            If a0704.a1043 = True Then
+                            If Display.Landscape = True Then
                                 a1050.DrawImage(a0987, ((col - 1) * a1056) + 1, ((row - 1) * a1056) + 1)
                             Else
                                 a1050.DrawImage(a0987, (col - 1) * a1056, (row - 1) * a1056)
@@ -641,7 +641,7 @@ Partial Public Class frmKakuro
                 If (a0976(col, row) = 1) Then
                     If (col < 9) Then
                         If (a0976(col + 1, row) = 0) Then
-                            If a0704.a1043 = True Then
+                            If Display.Landscape = True Then
                                 a0964 = a1050.MeasureString(CStr(a1028(col, row).a1399), a0907)
                                 ' The text is centered in the cell, then moved 6 pixels right and
                                 ' aligned to the top. With a1056 = 24, a text width of 10 and col
@@ -663,7 +663,7 @@ Partial Public Class frmKakuro
                 If ((a0976(col, row) = 1)) Then
                     If (row < 9) Then
                         If (a0976(col, row + 1) = 0) Then
-                            If a0704.a1043 = True Then
+                            If Display.Landscape = True Then
                                 a0964 = a1050.MeasureString(CStr(a1028(col, row).Down), a0907)
                                 a1050.DrawString(CStr(a1028(col, row).Down), a0907, _
                                 a0965, (col - 1) * a1056 - 2 + (a1056 - a0964.Width) / 2, _

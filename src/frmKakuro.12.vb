@@ -19,7 +19,7 @@ Partial Public Class frmKakuro
 		Try
 			Dim myAssembly As System.Reflection.Assembly = System.Reflection.Assembly.GetExecutingAssembly
 			Dim myStream As IO.Stream
-			If a0704.a1043 = True Then
+			If Display.Landscape = True Then
 				' GetManifestResourceStream returns Nothing for a missing resource name, so the
 				' Bitmap constructor throws and the Catch shows the message and exits.
 				myStream = myAssembly.GetManifestResourceStream("Kakuro.SelH1Landscape.gif")
@@ -65,7 +65,7 @@ Partial Public Class frmKakuro
 			' cell is selected.
 			a0147.Left = 1000 : a0147.Top = 1000 : a0149.Left = 1000 : a0149.Top = 1000
 			a0150.Left = 1000 : a0150.Top = 1000 : a0148.Left = 1000 : a0148.Top = 1000
-			If a0704.a1043 = True Then
+			If Display.Landscape = True Then
 				' In landscape the selection boxes start as 1-pixel bars, with only their long
 				' side set to 19.
 				a0147.Height = 19 : a0150.Height = 19 : a0149.Width = 19 : a0148.Width = 19
@@ -79,13 +79,13 @@ Partial Public Class frmKakuro
 			a0832 = New Bitmap(240, 240) : a1049 = New Bitmap(240, 240)
 			' define a bitmap for the notification image
 			a0955 = New Bitmap(240, 125)
-			If a0704.a1043 = True Then
+			If Display.Landscape = True Then
 				a0145.Left = 188 : a0145.Top = 10 : a0145.Width = 125 : a0145.Height = 125
 			Else
 				' the access panel occupies the area below the grid
 				a0145.Left = 2 : a0145.Top = 242 : a0145.Width = 240 : a0145.Height = 32
 			End If
-			If a0704.a1043 = True Then
+			If Display.Landscape = True Then
 				a0138.Width = 320 : a0138.Height = 240
 				a0140.Left = 55 : a0140.Top = 6 : a0140.Width = 198 : a0140.Height = 66
 				a0142.Left = 43 : a0142.Top = 79 : a0142.Width = 226 : a0142.Height = 30
@@ -98,7 +98,7 @@ Partial Public Class frmKakuro
 				a0139.Left = 16 : a0139.Top = 130 : a0139.Width = 204 : a0139.Height = 36
 				a0141.Left = 38 : a0141.Top = 187 : a0141.Width = 164 : a0141.Height = 22
 			End If
-			If a0704.a1043 = True Then
+			If Display.Landscape = True Then
 				a0146.Width = 125 : a0146.Height = 125
 			Else
 				' notification images are 240 * 32
@@ -150,7 +150,7 @@ Partial Public Class frmKakuro
 						ixx = (cX - 1) * a1056
 						iyy = (cY - 1) * a1056
 						a0249(cX, cY)
-						If a0704.a1043 = True Then
+						If Display.Landscape = True Then
 							' a0874 is indexed by cell value and by shade 0 to 6.
 							a0831.DrawImage(a0874(a0977(cX, cY), a0886(cX, cY)), New Rectangle(ixx + 2, iyy + 2, 17, 17), 0, 0, 17, 17, GraphicsUnit.Pixel, attr)
 						Else
@@ -172,7 +172,7 @@ Partial Public Class frmKakuro
 		iyy = (yy - 1) * a1056
 		' do black background of grid reference - for both No-Edit & Edit bitmaps
 		a0835.Color = System.Drawing.Color.Black
-		If a0704.a1043 = True Then
+		If Display.Landscape = True Then
 			' Landscape glyphs are 5 pixels wide and spaced 6 apart in a0877, so digit n starts at
 			' (n-1)*6.
 			If a0887(xx, yy, 1) = 1 Then a0831.DrawImage(a0877, New Rectangle(ixx + 2, iyy + 2, 5, 5), 0, 0, 5, 5, GraphicsUnit.Pixel, attr)

@@ -370,7 +370,7 @@ Partial Public Class frmKakuro
         Dim dblScoreRatio As Double
         If Kakuroa0839.a0729 = True Or Kakuroa0839.a0730 = True Then
             If Kakuroa0839.a0729 = True Then
-                If a0704.a1043 = True Then
+                If Display.Landscape = True Then
                     a0954.DrawString(CType(a0274(dblTIME), String), a0961, a0962, 25, 0)
                     If Kakuroa0839.a0731 = False Then
                         a0954.DrawImage(a0870, 4, 4)
@@ -389,7 +389,7 @@ Partial Public Class frmKakuro
                 End If
             End If
             If Kakuroa0839.a0730 = True Then
-                If a0704.a1043 = True Then
+                If Display.Landscape = True Then
                     a0954.DrawImage(Yang, 4, 29)
                     ' Thresholds are tested from highest to lowest, so the first match wins. The
                     ' badge is a 12 by 14 cell in the Shields strip at x = 12 times the level, so
@@ -449,7 +449,7 @@ Partial Public Class frmKakuro
                 Else
                     a0834.Color = Color.DarkGray
                 End If
-                If a0704.a1043 = True Then
+                If Display.Landscape = True Then
                     a0954.DrawString(FormatScore(), a0961, a0834, 25, 24)
                 Else
                     a0954.DrawString(FormatScore(), a0961, a0834, 147, 0)

@@ -854,7 +854,7 @@ Partial Public Class frmKakuro
                 If a0976(x, y) = 1 Then
                     ' On the small board each border is drawn one pixel right and down. With x = 1
                     ' the border starts at 0 on the large board and at 1 on the small one.
-                    If a0704.a1043 = True Then
+                    If Display.Landscape = True Then
                         a1050.DrawImage(a0987, (x - 1) * a1056 + 1, (y - 1) * a1056 + 1)
                     Else
                         a1050.DrawImage(a0987, (x - 1) * a1056, (y - 1) * a1056)
@@ -911,7 +911,7 @@ Partial Public Class frmKakuro
             bmpSource = New Bitmap(a0244)
         End Try
 
-        If a0704.a1043 Then
+        If Display.Landscape Then
             a1047 = New Bitmap(167, 167)
             g = Graphics.FromImage(a1047)
             ' Small-board parts sit lower on the sheet: the board at (490, 247) instead of (490,

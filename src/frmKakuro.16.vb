@@ -24,7 +24,7 @@ Partial Public Class frmKakuro
 
         Dim column As Integer
         Dim gfx As Graphics
-        If a0704.a1043 = True Then
+        If Display.Landscape = True Then
             For b = 1 To 9
                 For column = 0 To 6
                     ' Small cells are 17 pixels on an 18-pixel pitch. For example, b = 3, column =

@@ -227,17 +227,17 @@ Partial Public Class frmKakuro
         a0941 = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
         ' A square screen is treated like landscape.
         If Screen.PrimaryScreen.Bounds.Width > Screen.PrimaryScreen.Bounds.Height Then
-            a0704.a1043 = True
-            a0704.a1042 = False
+            Display.Landscape = True
+            Display.Portrait = False
         ElseIf Screen.PrimaryScreen.Bounds.Width < Screen.PrimaryScreen.Bounds.Height Then
-            a0704.a1043 = False
-            a0704.a1042 = True
+            Display.Landscape = False
+            Display.Portrait = True
         ElseIf Screen.PrimaryScreen.Bounds.Width = Screen.PrimaryScreen.Bounds.Height Then
-            a0704.a1043 = True
-            a0704.a1042 = False
+            Display.Landscape = True
+            Display.Portrait = False
         End If
 
-        If a0704.a1043 = True Then
+        If Display.Landscape = True Then
 
             ' This is the cell pitch in pixels: 9 cells × 18 = 162, which fits the 167 box.
             a1056 = 18
@@ -266,7 +266,7 @@ Partial Public Class frmKakuro
     ''' = 3: Left = 10 + 2 × 18 = 46.
     ''' </summary>
     Private Sub a0426()
-        If a0704.a1043 = True Then
+        If Display.Landscape = True Then
             a0147.Left = 10 + (a0586.X - 1) * 18
             a0147.Top = 10 + (a0586.Y - 1) * 18
             a0149.Left = 10 + (a0586.X - 1) * 18
@@ -497,7 +497,7 @@ Partial Public Class frmKakuro
         Select Case a0963
             Case 0, 2, 4 ' Show
                 If a1009.Type = "NUMBER" Then
-                    If a0704.a1043 = True Then
+                    If Display.Landscape = True Then
                         ' The landscape cell is inset by 2 px and is 17 px square. The portrait
                         ' cell is inset by 1 px and is 25 px square, which keeps the grid lines
                         ' visible.
@@ -517,7 +517,7 @@ Partial Public Class frmKakuro
                 a0144.Update()
             Case 1, 3, 5 ' Hide
                 If a1009.Type = "NUMBER" Then
-                    If a0704.a1043 = True Then
+                    If Display.Landscape = True Then
                         a0831.FillRectangle(a0965, (a1009.X - 1) * a1056 + 2, (a1009.Y - 1) * a1056 + 2, 17, 17)
                     Else
                         a0831.FillRectangle(a0965, (a1009.X - 1) * a1056 + 1, (a1009.Y - 1) * a1056 + 1, 25, 25)
@@ -549,7 +549,7 @@ Partial Public Class frmKakuro
     Private Sub a0428(ByVal cX As Integer, ByVal cY As Integer)
 
         Try
-            If a0704.a1043 = True Then
+            If Display.Landscape = True Then
                 a0831.DrawImage(a0989, (cX - 1) * a1056 + 2, (cY - 1) * a1056 + 2)
             Else
                 a0831.DrawImage(a0989, (cX - 1) * a1056 + 1, (cY - 1) * a1056 + 1)

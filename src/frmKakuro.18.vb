@@ -4,11 +4,11 @@ Partial Public Class frmKakuro
 
     ''' <summary>
     ''' Draws over 1-based cell (cX, cY), each cell a1056 pixels wide. With a1056 = 40, cell (3, 2)
-    ''' lands at (81, 41) when a0704.a1043 is False and at (82, 42) when it is True.
+    ''' lands at (81, 41) when Display.Landscape is False and at (82, 42) when it is True.
     ''' </summary>
     Private Sub a0429(ByVal cX As Integer, ByVal cY As Integer)
         Try
-            If a0704.a1043 = False Then
+            If Display.Landscape = False Then
                 a0831.DrawImage(a0986, ((cX - 1) * a1056) + 1, (cY - 1) * a1056 + 1)
             Else
                 a0831.DrawImage(a0986, ((cX - 1) * a1056) + 2, (cY - 1) * a1056 + 2)
@@ -20,8 +20,8 @@ Partial Public Class frmKakuro
 
     Private Sub a0430(ByVal cX As Integer, ByVal cY As Integer)
         Try
-            If a0704.a1043 = False Then
-                ' With a0704.a1043 False this places the bitmap at the exact cell corner, with no
+            If Display.Landscape = False Then
+                ' With Display.Landscape False this places the bitmap at the exact cell corner, with no
                 ' 1-pixel offset.
                 a0831.DrawImage(a0991, ((cX - 1) * a1056), ((cY - 1) * a1056))
             Else
@@ -34,7 +34,7 @@ Partial Public Class frmKakuro
 
     Private Sub a0431(ByVal cX As Integer, ByVal cY As Integer)
         Try
-            If a0704.a1043 = False Then
+            If Display.Landscape = False Then
                 a0831.DrawImage(a0990, (((cX - 1) * a1056)) + 1, (cY - 1) * a1056 + 1)
             Else
                 a0831.DrawImage(a0990, ((cX - 1) * a1056) + 2, (cY - 1) * a1056 + 2)
@@ -46,7 +46,7 @@ Partial Public Class frmKakuro
 
     Private Sub a0432(ByVal cX As Integer, ByVal cY As Integer)
         Try
-            If a0704.a1043 = False Then
+            If Display.Landscape = False Then
                 a0831.DrawImage(a1395SquareBackgroundOrange, ((cX - 1) * a1056) + 1, (cY - 1) * a1056 + 1)
             Else
                 a0831.DrawImage(a1395SquareBackgroundOrange, ((cX - 1) * a1056) + 2, (cY - 1) * a1056 + 2)

@@ -294,10 +294,10 @@ Partial Public Class frmKakuro
 
         Dim offsetNear, offsetMid, offsetFar As Integer
 
-        ' The offsets step by the glyph size plus one pixel: 5 px glyphs at 2, 8 and 14 when a1043
+        ' The offsets step by the glyph size plus one pixel: 5 px glyphs at 2, 8 and 14 when Landscape
         ' is set, and 7 px glyphs at 2, 10 and 18 otherwise. Example: in large mode digit 6 lands
         ' at (xx-1)*a1056+18, (YY-1)*a1056+10.
-        If a0704.a1043 = True Then
+        If Display.Landscape = True Then
             offsetNear = 2 : offsetMid = 8 : offsetFar = 14
         Else
             offsetNear = 2 : offsetMid = 10 : offsetFar = 18
@@ -338,7 +338,7 @@ Partial Public Class frmKakuro
                 sourceImage = a0877
         End Select
 
-        If a0704.a1043 = True Then
+        If Display.Landscape = True Then
             target.DrawImage(sourceImage, New Rectangle(Xpos, yPos, 5, 5), (digit - 1) * 6, 0, 5, 5, GraphicsUnit.Pixel, attr)
         Else
             target.DrawImage(sourceImage, New Rectangle(Xpos, yPos, 7, 7), (digit - 1) * 8, 0, 7, 7, GraphicsUnit.Pixel, attr)
@@ -358,7 +358,7 @@ Partial Public Class frmKakuro
         iyy = (Y - 1) * a1056
 
         ' Small mode insets a 17 px image by 2, and large mode insets a 25 px image by 1.
-        If a0704.a1043 = True Then
+        If Display.Landscape = True Then
             a0831.DrawImage(a0874(imageIndex, 2), New Rectangle(ixx + 2, iyy + 2, 17, 17), 0, 0, 17, 17, GraphicsUnit.Pixel, attr)
         Else
             a0831.DrawImage(a0874(imageIndex, 2), New Rectangle(ixx + 1, iyy + 1, 25, 25), 0, 0, 25, 25, GraphicsUnit.Pixel, attr)

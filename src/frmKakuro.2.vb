@@ -152,7 +152,7 @@ Partial Public Class frmKakuro
         ' These stay Nothing until something assigns them, so reading a member through them before
         ' then throws NullReferenceException.
         a1395 = Nothing
-        a0704 = Nothing
+        Display = Nothing
         InitializeComponent()
     End Sub
 

@@ -693,10 +693,10 @@ Partial Public Class frmKakuro
         For cX = 1 To 9
             For cY = 1 To 9
                 If a0976(cX, cY) = 0 AndAlso a0977(cX, cY) = 0 Then
-                    ' a1043 moves the fill one pixel further right and down. The size a1056 - 1
+                    ' Landscape moves the fill one pixel further right and down. The size a1056 - 1
                     ' leaves a one-pixel strip of each cell unfilled. Example: a1056 = 30 and cX =
-                    ' 2 give a left edge of 31, or 32 when a1043 is set.
-                    If a0704.a1043 Then
+                    ' 2 give a left edge of 31, or 32 when Landscape is set.
+                    If Display.Landscape Then
                         a0831.FillRectangle(a0965, (cX - 1) * a1056 + 2, (cY - 1) * _
                         a1056 + 2, a1056 - 1, a1056 - 1)
                     Else : a0831.FillRectangle(a0965, (cX - 1) * a1056 + 1, (cY - 1) * _

@@ -533,7 +533,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
         ' Example: cX = 3 with a1056 = 28 puts the left edge of the 17-pixel marker at 2 * 28 + 2
         ' = 58, or the 25-pixel one at 57. Source and target sizes match, so the image is not
         ' scaled.
-        If a0704.a1043 = True Then
+        If Display.Landscape = True Then
             a0831.DrawImage( _
                     bmpCombo, _
                     New Rectangle( _

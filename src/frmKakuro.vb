@@ -340,7 +340,7 @@ Partial Public Class frmKakuro
     Private a0982 As Collection
 
     Private a0983 As String
-    Dim flgLandscapeWarningGivenForCurrenta0704 As Boolean
+    Dim flgLandscapeWarningGivenForCurrentDisplay As Boolean
 
     Private a0985 As Boolean
     ''' <summary>
