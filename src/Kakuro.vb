@@ -289,11 +289,11 @@ Partial Public Class frmKakuro
             Dim Landscape As Boolean
         End Structure
         ''' <summary>
-        ''' Holds one cell's two clue sums. a1399 is drawn for the run to the right and Down for the
+        ''' Holds one cell's two clue sums. Across is drawn for the run to the right and Down for the
         ''' run below.
         ''' </summary>
         Structure Tot
-            Dim a1399 As Integer
+            Dim Across As Integer
             Dim Down As Integer
         End Structure
     Dim a0571 As String
@@ -303,7 +303,7 @@ Partial Public Class frmKakuro
     ''' <summary>
     ''' Clue sums indexed by (col, row), read for 1 to 9 by a0566.
     ''' </summary>
-    Dim a1028(,) As Tot
+    Dim TotGrid(,) As Tot
     Dim a0987 As System.Drawing.Bitmap
     Dim a0959 As Boolean
     Dim a0964 As System.Drawing.SizeF
@@ -599,7 +599,7 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0566()
-        ' Walks columns and rows 1 to 9, so a0976 and a1028 must allow index 9 in both dimensions.
+        ' Walks columns and rows 1 to 9, so a0976 and TotGrid must allow index 9 in both dimensions.
         ' Index 0 is never read here. Neighbors are read only when col < 9 or row < 9, so the last
         ' column and row never look past index 9.
         Dim col As Integer
@@ -636,22 +636,22 @@ Partial Public Class frmKakuro
                     End If
                 End If
                 ' Sums are drawn after the images so they land on top; moving these blocks above
-                ' the image blocks would hide the numbers. a1399 is the sum for the run to the
+                ' the image blocks would hide the numbers. Across is the sum for the run to the
                 ' right. It is drawn whenever that neighbor is 0, even when the sum itself is 0.
                 If (a0976(col, row) = 1) Then
                     If (col < 9) Then
                         If (a0976(col + 1, row) = 0) Then
                             If Display.Landscape = True Then
-                                a0964 = a1050.MeasureString(CStr(a1028(col, row).a1399), a0907)
+                                a0964 = a1050.MeasureString(CStr(TotGrid(col, row).Across), a0907)
                                 ' The text is centered in the cell, then moved 6 pixels right and
                                 ' aligned to the top. With a1056 = 24, a text width of 10 and col
                                 ' = 1, x = 0 + 6 + 7 = 13.
-                                a1050.DrawString(CStr(a1028(col, row).a1399), a0907, _
+                                a1050.DrawString(CStr(TotGrid(col, row).Across), a0907, _
                                 a0965, (col - 1) * a1056 + 6 + (a1056 - a0964.Width) / 2, _
                                 (row - 1) * a1056 + 0)
                             Else
-                                a0964 = a1050.MeasureString(CStr(a1028(col, row).a1399), a0909)
-                                a1050.DrawString(CStr(a1028(col, row).a1399), a0909, _
+                                a0964 = a1050.MeasureString(CStr(TotGrid(col, row).Across), a0909)
+                                a1050.DrawString(CStr(TotGrid(col, row).Across), a0909, _
                                 a0965, (col - 1) * a1056 + 6 + (a1056 - a0964.Width) / 2, _
                                 (row - 1) * a1056)
                             End If
@@ -664,13 +664,13 @@ Partial Public Class frmKakuro
                     If (row < 9) Then
                         If (a0976(col, row + 1) = 0) Then
                             If Display.Landscape = True Then
-                                a0964 = a1050.MeasureString(CStr(a1028(col, row).Down), a0907)
-                                a1050.DrawString(CStr(a1028(col, row).Down), a0907, _
+                                a0964 = a1050.MeasureString(CStr(TotGrid(col, row).Down), a0907)
+                                a1050.DrawString(CStr(TotGrid(col, row).Down), a0907, _
                                 a0965, (col - 1) * a1056 - 2 + (a1056 - a0964.Width) / 2, _
                                 (row - 1) * a1056 + 7)
                             Else
-                                a0964 = a1050.MeasureString(CStr(a1028(col, row).Down), a0909)
-                                a1050.DrawString(CStr(a1028(col, row).Down), a0909, _
+                                a0964 = a1050.MeasureString(CStr(TotGrid(col, row).Down), a0909)
+                                a1050.DrawString(CStr(TotGrid(col, row).Down), a0909, _
                                 a0965, (col - 1) * a1056 - 5 + (a1056 - a0964.Width) / 2, _
                                 (row - 1) * a1056 + 12)
                             End If

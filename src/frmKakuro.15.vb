@@ -790,7 +790,7 @@ Partial Public Class frmKakuro
     Private Sub ResetDownAcross()
         ' ReDim without Preserve clears every total, so a block that no longer starts a run keeps
         ' no old clue. Indices run 0 to 9, and only 1 to 9 are filled.
-        ReDim a1028(9, 9)
+        ReDim TotGrid(9, 9)
     End Sub
 
     Private Sub SetDownTot()
@@ -815,7 +815,7 @@ Partial Public Class frmKakuro
                         ' so a0976(x, 10) is never read.
                         If iPos = 10 Then Exit Do
                     Loop
-                    a1028(x, y).Down = iTotal
+                    TotGrid(x, y).Down = iTotal
                 End If
             Next
         Next
@@ -837,7 +837,7 @@ Partial Public Class frmKakuro
                         iPos = iPos + 1
                         If iPos = 10 Then Exit Do
                     Loop
-                    a1028(x, y).a1399 = iTotal
+                    TotGrid(x, y).Across = iTotal
                 End If
             Next
         Next

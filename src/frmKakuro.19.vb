@@ -679,7 +679,7 @@ Partial Public Class frmKakuro
     End Function
 
     ''' <summary>
-    ''' Walks left to the nearest block (a0976 = 1) and returns its a1399 as the across sum. There
+    ''' Walks left to the nearest block (a0976 = 1) and returns its Across as the across sum. There
     ''' is no bound check, so a block must lie at or left of x; if (x, y) is itself a block, its own
     ''' value is returned.
     ''' </summary>
@@ -691,7 +691,7 @@ Partial Public Class frmKakuro
         Do While a0976(xxx, y) <> 1
             xxx = xxx - 1
         Loop
-        a0483 = a1028(xxx, y).a1399
+        a0483 = TotGrid(xxx, y).Across
 
     End Function
 
@@ -706,7 +706,7 @@ Partial Public Class frmKakuro
         Do While a0976(x, yyy) <> 1
             yyy = yyy - 1
         Loop
-        a0484 = a1028(x, yyy).Down
+        a0484 = TotGrid(x, yyy).Down
 
     End Function
 

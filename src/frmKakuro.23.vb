@@ -705,8 +705,8 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
 
         For i = 1 To 9
             For j = 1 To 9
-                If a1028(i, j).a1399 <> 0 Then
-                    Total = a1028(i, j).a1399
+                If TotGrid(i, j).Across <> 0 Then
+                    Total = TotGrid(i, j).Across
                     ' Example: a clue at i = 2 with a0976 zero at rows 3, 4 and 5 and 1 at row 6
                     ' gives col0 = 3. With a total of 24, a0557 matches 7, 8 and 9.
                     row = i + 1
@@ -864,8 +864,8 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
                 End If
 
                 ' Now we are going down
-                If a1028(i, j).Down <> 0 Then
-                    Total = a1028(i, j).Down
+                If TotGrid(i, j).Down <> 0 Then
+                    Total = TotGrid(i, j).Down
                     row = j + 1
                     col0 = 0
 

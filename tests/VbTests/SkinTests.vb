@@ -77,13 +77,13 @@ Namespace Kakuro.Tests
                 solution(values(k, 0), values(k, 1)) = CByte(values(k, 2))
             Next
             CallMethod(form, "a0378")
-            Dim totals = CType(GetField(form, "a1028"), Array)
+            Dim totals = CType(GetField(form, "TotGrid"), Array)
             Dim total = Function(x As Integer, y As Integer, name As String) CInt(GetField(totals.GetValue(x, y), name))
-            Assert.Equal(3, total(7, 8, "a1399"))
-            Assert.Equal(7, total(7, 9, "a1399"))
+            Assert.Equal(3, total(7, 8, "Across"))
+            Assert.Equal(7, total(7, 9, "Across"))
             Assert.Equal(4, total(8, 7, "Down"))
             Assert.Equal(6, total(9, 7, "Down"))
-            Assert.Equal(0, total(7, 7, "a1399"))
+            Assert.Equal(0, total(7, 7, "Across"))
             Assert.Equal(0, total(8, 8, "Down"))
         End Sub
     End Class
