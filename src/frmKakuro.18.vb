@@ -222,7 +222,7 @@ Partial Public Class frmKakuro
 
             If a1029(a1031).a0743 Then
                 ' a1002 is recomputed for this cell before a0453 runs.
-                a0435(a1029(a1031).a0748, a1029(a1031).a0749) 'Call Possibilities subroutine to recalculate the possibilities.
+                Possibilities(a1029(a1031).a0748, a1029(a1031).a0749) 'Call Possibilities subroutine to recalculate the possibilities.
                 a0453(a1029(a1031).a0748, a1029(a1031).a0749)
             End If
 
@@ -244,7 +244,7 @@ Partial Public Class frmKakuro
             End Select
 
             If a1029(a1031).a0751 Then
-                a0435(a1029(a1031).a0755, a1029(a1031).a0756) 'Call Possibilities subroutine to recalculate the possibilities.
+                Possibilities(a1029(a1031).a0755, a1029(a1031).a0756) 'Call Possibilities subroutine to recalculate the possibilities.
                 a0453(a1029(a1031).a0755, a1029(a1031).a0756)
             End If
             If a1029(a1031).a0752 Then
@@ -265,7 +265,7 @@ Partial Public Class frmKakuro
             End Select
 
             If a1029(a1031).a0758 Then
-                a0435(a1029(a1031).a0945, a1029(a1031).a0925) 'Call Possibilities subroutine to recalculate the possibilities.
+                Possibilities(a1029(a1031).a0945, a1029(a1031).a0925) 'Call Possibilities subroutine to recalculate the possibilities.
                 a0453(a1029(a1031).a0945, a1029(a1031).a0925)
             End If
             If a1029(a1031).a0759 Then
@@ -287,7 +287,7 @@ Partial Public Class frmKakuro
             End Select
 
             If a1029(a1031).a0927 Then
-                a0435(a1029(a1031).a0931, a1029(a1031).a0932) 'Call Possibilities subroutine to recalculate the possibilities.
+                Possibilities(a1029(a1031).a0931, a1029(a1031).a0932) 'Call Possibilities subroutine to recalculate the possibilities.
                 a0453(a1029(a1031).a0931, a1029(a1031).a0932)
             End If
             If a1029(a1031).a0928 Then
@@ -308,7 +308,7 @@ Partial Public Class frmKakuro
             End Select
 
             If a1029(a1031).a0794 Then
-                a0435(a1029(a1031).a0798, a1029(a1031).a0799) 'Call Possibilities subroutine to recalculate the possibilities.
+                Possibilities(a1029(a1031).a0798, a1029(a1031).a0799) 'Call Possibilities subroutine to recalculate the possibilities.
                 a0453(a1029(a1031).a0798, a1029(a1031).a0799)
             End If
             If a1029(a1031).a0795 Then
@@ -328,7 +328,7 @@ Partial Public Class frmKakuro
             End Select
 
             If a1029(a1031).a0801 Then
-                a0435(a1029(a1031).a0805, a1029(a1031).a0806) 'Call Possibilities subroutine to recalculate the possibilities.
+                Possibilities(a1029(a1031).a0805, a1029(a1031).a0806) 'Call Possibilities subroutine to recalculate the possibilities.
                 a0453(a1029(a1031).a0805, a1029(a1031).a0806)
             End If
             If a1029(a1031).a0802 Then
@@ -349,7 +349,7 @@ Partial Public Class frmKakuro
             End Select
 
             If a1029(a1031).a0808 Then
-                a0435(a1029(a1031).a0812, a1029(a1031).a0813) 'Call Possibilities subroutine to recalculate the possibilities.
+                Possibilities(a1029(a1031).a0812, a1029(a1031).a0813) 'Call Possibilities subroutine to recalculate the possibilities.
                 a0453(a1029(a1031).a0812, a1029(a1031).a0813)
             End If
             If a1029(a1031).a0809 Then
@@ -369,7 +369,7 @@ Partial Public Class frmKakuro
             End Select
 
             If a1029(a1031).a0815 Then
-                a0435(a1029(a1031).a0819, a1029(a1031).a0820) 'Call Possibilities subroutine to recalculate the possibilities.
+                Possibilities(a1029(a1031).a0819, a1029(a1031).a0820) 'Call Possibilities subroutine to recalculate the possibilities.
                 a0453(a1029(a1031).a0819, a1029(a1031).a0820)
             End If
             If a1029(a1031).a0816 Then
@@ -389,7 +389,7 @@ Partial Public Class frmKakuro
     ''' <summary>
     ''' Fills a1002(1 to 9) with the digits still possible at (X, Y), from a fresh a0436 run.
     ''' </summary>
-    Private Sub a0435(ByVal X As Integer, ByVal Y As Integer)
+    Private Sub Possibilities(ByVal X As Integer, ByVal Y As Integer)
 
         ' a0436 overwrites a1002 through a0437, so the ReDim has to come after it. ReDim also
         ' resets every entry to False, so only digits found open below end up True.
@@ -449,9 +449,9 @@ Partial Public Class frmKakuro
         For a = 1 To 9
             For b = 1 To 9
                 ' Only cells with a0976 = 0 and no value yet are recomputed. a1002 is read right
-                ' after Iterativea0435.
+                ' after IterativePossibilities.
                 If a0976(a, b) = 0 AndAlso a0980(a, b) = 0 Then
-                    Iterativea0435(a, b)
+                    IterativePossibilities(a, b)
                     For c = 1 To 9
                         ' Inverts a1002 into the mask: False becomes 1, meaning ruled out.
                         If a1002(c) = False Then

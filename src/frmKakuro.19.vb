@@ -288,7 +288,7 @@ Partial Public Class frmKakuro
 
     ''' <summary>
     ''' Draws each digit still open in a1002 (False means possible) at its spot in tile (xx, YY).
-    ''' a1002 must already hold this tile's result from Iterativea0435.
+    ''' a1002 must already hold this tile's result from IterativePossibilities.
     ''' </summary>
     Private Sub a0453(ByVal xx As Integer, ByVal YY As Integer)
 
@@ -382,7 +382,7 @@ Partial Public Class frmKakuro
     ''' Works out which digits tile (X, Y) can still take; in a1002, True means ruled out. ReDim
     ''' clears all three arrays to False, with index 0 unused, so every digit starts open.
     ''' </summary>
-    Private Sub Iterativea0435(ByVal X As Integer, ByVal Y As Integer)
+    Private Sub IterativePossibilities(ByVal X As Integer, ByVal Y As Integer)
         ReDim a1002(9)
         ReDim a1003(9)
         ReDim a1004(9)
@@ -500,8 +500,8 @@ Partial Public Class frmKakuro
         End If
 
         ' Exclude digits already used in this row and column
-        a0435a1399(X, Y)
-        a0435Down(X, Y)
+        PossibilitiesAcross(X, Y)
+        PossibilitiesDown(X, Y)
 
         ' a1004 and a1003 are not cleared before the two calls above, so the marks from a0465 and
         ' a0488 are applied again here as well.
@@ -596,7 +596,7 @@ Partial Public Class frmKakuro
     ''' block or the edge; X itself is skipped. a0980 values must be 0 (empty) or 1 to 9, since they
     ''' index a1004.
     ''' </summary>
-    Private Sub a0435a1399(ByVal X As Integer, ByVal Y As Integer)
+    Private Sub PossibilitiesAcross(ByVal X As Integer, ByVal Y As Integer)
         ' mark digits already placed along x
 
         Dim greterthan10 As Integer
@@ -628,7 +628,7 @@ Partial Public Class frmKakuro
     ''' <summary>
     ''' Does the same for the down run above and below Y, writing into a1003.
     ''' </summary>
-    Private Sub a0435Down(ByVal X As Integer, ByVal Y As Integer)
+    Private Sub PossibilitiesDown(ByVal X As Integer, ByVal Y As Integer)
         ' mark digits already placed along y
 
         Dim greterthan10 As Integer
@@ -728,7 +728,7 @@ Partial Public Class frmKakuro
         ' start searching from here
         position = xxx + 1
         count = 0
-        ' Reset here because these fields outlive the call and Iterativea0435 reads them
+        ' Reset here because these fields outlive the call and IterativePossibilities reads them
         ' afterwards.
         a1014 = 0 : a1015 = 0
         Do While a0976(position, y) <> 1

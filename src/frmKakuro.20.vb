@@ -686,7 +686,7 @@ Partial Public Class frmKakuro
 
     ''' <summary>
     ''' Repaints the background of every cell that is neither a block (a0976 = 0) nor holding a
-    ''' digit (a0977 = 0), then calls a0435 and a0453 for it. cX and cY are form fields, so after
+    ''' digit (a0977 = 0), then calls Possibilities and a0453 for it. cX and cY are form fields, so after
     ''' the loops both hold 10.
     ''' </summary>
     Private Sub a0491()
@@ -702,7 +702,7 @@ Partial Public Class frmKakuro
                     Else : a0831.FillRectangle(a0965, (cX - 1) * a1056 + 1, (cY - 1) * _
                         a1056 + 1, a1056 - 1, a1056 - 1)
                     End If
-                    a0435(cX, cY)
+                    Possibilities(cX, cY)
                     a0453(cX, cY)
                 End If
             Next cY
