@@ -303,7 +303,7 @@ Partial Public Class frmKakuro
 
         ' A missing Skins folder makes GetFiles throw, and nothing here catches it. An empty
         ' folder gives a zero-length array and no menu items.
-        Dim df As New DirectoryInfo(a0941 & "/Skins")
+        Dim df As New DirectoryInfo(AppFolder & "/Skins")
         Dim files As FileInfo() = df.GetFiles()
         Dim filecontent(0 To UBound(files)) As String
         Dim fi As FileInfo

@@ -322,7 +322,7 @@ Partial Public Class frmKakuro
         Dim a0909 As System.Drawing.Font
         Dim a1050 As System.Drawing.Graphics
         Dim a1055 As Boolean
-        Dim a1056 As Integer
+        Dim CellPitch As Integer
         Dim f As Integer
         Dim c As String
         Dim x As Integer
@@ -615,11 +615,11 @@ Partial Public Class frmKakuro
                     If (col < 9) Then
                         If (a0976(col + 1, row) = 0) Then
                             If Display.Landscape = True Then
-                                ' The image goes at the cell's top-left corner. With a1056 = 25
+                                ' The image goes at the cell's top-left corner. With CellPitch = 25
                                 ' and col = 3, x = 50, or 51 when Display.Landscape is True.
-                                a1050.DrawImage(a0987, ((col - 1) * a1056) + 1, ((row - 1) * a1056) + 1)
+                                a1050.DrawImage(a0987, ((col - 1) * CellPitch) + 1, ((row - 1) * CellPitch) + 1)
                             Else
-                                a1050.DrawImage(a0987, (col - 1) * a1056, (row - 1) * a1056)
+                                a1050.DrawImage(a0987, (col - 1) * CellPitch, (row - 1) * CellPitch)
                             End If
                         End If
                     End If
@@ -628,9 +628,9 @@ Partial Public Class frmKakuro
                     If (row < 9) Then
                         If (a0976(col, row + 1) = 0) Then
                             If Display.Landscape = True Then
-                                a1050.DrawImage(a0987, ((col - 1) * a1056) + 1, ((row - 1) * a1056) + 1)
+                                a1050.DrawImage(a0987, ((col - 1) * CellPitch) + 1, ((row - 1) * CellPitch) + 1)
                             Else
-                                a1050.DrawImage(a0987, (col - 1) * a1056, (row - 1) * a1056)
+                                a1050.DrawImage(a0987, (col - 1) * CellPitch, (row - 1) * CellPitch)
                             End If
                         End If
                     End If
@@ -644,16 +644,16 @@ Partial Public Class frmKakuro
                             If Display.Landscape = True Then
                                 a0964 = a1050.MeasureString(CStr(TotGrid(col, row).Across), a0907)
                                 ' The text is centered in the cell, then moved 6 pixels right and
-                                ' aligned to the top. With a1056 = 24, a text width of 10 and col
+                                ' aligned to the top. With CellPitch = 24, a text width of 10 and col
                                 ' = 1, x = 0 + 6 + 7 = 13.
                                 a1050.DrawString(CStr(TotGrid(col, row).Across), a0907, _
-                                a0965, (col - 1) * a1056 + 6 + (a1056 - a0964.Width) / 2, _
-                                (row - 1) * a1056 + 0)
+                                a0965, (col - 1) * CellPitch + 6 + (CellPitch - a0964.Width) / 2, _
+                                (row - 1) * CellPitch + 0)
                             Else
                                 a0964 = a1050.MeasureString(CStr(TotGrid(col, row).Across), a0909)
                                 a1050.DrawString(CStr(TotGrid(col, row).Across), a0909, _
-                                a0965, (col - 1) * a1056 + 6 + (a1056 - a0964.Width) / 2, _
-                                (row - 1) * a1056)
+                                a0965, (col - 1) * CellPitch + 6 + (CellPitch - a0964.Width) / 2, _
+                                (row - 1) * CellPitch)
                             End If
                         End If
                     End If
@@ -666,13 +666,13 @@ Partial Public Class frmKakuro
                             If Display.Landscape = True Then
                                 a0964 = a1050.MeasureString(CStr(TotGrid(col, row).Down), a0907)
                                 a1050.DrawString(CStr(TotGrid(col, row).Down), a0907, _
-                                a0965, (col - 1) * a1056 - 2 + (a1056 - a0964.Width) / 2, _
-                                (row - 1) * a1056 + 7)
+                                a0965, (col - 1) * CellPitch - 2 + (CellPitch - a0964.Width) / 2, _
+                                (row - 1) * CellPitch + 7)
                             Else
                                 a0964 = a1050.MeasureString(CStr(TotGrid(col, row).Down), a0909)
                                 a1050.DrawString(CStr(TotGrid(col, row).Down), a0909, _
-                                a0965, (col - 1) * a1056 - 5 + (a1056 - a0964.Width) / 2, _
-                                (row - 1) * a1056 + 12)
+                                a0965, (col - 1) * CellPitch - 5 + (CellPitch - a0964.Width) / 2, _
+                                (row - 1) * CellPitch + 12)
                             End If
                         End If
                     End If

@@ -24,7 +24,7 @@ Partial Public Class frmKakuro
         Try
             ' An existing folder is not an error, and any other failure is swallowed. The moves
             ' then fail on their own and are also swallowed.
-            Directory.CreateDirectory(a0941 + "/Skins")
+            Directory.CreateDirectory(AppFolder + "/Skins")
             Directory.CreateDirectory("\Windows")
         Catch exDirectory As Exception
         End Try
@@ -34,21 +34,21 @@ Partial Public Class frmKakuro
         ' File.Move throws when the source is missing or the target already exists, as happens on
         ' any run after the first.
         Try
-            File.Move(a0941 + "/BackgroundNewspaper.gif", a0941 + "/Skins/BackgroundNewspaper.gif")
-            File.Move(a0941 + "/BackgroundPastel.gif", a0941 + "/Skins/BackgroundPastel.gif")
-            File.Move(a0941 + "/BackgroundPlain.gif", a0941 + "/Skins/BackgroundPlain.gif")
-            File.Move(a0941 + "/BackgroundShadesOfBlue.gif", a0941 + "/Skins/BackgroundShadesOfBlue.gif")
-            File.Move(a0941 + "/BackgroundYellowSquares.gif", a0941 + "/Skins/BackgroundYellowSquares.gif")
-            File.Move(a0941 + "/ForegroundNumbersArial.gif", a0941 + "/Skins/ForegroundNumbersArial.gif")
-            File.Move(a0941 + "/ForegroundNumbersPlain.gif", a0941 + "/Skins/ForegroundNumbersPlain.gif")
-            File.Move(a0941 + "/ForegroundNumbersShadow.gif", a0941 + "/Skins/ForegroundNumbersShadow.gif")
-            File.Move(a0941 + "/ForegroundNumbersSketch.gif", a0941 + "/Skins/ForegroundNumbersSketch.gif")
-            File.Move(a0941 + "/ForegroundNumbersTahoma.gif", a0941 + "/Skins/ForegroundNumbersTahoma.gif")
-            File.Move(a0941 + "/ForegroundNumbersTubeOfPaint.gif", a0941 + "/Skins/ForegroundNumbersTubeOfPaint.gif")
+            File.Move(AppFolder + "/BackgroundNewspaper.gif", AppFolder + "/Skins/BackgroundNewspaper.gif")
+            File.Move(AppFolder + "/BackgroundPastel.gif", AppFolder + "/Skins/BackgroundPastel.gif")
+            File.Move(AppFolder + "/BackgroundPlain.gif", AppFolder + "/Skins/BackgroundPlain.gif")
+            File.Move(AppFolder + "/BackgroundShadesOfBlue.gif", AppFolder + "/Skins/BackgroundShadesOfBlue.gif")
+            File.Move(AppFolder + "/BackgroundYellowSquares.gif", AppFolder + "/Skins/BackgroundYellowSquares.gif")
+            File.Move(AppFolder + "/ForegroundNumbersArial.gif", AppFolder + "/Skins/ForegroundNumbersArial.gif")
+            File.Move(AppFolder + "/ForegroundNumbersPlain.gif", AppFolder + "/Skins/ForegroundNumbersPlain.gif")
+            File.Move(AppFolder + "/ForegroundNumbersShadow.gif", AppFolder + "/Skins/ForegroundNumbersShadow.gif")
+            File.Move(AppFolder + "/ForegroundNumbersSketch.gif", AppFolder + "/Skins/ForegroundNumbersSketch.gif")
+            File.Move(AppFolder + "/ForegroundNumbersTahoma.gif", AppFolder + "/Skins/ForegroundNumbersTahoma.gif")
+            File.Move(AppFolder + "/ForegroundNumbersTubeOfPaint.gif", AppFolder + "/Skins/ForegroundNumbersTubeOfPaint.gif")
         Catch exMoveGraphic As Exception
         End Try
 
-        ' This preferences file sits at a fixed absolute path, not under a0941. Its
+        ' This preferences file sits at a fixed absolute path, not under AppFolder. Its
         ' presence alone decides whether defaults are written.
         If (File.Exists("\Windows\wnset9.sys") = False) Then
 

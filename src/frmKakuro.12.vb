@@ -147,8 +147,8 @@ Partial Public Class frmKakuro
 						a0248(cX, cY)
 					Case Else
 						' sets centre bitmaps
-						ixx = (cX - 1) * a1056
-						iyy = (cY - 1) * a1056
+						ixx = (cX - 1) * CellPitch
+						iyy = (cY - 1) * CellPitch
 						a0249(cX, cY)
 						If Display.Landscape = True Then
 							' a0874 is indexed by cell value and by shade 0 to 6.
@@ -159,7 +159,7 @@ Partial Public Class frmKakuro
 				End Select
 			Next cY
 		Next cX
-		a0144.Image = a0832
+		picBoard.Image = a0832
 	End Sub
 
 	''' <summary>
@@ -168,8 +168,8 @@ Partial Public Class frmKakuro
 	Private Sub a0248(ByVal xx, _
 	ByVal yy)
 		' draw top numbers
-		ixx = (xx - 1) * a1056
-		iyy = (yy - 1) * a1056
+		ixx = (xx - 1) * CellPitch
+		iyy = (yy - 1) * CellPitch
 		' do black background of grid reference - for both No-Edit & Edit bitmaps
 		a0835.Color = System.Drawing.Color.Black
 		If Display.Landscape = True Then

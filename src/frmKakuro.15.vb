@@ -654,7 +654,7 @@ Partial Public Class frmKakuro
         ' The file name is built from the B menu text. For example, text "Blue" gives
         ' "ForegroundNumbersBlue.gif".
         Dim strPic As String = "ForegroundNumbers" & a1006(iNum).Text & ".gif"
-        a0389(a0941 & "/Skins/" & strPic)
+        a0389(AppFolder & "/Skins/" & strPic)
         a0226()
         a0567.a0688 = strPic
         a0225()
@@ -689,7 +689,7 @@ Partial Public Class frmKakuro
 
         ' When the set has no numbers image, its pictures image is used as the foreground. The INI
         ' and the menu checks then see a "ForegroundPictures" name.
-        If Not File.Exists(a0941 & "/Skins/" & strPic) Then
+        If Not File.Exists(AppFolder & "/Skins/" & strPic) Then
             strPic = "ForegroundPictures" & a1008(iNum).Text & ".gif"
             a0226()
             a0567.a0688 = strPic
@@ -710,8 +710,8 @@ Partial Public Class frmKakuro
         Kakuroa0839.a0845 = strBackground
 
         ' Both file names are already stored in a0567 and Kakuroa0839 before the images load.
-        Call BitmapBackground(a0941 & "/Skins/" & strBackground)
-        Call a0389(a0941 & "/Skins/" & strPic)
+        Call BitmapBackground(AppFolder & "/Skins/" & strBackground)
+        Call a0389(AppFolder & "/Skins/" & strPic)
         a0225()
 
         a1008(iNum).Checked = True
@@ -735,7 +735,7 @@ Partial Public Class frmKakuro
         a0225()
 
 
-        Call BitmapBackground(a0941 & "/Skins/" & strBackground)
+        Call BitmapBackground(AppFolder & "/Skins/" & strBackground)
         a0225()
 
         ' The pictures menu is cleared and a1007(iNum) is ticked. A is cleared afterwards, and
@@ -855,9 +855,9 @@ Partial Public Class frmKakuro
                     ' On the small board each border is drawn one pixel right and down. With x = 1
                     ' the border starts at 0 on the large board and at 1 on the small one.
                     If Display.Landscape = True Then
-                        a1050.DrawImage(a0987, (x - 1) * a1056 + 1, (y - 1) * a1056 + 1)
+                        a1050.DrawImage(a0987, (x - 1) * CellPitch + 1, (y - 1) * CellPitch + 1)
                     Else
-                        a1050.DrawImage(a0987, (x - 1) * a1056, (y - 1) * a1056)
+                        a1050.DrawImage(a0987, (x - 1) * CellPitch, (y - 1) * CellPitch)
                     End If
 
                 End If

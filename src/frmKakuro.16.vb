@@ -257,7 +257,7 @@ Partial Public Class frmKakuro
         a0225()
     End Sub
     Private Sub a0396()
-        a0144.Enabled = True
+        picBoard.Enabled = True
         Kakuroa0839.a0780 = False
         a0226()
         a0567.a0684 = "0"

@@ -224,7 +224,7 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub frmKakuro_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        a0941 = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
+        AppFolder = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
         ' A square screen is treated like landscape.
         If Screen.PrimaryScreen.Bounds.Width > Screen.PrimaryScreen.Bounds.Height Then
             Display.Landscape = True
@@ -240,21 +240,21 @@ Partial Public Class frmKakuro
         If Display.Landscape = True Then
 
             ' This is the cell pitch in pixels: 9 cells × 18 = 162, which fits the 167 box.
-            a1056 = 18
+            CellPitch = 18
 
-            a0144.Width = 167
-            a0144.Height = 167
-            a0144.Left = 9
-            a0144.Top = 9
+            picBoard.Width = 167
+            picBoard.Height = 167
+            picBoard.Left = 9
+            picBoard.Top = 9
 
         Else
             ' 9 cells × 26 = 234, which fits the 237 box.
-            a1056 = 26
+            CellPitch = 26
 
-            a0144.Width = 237
-            a0144.Height = 237
-            a0144.Left = 1
-            a0144.Top = 1
+            picBoard.Width = 237
+            picBoard.Height = 237
+            picBoard.Left = 1
+            picBoard.Top = 1
 
         End If
 
@@ -501,34 +501,34 @@ Partial Public Class frmKakuro
                         ' The landscape cell is inset by 2 px and is 17 px square. The portrait
                         ' cell is inset by 1 px and is 25 px square, which keeps the grid lines
                         ' visible.
-                        a0831.FillRectangle(a0965, (a1009.X - 1) * a1056 + 2, (a1009.Y - 1) * a1056 + 2, 17, 17)
-                        a0831.DrawImage(a0874(CInt(a1009.Cell), 0), New Rectangle((a1009.X - 1) * a1056 + 2, (a1009.Y - 1) * a1056 + 2, 17, 17), 0, 0, 17, 17, GraphicsUnit.Pixel, attr)
+                        a0831.FillRectangle(a0965, (a1009.X - 1) * CellPitch + 2, (a1009.Y - 1) * CellPitch + 2, 17, 17)
+                        a0831.DrawImage(a0874(CInt(a1009.Cell), 0), New Rectangle((a1009.X - 1) * CellPitch + 2, (a1009.Y - 1) * CellPitch + 2, 17, 17), 0, 0, 17, 17, GraphicsUnit.Pixel, attr)
                     Else
-                        a0831.FillRectangle(a0965, (a1009.X - 1) * a1056 + 1, (a1009.Y - 1) * a1056 + 1, 25, 25)
-                        a0831.DrawImage(a0874(CInt(a1009.Cell), 0), New Rectangle((a1009.X - 1) * a1056 + 1, (a1009.Y - 1) * a1056 + 1, 25, 25), 0, 0, 25, 25, GraphicsUnit.Pixel, attr)
+                        a0831.FillRectangle(a0965, (a1009.X - 1) * CellPitch + 1, (a1009.Y - 1) * CellPitch + 1, 25, 25)
+                        a0831.DrawImage(a0874(CInt(a1009.Cell), 0), New Rectangle((a1009.X - 1) * CellPitch + 1, (a1009.Y - 1) * CellPitch + 1, 25, 25), 0, 0, 25, 25, GraphicsUnit.Pixel, attr)
                     End If
                 Else
                     a0431(a1009.X, a1009.Y)
                 End If
                 ' Reassigning the image and calling Update pushes the buffer to the screen on
                 ' every blink step rather than waiting for a later paint.
-                a0144.Image = a0832
+                picBoard.Image = a0832
                 ' Draw the buffer's contents to the screen.
-                a0144.Update()
+                picBoard.Update()
             Case 1, 3, 5 ' Hide
                 If a1009.Type = "NUMBER" Then
                     If Display.Landscape = True Then
-                        a0831.FillRectangle(a0965, (a1009.X - 1) * a1056 + 2, (a1009.Y - 1) * a1056 + 2, 17, 17)
+                        a0831.FillRectangle(a0965, (a1009.X - 1) * CellPitch + 2, (a1009.Y - 1) * CellPitch + 2, 17, 17)
                     Else
-                        a0831.FillRectangle(a0965, (a1009.X - 1) * a1056 + 1, (a1009.Y - 1) * a1056 + 1, 25, 25)
+                        a0831.FillRectangle(a0965, (a1009.X - 1) * CellPitch + 1, (a1009.Y - 1) * CellPitch + 1, 25, 25)
                     End If
                 Else
                     ' Hides the blinking cell by repainting its original colour instead
                     a0428(a1009.X, a1009.Y)
                 End If
-                a0144.Image = a0832
+                picBoard.Image = a0832
                 ' Draw the buffer's contents to the screen.
-                a0144.Update()
+                picBoard.Update()
             Case 6
                 ' Stop the blink timer
                 a0021.Enabled = False
@@ -550,9 +550,9 @@ Partial Public Class frmKakuro
 
         Try
             If Display.Landscape = True Then
-                a0831.DrawImage(a0989, (cX - 1) * a1056 + 2, (cY - 1) * a1056 + 2)
+                a0831.DrawImage(a0989, (cX - 1) * CellPitch + 2, (cY - 1) * CellPitch + 2)
             Else
-                a0831.DrawImage(a0989, (cX - 1) * a1056 + 1, (cY - 1) * a1056 + 1)
+                a0831.DrawImage(a0989, (cX - 1) * CellPitch + 1, (cY - 1) * CellPitch + 1)
             End If
         Catch
             MsgBox("Error: a1395 Cell Orange")

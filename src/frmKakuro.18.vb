@@ -3,15 +3,15 @@ Partial Public Class frmKakuro
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Draws over 1-based cell (cX, cY), each cell a1056 pixels wide. With a1056 = 40, cell (3, 2)
+    ''' Draws over 1-based cell (cX, cY), each cell CellPitch pixels wide. With CellPitch = 40, cell (3, 2)
     ''' lands at (81, 41) when Display.Landscape is False and at (82, 42) when it is True.
     ''' </summary>
     Private Sub a0429(ByVal cX As Integer, ByVal cY As Integer)
         Try
             If Display.Landscape = False Then
-                a0831.DrawImage(a0986, ((cX - 1) * a1056) + 1, (cY - 1) * a1056 + 1)
+                a0831.DrawImage(a0986, ((cX - 1) * CellPitch) + 1, (cY - 1) * CellPitch + 1)
             Else
-                a0831.DrawImage(a0986, ((cX - 1) * a1056) + 2, (cY - 1) * a1056 + 2)
+                a0831.DrawImage(a0986, ((cX - 1) * CellPitch) + 2, (cY - 1) * CellPitch + 2)
             End If
         Catch myErrorHandler As Exception
             MsgBox("Error: a1395 Cell Red")
@@ -23,9 +23,9 @@ Partial Public Class frmKakuro
             If Display.Landscape = False Then
                 ' With Display.Landscape False this places the bitmap at the exact cell corner, with no
                 ' 1-pixel offset.
-                a0831.DrawImage(a0991, ((cX - 1) * a1056), ((cY - 1) * a1056))
+                a0831.DrawImage(a0991, ((cX - 1) * CellPitch), ((cY - 1) * CellPitch))
             Else
-                a0831.DrawImage(a0991, ((cX - 1) * a1056) + 2, (cY - 1) * a1056 + 2)
+                a0831.DrawImage(a0991, ((cX - 1) * CellPitch) + 2, (cY - 1) * CellPitch + 2)
             End If
         Catch myErrorHandler As Exception
             MsgBox("Error: a1395 Cell Blue")
@@ -35,9 +35,9 @@ Partial Public Class frmKakuro
     Private Sub a0431(ByVal cX As Integer, ByVal cY As Integer)
         Try
             If Display.Landscape = False Then
-                a0831.DrawImage(a0990, (((cX - 1) * a1056)) + 1, (cY - 1) * a1056 + 1)
+                a0831.DrawImage(a0990, (((cX - 1) * CellPitch)) + 1, (cY - 1) * CellPitch + 1)
             Else
-                a0831.DrawImage(a0990, ((cX - 1) * a1056) + 2, (cY - 1) * a1056 + 2)
+                a0831.DrawImage(a0990, ((cX - 1) * CellPitch) + 2, (cY - 1) * CellPitch + 2)
             End If
         Catch myErrorHandler As Exception
             MsgBox("Error: a1395 Cell Green")
@@ -47,9 +47,9 @@ Partial Public Class frmKakuro
     Private Sub a0432(ByVal cX As Integer, ByVal cY As Integer)
         Try
             If Display.Landscape = False Then
-                a0831.DrawImage(a1395SquareBackgroundOrange, ((cX - 1) * a1056) + 1, (cY - 1) * a1056 + 1)
+                a0831.DrawImage(a1395SquareBackgroundOrange, ((cX - 1) * CellPitch) + 1, (cY - 1) * CellPitch + 1)
             Else
-                a0831.DrawImage(a1395SquareBackgroundOrange, ((cX - 1) * a1056) + 2, (cY - 1) * a1056 + 2)
+                a0831.DrawImage(a1395SquareBackgroundOrange, ((cX - 1) * CellPitch) + 2, (cY - 1) * CellPitch + 2)
             End If
         Catch myErrorHandler As Exception
             MsgBox("Error: a1395 Cell Orange")
@@ -378,8 +378,8 @@ Partial Public Class frmKakuro
         End If
 
         ' Everything drawn for this step is shown at once here, and Refresh repaints immediately.
-        a0144.Image = a0832
-        a0144.Refresh()
+        picBoard.Image = a0832
+        picBoard.Refresh()
         ' This is set on every tick, so each step after the first waits 1.5 seconds whatever the
         ' starting interval was.
         a0017.Interval = 1500

@@ -296,7 +296,7 @@ Partial Public Class frmKakuro
 
         ' The offsets step by the glyph size plus one pixel: 5 px glyphs at 2, 8 and 14 when Landscape
         ' is set, and 7 px glyphs at 2, 10 and 18 otherwise. Example: in large mode digit 6 lands
-        ' at (xx-1)*a1056+18, (YY-1)*a1056+10.
+        ' at (xx-1)*CellPitch+18, (YY-1)*CellPitch+10.
         If Display.Landscape = True Then
             offsetNear = 2 : offsetMid = 8 : offsetFar = 14
         Else
@@ -307,17 +307,17 @@ Partial Public Class frmKakuro
         ' 1 2 3
         ' 4 5 6 
         ' 7 8 9
-        If a1002(1) = False Then a0454(1, a0831, (xx - 1) * a1056 + offsetNear, (YY - 1) * a1056 + offsetNear, "Black")
-        If a1002(2) = False Then a0454(2, a0831, (xx - 1) * a1056 + offsetMid, (YY - 1) * a1056 + offsetNear, "Black")
-        If a1002(3) = False Then a0454(3, a0831, (xx - 1) * a1056 + offsetFar, (YY - 1) * a1056 + offsetNear, "Black")
+        If a1002(1) = False Then a0454(1, a0831, (xx - 1) * CellPitch + offsetNear, (YY - 1) * CellPitch + offsetNear, "Black")
+        If a1002(2) = False Then a0454(2, a0831, (xx - 1) * CellPitch + offsetMid, (YY - 1) * CellPitch + offsetNear, "Black")
+        If a1002(3) = False Then a0454(3, a0831, (xx - 1) * CellPitch + offsetFar, (YY - 1) * CellPitch + offsetNear, "Black")
 
-        If a1002(4) = False Then a0454(4, a0831, (xx - 1) * a1056 + offsetNear, (YY - 1) * a1056 + offsetMid, "Black")
-        If a1002(5) = False Then a0454(5, a0831, (xx - 1) * a1056 + offsetMid, (YY - 1) * a1056 + offsetMid, "Black")
-        If a1002(6) = False Then a0454(6, a0831, (xx - 1) * a1056 + offsetFar, (YY - 1) * a1056 + offsetMid, "Black")
+        If a1002(4) = False Then a0454(4, a0831, (xx - 1) * CellPitch + offsetNear, (YY - 1) * CellPitch + offsetMid, "Black")
+        If a1002(5) = False Then a0454(5, a0831, (xx - 1) * CellPitch + offsetMid, (YY - 1) * CellPitch + offsetMid, "Black")
+        If a1002(6) = False Then a0454(6, a0831, (xx - 1) * CellPitch + offsetFar, (YY - 1) * CellPitch + offsetMid, "Black")
 
-        If a1002(7) = False Then a0454(7, a0831, (xx - 1) * a1056 + offsetNear, (YY - 1) * a1056 + offsetFar, "Black")
-        If a1002(8) = False Then a0454(8, a0831, (xx - 1) * a1056 + offsetMid, (YY - 1) * a1056 + offsetFar, "Black")
-        If a1002(9) = False Then a0454(9, a0831, (xx - 1) * a1056 + offsetFar, (YY - 1) * a1056 + offsetFar, "Black")
+        If a1002(7) = False Then a0454(7, a0831, (xx - 1) * CellPitch + offsetNear, (YY - 1) * CellPitch + offsetFar, "Black")
+        If a1002(8) = False Then a0454(8, a0831, (xx - 1) * CellPitch + offsetMid, (YY - 1) * CellPitch + offsetFar, "Black")
+        If a1002(9) = False Then a0454(9, a0831, (xx - 1) * CellPitch + offsetFar, (YY - 1) * CellPitch + offsetFar, "Black")
 
     End Sub
 
@@ -354,8 +354,8 @@ Partial Public Class frmKakuro
 
         ' Draw a tile image
 
-        ixx = (X - 1) * a1056
-        iyy = (Y - 1) * a1056
+        ixx = (X - 1) * CellPitch
+        iyy = (Y - 1) * CellPitch
 
         ' Small mode insets a 17 px image by 2, and large mode insets a 25 px image by 1.
         If Display.Landscape = True Then

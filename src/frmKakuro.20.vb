@@ -693,14 +693,14 @@ Partial Public Class frmKakuro
         For cX = 1 To 9
             For cY = 1 To 9
                 If a0976(cX, cY) = 0 AndAlso a0977(cX, cY) = 0 Then
-                    ' Landscape moves the fill one pixel further right and down. The size a1056 - 1
-                    ' leaves a one-pixel strip of each cell unfilled. Example: a1056 = 30 and cX =
+                    ' Landscape moves the fill one pixel further right and down. The size CellPitch - 1
+                    ' leaves a one-pixel strip of each cell unfilled. Example: CellPitch = 30 and cX =
                     ' 2 give a left edge of 31, or 32 when Landscape is set.
                     If Display.Landscape Then
-                        a0831.FillRectangle(a0965, (cX - 1) * a1056 + 2, (cY - 1) * _
-                        a1056 + 2, a1056 - 1, a1056 - 1)
-                    Else : a0831.FillRectangle(a0965, (cX - 1) * a1056 + 1, (cY - 1) * _
-                        a1056 + 1, a1056 - 1, a1056 - 1)
+                        a0831.FillRectangle(a0965, (cX - 1) * CellPitch + 2, (cY - 1) * _
+                        CellPitch + 2, CellPitch - 1, CellPitch - 1)
+                    Else : a0831.FillRectangle(a0965, (cX - 1) * CellPitch + 1, (cY - 1) * _
+                        CellPitch + 1, CellPitch - 1, CellPitch - 1)
                     End If
                     Possibilities(cX, cY)
                     a0453(cX, cY)
@@ -710,11 +710,11 @@ Partial Public Class frmKakuro
     End Sub
 
     ''' <summary>
-    ''' Locks the board without solving it. Disabling a0144 stops it from taking further mouse
+    ''' Locks the board without solving it. Disabling picBoard stops it from taking further mouse
     ''' input.
     ''' </summary>
     Private Sub a0492() 'Cement
-        a0144.Enabled = False 'Lock down
+        picBoard.Enabled = False 'Lock down
         Kakuroa0839.a0780 = True
         a0226()
         ' a0684 is set between a0226 and a0225, and a0498 keeps this same order.

@@ -442,9 +442,9 @@ Partial Public Class frmKakuro
 	
     Private Sub a0010_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0010.Click
         Dim strURLFile As String
-        ' The help page is a file under the a0941 folder. It opens in a separate iexplore process
+        ' The help page is a file in AppFolder. It opens in a separate iexplore process
         ' started with default flags and no handles.
-        strURLFile = a0941 & "\indexUK.htm"
+        strURLFile = AppFolder & "\indexUK.htm"
         CreateProcess("iexplore", strURLFile, System.IntPtr.Zero, System.IntPtr.Zero, False, 0, System.IntPtr.Zero, System.IntPtr.Zero, System.IntPtr.Zero, System.IntPtr.Zero)
 	End Sub
 	

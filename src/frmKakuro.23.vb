@@ -389,8 +389,8 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
         Next i
 
         If found Then
-            a0144.Image = a0832
-            a0144.Refresh()
+            picBoard.Image = a0832
+            picBoard.Refresh()
             a0533("Hint", 0)
         Else
             Kakuroa0839.a0781 = True
@@ -530,15 +530,15 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
                 bmpCombo = a1013
         End Select
 
-        ' Example: cX = 3 with a1056 = 28 puts the left edge of the 17-pixel marker at 2 * 28 + 2
+        ' Example: cX = 3 with CellPitch = 28 puts the left edge of the 17-pixel marker at 2 * 28 + 2
         ' = 58, or the 25-pixel one at 57. Source and target sizes match, so the image is not
         ' scaled.
         If Display.Landscape = True Then
             a0831.DrawImage( _
                     bmpCombo, _
                     New Rectangle( _
-                    (cX - 1) * a1056 + 2, _
-                    (cY - 1) * a1056 + 2, _
+                    (cX - 1) * CellPitch + 2, _
+                    (cY - 1) * CellPitch + 2, _
                     17, 17), _
                     0, 0, 17, 17, _
                     GraphicsUnit.Pixel, _
@@ -547,8 +547,8 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
             a0831.DrawImage( _
                     bmpCombo, _
                     New Rectangle( _
-                    (cX - 1) * a1056 + 1, _
-                    (cY - 1) * a1056 + 1, _
+                    (cX - 1) * CellPitch + 1, _
+                    (cY - 1) * CellPitch + 1, _
                     25, 25), _
                     0, 0, 25, 25, _
                     GraphicsUnit.Pixel, _
@@ -1273,7 +1273,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
         a1009.Type = [Type]
         a1009.X = Hxx
         a1009.Y = Hyy
-        a0144.Image = a0832
+        picBoard.Image = a0832
         ' a0963 is reset before a0021 is enabled, so the first tick sees it at 0.
         a0963 = 0
         a0021.Enabled = True

@@ -12,8 +12,8 @@ Partial Public Class frmKakuro
         a0261()
         a0242()
         a1394()
-        a0389(a0941 & "/Skins/" & Kakuroa0839.a0844)
-        BitmapBackground(a0941 & "/Skins/" & Kakuroa0839.a0845)
+        a0389(AppFolder & "/Skins/" & Kakuroa0839.a0844)
+        BitmapBackground(AppFolder & "/Skins/" & Kakuroa0839.a0845)
         a0392()
         a0393()
         SetPicMenuCheck()
@@ -38,7 +38,7 @@ Partial Public Class frmKakuro
         a0881 = Now
         a0018.Enabled = True
         a0019.Enabled = True
-        If Kakuroa0839.a0780 Then a0144.Enabled = False
+        If Kakuroa0839.a0780 Then picBoard.Enabled = False
 
         'Check whether to play Wind up Sound
         If a0023.Checked And Kakuroa0839.a0733 Then

@@ -212,7 +212,7 @@ Partial Public Class frmKakuro
 		Me.a0141 = New System.Windows.Forms.TextBox()
 		Me.a0142 = New System.Windows.Forms.Label()
 		Me.a0143 = New System.Windows.Forms.PictureBox()
-		Me.a0144 = New System.Windows.Forms.PictureBox()
+		Me.picBoard = New System.Windows.Forms.PictureBox()
 		Me.a0145 = New System.Windows.Forms.Panel()
 		Me.a0146 = New System.Windows.Forms.PictureBox()
 		Me.a0147 = New System.Windows.Forms.PictureBox()
@@ -486,8 +486,8 @@ Partial Public Class frmKakuro
 		Me.a0143.Location = New System.Drawing.Point(374, 204)
 		Me.a0143.Size = New System.Drawing.Size(220, 147)
 		Me.a0143.Visible = False
-		Me.a0144.Location = New System.Drawing.Point(2, 2)
-		Me.a0144.Size = New System.Drawing.Size(100, 100)
+		Me.picBoard.Location = New System.Drawing.Point(2, 2)
+		Me.picBoard.Size = New System.Drawing.Size(100, 100)
 		Me.a0145.Controls.Add(Me.a0146)
 		Me.a0145.Location = New System.Drawing.Point(18, 250)
 		Me.a0145.Size = New System.Drawing.Size(220, 20)
@@ -521,7 +521,7 @@ Partial Public Class frmKakuro
 		Me.Controls.Add(Me.a0083)
 		Me.Controls.Add(Me.a0138)
 		Me.Controls.Add(Me.a0143)
-		Me.Controls.Add(Me.a0144)
+		Me.Controls.Add(Me.picBoard)
 		Me.Controls.Add(Me.a0145)
 		Me.Menu = Me.a0136
 		Me.Text = "Norlarix Kakuro"

@@ -213,7 +213,7 @@ Partial Public Class frmKakuro
     Friend WithEvents a0149 As System.Windows.Forms.PictureBox
     Friend WithEvents a0148 As System.Windows.Forms.PictureBox
     Friend WithEvents a0159 As System.Windows.Forms.MenuItem
-    Friend WithEvents a0144 As System.Windows.Forms.PictureBox
+    Friend WithEvents picBoard As System.Windows.Forms.PictureBox
     Friend WithEvents a0147 As System.Windows.Forms.PictureBox
     Friend WithEvents a0146 As System.Windows.Forms.PictureBox
     Friend WithEvents a0145 As System.Windows.Forms.Panel
@@ -478,7 +478,7 @@ Partial Public Class frmKakuro
     Private a0905 As Double
     Private a0855 As Integer
     Private i1 As Integer, i2 As Integer, i4 As Integer, i6 As Integer
-    Private a0934 As Double, a0935 As Integer, a0936 As Integer, a0937 As Integer, ia0890 As Integer, a0939 As Boolean, a0940 As Object, a0941 As String, a0942() As String
+    Private a0934 As Double, a0935 As Integer, a0936 As Integer, a0937 As Integer, ia0890 As Integer, a0939 As Boolean, a0940 As Object, AppFolder As String, a0942() As String
     Private stB As String, stC As String, stD As String
     Private a0907Bold As Font
     Private a0909Bold As Font

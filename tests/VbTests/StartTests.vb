@@ -164,7 +164,7 @@ Namespace Kakuro.Tests
         <Fact>
         Public Sub HelpOpensTheBundledPage()
             Dim form = FirstStart()
-            Assert.True(File.Exists(CStr(GetField(form, "a0941")) & "/indexUK.htm"))
+            Assert.True(File.Exists(CStr(GetField(form, "AppFolder")) & "/indexUK.htm"))
             Click(form, "a0010")
         End Sub
         <Fact>

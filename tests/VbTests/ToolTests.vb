@@ -115,7 +115,7 @@ Namespace Kakuro.Tests
             Enter(right, solution(right.X, right.Y))
             Click(form, "a0066")
             Dim board = CType(GetField(form, "a0832"), Bitmap)
-            Dim pitch = CInt(GetField(form, "a1056"))
+            Dim pitch = CInt(GetField(form, "CellPitch"))
             Dim centre = Function(c As Point) board.GetPixel((c.X - 1) * pitch + 8, (c.Y - 1) * pitch + 8).ToArgb()
             Assert.Equal(Color.Red.ToArgb(), centre(wrong))
             Assert.NotEqual(Color.Red.ToArgb(), centre(right))
