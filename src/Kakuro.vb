@@ -332,8 +332,8 @@ Partial Public Class frmKakuro
     Dim Kakuroa0839 As a0839
     Dim Display As DisplayMode
 
-    Friend WithEvents a0017 As System.Windows.Forms.Timer
-    Friend WithEvents a0018 As System.Windows.Forms.Timer
+    Friend WithEvents tmrHintPlayback As System.Windows.Forms.Timer
+    Friend WithEvents tmrClock As System.Windows.Forms.Timer
     Friend WithEvents a0023 As System.Windows.Forms.MenuItem
     Friend WithEvents a0206 As System.Windows.Forms.MenuItem
     Friend WithEvents a0137 As System.Windows.Forms.MenuItem
@@ -424,10 +424,10 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub frmKakuro_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        ' Every key press, ignored ones included, stops a0017 and starts a0018.
+        ' Every key press, ignored ones included, stops tmrHintPlayback and starts tmrClock.
         a0906 = False
-        a0017.Enabled = False
-        a0018.Enabled = True
+        tmrHintPlayback.Enabled = False
+        tmrClock.Enabled = True
         ' Keys are ignored when the selected cell is marked 1 in a0976. That is the same mark
         ' a0566 uses for cells that carry clue sums. The timer switch above still happens for
         ' ignored keys. intKeypada0501 and intKeypada0502 must lie within a0976's bounds, or this
@@ -437,8 +437,8 @@ Partial Public Class frmKakuro
             ' "0" and "?" go to a0495 instead of a0499. Any key not listed here does nothing
             ' beyond the timer switch at the top.
             Case "0"c, "?"c
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 ' The order of the checks decides which message wins. a1055 is tested before
                 ' a0780, so when both are True only the a0576 message shows, and no digit is
                 ' entered in either case. 64 is the information icon and 48 the exclamation icon.
@@ -461,8 +461,8 @@ Partial Public Class frmKakuro
             ' 2 3, S D F give 4 5 6, and Z X C give 7 8 9, three rows of three like a keypad.
             ' KeyChar matching is case sensitive, so both cases are listed.
             Case "1"c, "W"c, "w"c
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 If a1055 = True Then
                     Kakuroa0839.a0781 = True
                     MsgBox(a0576, 64, a0573)
@@ -476,8 +476,8 @@ Partial Public Class frmKakuro
                     a0499(1)
                 End If
             Case "2"c, "E"c, "e"c
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 If a1055 = True Then
                     Kakuroa0839.a0781 = True
                     MsgBox(a0576, 64, a0573)
@@ -491,8 +491,8 @@ Partial Public Class frmKakuro
                     a0499(2)
                 End If
             Case "3"c, "R"c, "r"c
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 If a1055 = True Then
                     Kakuroa0839.a0781 = True
                     MsgBox(a0576, 64, a0573)
@@ -506,8 +506,8 @@ Partial Public Class frmKakuro
                     a0499(3)
                 End If
             Case "4"c, "S"c, "s"c
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 If a1055 = True Then
                     Kakuroa0839.a0781 = True
                     MsgBox(a0576, 64, a0573)
@@ -521,8 +521,8 @@ Partial Public Class frmKakuro
                     a0499(4)
                 End If
             Case "5"c, "D"c, "d"c
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 If a1055 = True Then
                     Kakuroa0839.a0781 = True
                     MsgBox(a0576, 64, a0573)
@@ -536,8 +536,8 @@ Partial Public Class frmKakuro
                     a0499(5)
                 End If
             Case "6"c, "F"c, "f"c
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 If a1055 = True Then
                     Kakuroa0839.a0781 = True
                     MsgBox(a0576, 64, a0573)
@@ -551,8 +551,8 @@ Partial Public Class frmKakuro
                     a0499(6)
                 End If
             Case "7"c, "Z"c, "z"c
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 If a1055 = True Then
                     Kakuroa0839.a0781 = True
                     MsgBox(a0576, 64, a0573)
@@ -566,8 +566,8 @@ Partial Public Class frmKakuro
                     a0499(7)
                 End If
             Case "8"c, "X"c, "x"c
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 If a1055 = True Then
                     Kakuroa0839.a0781 = True
                     MsgBox(a0576, 64, a0573)
@@ -581,8 +581,8 @@ Partial Public Class frmKakuro
                     a0499(8)
                 End If
             Case "9"c, "C"c, "c"c
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 If a1055 = True Then
                     Kakuroa0839.a0781 = True
                     MsgBox(a0576, 64, a0573)
@@ -684,18 +684,18 @@ Partial Public Class frmKakuro
     End Sub
 
     ''' <summary>
-    ''' Opening or clicking this menu stops a0017, starts a0018 and calls a0245 every time, without
+    ''' Opening or clicking this menu stops tmrHintPlayback, starts tmrClock and calls a0245 every time, without
     ''' the a0773 check that KeyPress applies.
     ''' </summary>
     Private Sub a0206_Popup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a0206.Popup
-        a0017.Enabled = False
-        a0018.Enabled = True
+        tmrHintPlayback.Enabled = False
+        tmrClock.Enabled = True
         a0245()
     End Sub
 
     Private Sub a0206_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a0206.Click
-        a0017.Enabled = False
-        a0018.Enabled = True
+        tmrHintPlayback.Enabled = False
+        tmrClock.Enabled = True
         a0245()
     End Sub
 

@@ -345,11 +345,11 @@ Partial Public Class frmKakuro
     End Sub
 
     ''' <summary>
-    ''' While hints play back (a0017 running), the media panel is shown; otherwise time and score.
+    ''' While hints play back (tmrHintPlayback running), the media panel is shown; otherwise time and score.
     ''' </summary>
     Private Sub a0270()
         ClearStatus()
-        If a0017.Enabled = True Then
+        If tmrHintPlayback.Enabled = True Then
             Call initMediaPanel()
         Else
             DrawTimeAndScore()

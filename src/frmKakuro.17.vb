@@ -109,10 +109,10 @@ Partial Public Class frmKakuro
         End If
 
         ' The timers stay disabled when this returns, and they are not re-enabled here.
-        a0018.Enabled = False
+        tmrClock.Enabled = False
         a0021.Enabled = False
         a0020.Enabled = False
-        a0017.Enabled = False
+        tmrHintPlayback.Enabled = False
 
         Cursor.Current = Cursors.WaitCursor
 
@@ -188,7 +188,7 @@ Partial Public Class frmKakuro
         Me.Focus()
 
     End Sub
-    Private Sub a0018_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles a0018.Tick
+    Private Sub tmrClock_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrClock.Tick
         If a0958 Then
             Exit Sub
         End If
@@ -288,7 +288,7 @@ Partial Public Class frmKakuro
 
     End Sub
 
-    Private Sub a0019_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles a0019.Tick
+    Private Sub tmrCursorBlink_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrCursorBlink.Tick
         ' a0585 alternates between frame 1 and frame 2 on each tick. a0732, the flag Enter
         ' toggles, selects the note-mode images.
         If Not a0585 Then
@@ -324,9 +324,9 @@ Partial Public Class frmKakuro
 
     Private Sub frmKakuro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
-        ' Every key press restarts a0018 and stops a0017.
-        a0017.Enabled = False
-        a0018.Enabled = True
+        ' Every key press restarts tmrClock and stops tmrHintPlayback.
+        tmrHintPlayback.Enabled = False
+        tmrClock.Enabled = True
         Select Case e.KeyCode
 
             Case 13 ' Return
@@ -334,8 +334,8 @@ Partial Public Class frmKakuro
                     PlaySound.PressDown()
                 End If
 
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 ' Input is blocked while a1055 is True; a correct registration code clears it.
                 If a1055 Then
                     Kakuroa0839.a0781 = True
@@ -369,8 +369,8 @@ Partial Public Class frmKakuro
                     PlaySound.ClickGrid()
                 End If
 
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 If a1055 Then
                     Kakuroa0839.a0781 = True
                     MsgBox(a0576, MsgBoxStyle.Information + MsgBoxStyle.OKOnly, a0573)
@@ -401,8 +401,8 @@ Partial Public Class frmKakuro
                     PlaySound.ClickGrid()
                 End If
 
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 If a1055 Then
                     Kakuroa0839.a0781 = True
                     MsgBox(a0576, MsgBoxStyle.Information + MsgBoxStyle.OKOnly, a0573)
@@ -430,8 +430,8 @@ Partial Public Class frmKakuro
                     PlaySound.ClickGrid()
                 End If
 
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 If a1055 Then
                     Kakuroa0839.a0781 = True
                     MsgBox(a0576, MsgBoxStyle.Information + MsgBoxStyle.OKOnly, a0573)
@@ -459,8 +459,8 @@ Partial Public Class frmKakuro
                     PlaySound.ClickGrid()
                 End If
 
-                a0017.Enabled = False
-                a0018.Enabled = True
+                tmrHintPlayback.Enabled = False
+                tmrClock.Enabled = True
                 If a1055 Then
                     Kakuroa0839.a0781 = True
                     MsgBox(a0576, MsgBoxStyle.Information + MsgBoxStyle.OKOnly, a0573)

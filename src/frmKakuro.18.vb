@@ -65,7 +65,7 @@ Partial Public Class frmKakuro
 
         If flga0891 = True And Kakuroa0839.a0772 = False Then
             Dim strMessage As String
-            a0018.Enabled = False
+            tmrClock.Enabled = False
             Dim dblScoreGain As Double
             dblScoreGain = CDbl(a0879)
             a0863 = a0863 + dblScoreGain
@@ -143,11 +143,11 @@ Partial Public Class frmKakuro
             a0567.a0594 = a0863
             a0567.a0667 = a0879
             a0225()
-            a0018.Enabled = True
+            tmrClock.Enabled = True
 
 
         Else
-            a0018.Enabled = False
+            tmrClock.Enabled = False
             ' Reached with flga0891 False, or with flga0891 True and Kakuroa0839.a0772 True.
             If flga0891 = False Then
                 Kakuroa0839.a0781 = True
@@ -160,7 +160,7 @@ Partial Public Class frmKakuro
             End If
             flga0891 = False
             Kakuroa0839.a0731 = True
-            a0018.Enabled = True
+            tmrClock.Enabled = True
         End If
 
         a0260()
@@ -168,12 +168,12 @@ Partial Public Class frmKakuro
 
     End Sub
 
-    Private Sub a0017_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a0017.Tick
+    Private Sub tmrHintPlayback_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrHintPlayback.Tick
 
 
-        ' With more than one step, a0018 is kept off while the animation runs.
+        ' With more than one step, tmrClock is kept off while the animation runs.
         If a1030 > 1 Then
-            a0018.Enabled = False
+            tmrClock.Enabled = False
         End If
 
         ' "PLAY" advances one step and wraps from a1030 to 1. "PAUSE" or any other value redraws
@@ -382,7 +382,7 @@ Partial Public Class frmKakuro
         picBoard.Refresh()
         ' This is set on every tick, so each step after the first waits 1.5 seconds whatever the
         ' starting interval was.
-        a0017.Interval = 1500
+        tmrHintPlayback.Interval = 1500
     End Sub
 
 

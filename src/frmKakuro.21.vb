@@ -69,8 +69,8 @@ Partial Public Class frmKakuro
 #Region "Solve and Undo Event Handlers"
 
     Private Sub a0003_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a0003.Click
-        a0017.Enabled = False
-        a0018.Enabled = True
+        tmrHintPlayback.Enabled = False
+        tmrClock.Enabled = True
         ' A click that arrives while a0906 is True only clears it. Otherwise a0906 is held True
         ' while the undo runs and always ends False.
         If a0906 = True Then
@@ -192,17 +192,17 @@ Partial Public Class frmKakuro
 
 #Region "Scoring and Stats Event Handlers"
     Private Sub a0041_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a0041.Click
-        ' The same order is used before every score or rating box: a0017 off, a0018 on, then a0245
+        ' The same order is used before every score or rating box: tmrHintPlayback off, tmrClock on, then a0245
         ' before the message is shown.
-        a0017.Enabled = False
-        a0018.Enabled = True
+        tmrHintPlayback.Enabled = False
+        tmrClock.Enabled = True
         a0245()
         a0505()
     End Sub
 
     Private Sub a0042_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a0042.Click
-        a0017.Enabled = False
-        a0018.Enabled = True
+        tmrHintPlayback.Enabled = False
+        tmrClock.Enabled = True
         a0245()
         a0506()
     End Sub

@@ -673,13 +673,13 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
     ' --------------------------------------------------------------- '
     Private Sub a0552()
 
-        a0017.Interval = 1
+        tmrHintPlayback.Interval = 1
         a0570 = "PLAY"
         ' a1031, a0570 and a0773 are set before the timer is enabled, so the first tick reads the
         ' new state.
         a1031 = 0
         Kakuroa0839.a0773 = True
-        a0017.Enabled = True
+        tmrHintPlayback.Enabled = True
 
     End Sub
 

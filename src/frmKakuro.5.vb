@@ -36,8 +36,8 @@ Partial Public Class frmKakuro
         a0500(a0586.X, a0586.Y)
         a0426()
         a0881 = Now
-        a0018.Enabled = True
-        a0019.Enabled = True
+        tmrClock.Enabled = True
+        tmrCursorBlink.Enabled = True
         If Kakuroa0839.a0780 Then picBoard.Enabled = False
 
         'Check whether to play Wind up Sound

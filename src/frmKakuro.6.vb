@@ -65,9 +65,9 @@ Partial Public Class frmKakuro
 		Me.a0010Main = New System.Windows.Forms.MenuItem()
 		Me.a0015 = New System.Windows.Forms.MenuItem()
 		Me.a0016 = New System.Windows.Forms.MenuItem()
-		Me.a0017 = New System.Windows.Forms.Timer()
-		Me.a0018 = New System.Windows.Forms.Timer()
-		Me.a0019 = New System.Windows.Forms.Timer()
+		Me.tmrHintPlayback = New System.Windows.Forms.Timer()
+		Me.tmrClock = New System.Windows.Forms.Timer()
+		Me.tmrCursorBlink = New System.Windows.Forms.Timer()
 		Me.a0020 = New System.Windows.Forms.Timer()
 		Me.a0021 = New System.Windows.Forms.Timer()
 		Me.a0022 = New System.Windows.Forms.MenuItem()
@@ -288,9 +288,9 @@ Partial Public Class frmKakuro
 		Me.a0010Main.Text = "Help"
 		Me.a0015.Text = "About"
 		Me.a0016.Text = "Credits"
-		Me.a0017.Interval = 2000
-		Me.a0018.Interval = 1000
-		Me.a0019.Interval = 250
+		Me.tmrHintPlayback.Interval = 2000
+		Me.tmrClock.Interval = 1000
+		Me.tmrCursorBlink.Interval = 250
 		Me.a0020.Interval = 1000
 		Me.a0021.Interval = 500
 		Me.a0022.Text = "Skin Presets"

@@ -43,7 +43,7 @@ Partial Public Class frmKakuro
     Friend WithEvents a0010Main As System.Windows.Forms.MenuItem
     Friend WithEvents a0015 As System.Windows.Forms.MenuItem
     Friend WithEvents a0016 As System.Windows.Forms.MenuItem
-    Friend WithEvents a0019 As System.Windows.Forms.Timer
+    Friend WithEvents tmrCursorBlink As System.Windows.Forms.Timer
     Friend WithEvents a0020 As System.Windows.Forms.Timer
     Friend WithEvents a0085 As System.Windows.Forms.MenuItem
     Friend WithEvents a0021 As System.Windows.Forms.Timer

@@ -134,7 +134,7 @@ Namespace Kakuro.Tests
             Dim before = CDbl(GetField(form, "dblTIME"))
             Dim score = CDbl(GetField(form, "a0879"))
             SetField(form, "a0881", Now.AddSeconds(-5))
-            CallMethod(form, "a0018_Tick", form, EventArgs.Empty)
+            CallMethod(form, "tmrClock_Tick", form, EventArgs.Empty)
             Assert.InRange(CDbl(GetField(form, "dblTIME")) - before, 5, 6)
             Assert.Equal(score - 1, CDbl(GetField(form, "a0879")))
             Assert.Same(GetField(form, "a0955"), CType(GetField(form, "a0146"), PictureBox).Image)

@@ -89,19 +89,19 @@ Namespace Kakuro.Tests
                 Enter(cell, solution(cell.X, cell.Y))
             Next
             Click(form, "a0073")
-            Assert.True(CType(GetField(form, "a0017"), Timer).Enabled)
+            Assert.True(CType(GetField(form, "tmrHintPlayback"), Timer).Enabled)
             Assert.True(CInt(GetField(form, "a1030")) > 0)
             Assert.True(CBool(Member(form, "Kakuroa0839", "a0772")))
             Assert.Equal("1", Line(37))
 
             Type(form, "0"c)
-            Assert.False(CType(GetField(form, "a0017"), Timer).Enabled)
+            Assert.False(CType(GetField(form, "tmrHintPlayback"), Timer).Enabled)
             For Each cell In white
                 Enter(cell, 0)
             Next
             SetField(form, "a1030", 0)
             Click(form, "a0071")
-            Assert.True(CType(GetField(form, "a0017"), Timer).Enabled)
+            Assert.True(CType(GetField(form, "tmrHintPlayback"), Timer).Enabled)
             Assert.True(CInt(GetField(form, "a1030")) > 0)
         End Sub
 
