@@ -501,275 +501,275 @@ Partial Public Class frmKakuro
 #Region "Constructor or Class----------------------------------------------------------"
 
     Private Sub a0466(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' While either flag is True, every handler in this region returns without acting. If a0906
+        ' While either flag is True, every handler in this region returns without acting. If m_bIgnoreClick
         ' is left True after the change, these menus stop responding.
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         ' Clicking the entry that is already checked does nothing.
         If a1006(1).Checked = True Then Exit Sub
         ' Set before the call so a second click during the call is ignored.
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(1)
 
     End Sub
     Private Sub a0467(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(2).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(2)
 
     End Sub
     Private Sub a0468(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(3).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(3)
 
     End Sub
     Private Sub a0288(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(4).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(4)
 
     End Sub
     Private Sub a0289(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(5).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(5)
 
     End Sub
     Private Sub a0290(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(6).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(6)
 
     End Sub
     Private Sub a0291(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(7).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(7)
 
     End Sub
     Private Sub a0292(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(8).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(8)
 
     End Sub
     Private Sub a0293(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(9).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(9)
 
     End Sub
     Private Sub a0294(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(10).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(10)
 
     End Sub
     Private Sub a0295(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(11).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(11)
 
     End Sub
     Private Sub a0296(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(12).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(12)
 
     End Sub
     Private Sub a0297(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(13).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(13)
 
     End Sub
     Private Sub a0298(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(14).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(14)
 
     End Sub
     Private Sub a0299(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(15).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(15)
 
     End Sub
     Private Sub a0300(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(16).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(16)
 
     End Sub
     Private Sub a0301(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(17).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(17)
 
     End Sub
     Private Sub a0302(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(18).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(18)
 
     End Sub
     Private Sub a0303(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(19).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(19)
 
     End Sub
     Private Sub a0304(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(20).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(20)
 
     End Sub
     Private Sub a0305(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(21).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(21)
 
     End Sub
     Private Sub a0306(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(22).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(22)
 
     End Sub
     Private Sub a0307(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(23).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(23)
 
     End Sub
     Private Sub a0308(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(24).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(24)
 
     End Sub
     Private Sub a0309(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(25).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(25)
 
     End Sub
     Private Sub a0310(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(26).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(26)
 
     End Sub
     Private Sub a0311(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(27).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(27)
 
     End Sub
     Private Sub a0312(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(28).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(28)
 
     End Sub
     Private Sub a0313(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(29).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(29)
 
     End Sub
     Private Sub a0314(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1006(30).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0369(30)
 
@@ -780,10 +780,10 @@ Partial Public Class frmKakuro
     ''' Each skin handler calls a0374 with its item number, then a0378 and a0245 in that order.
     ''' </summary>
     Private Sub a0469(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(1).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(1)
 
@@ -793,10 +793,10 @@ Partial Public Class frmKakuro
 
     End Sub
     Private Sub a0470(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(2).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(2)
 
@@ -805,10 +805,10 @@ Partial Public Class frmKakuro
 
     End Sub
     Private Sub a0471(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(3).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(3)
 
@@ -817,10 +817,10 @@ Partial Public Class frmKakuro
 
     End Sub
     Private Sub a0315(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(4).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(4)
 
@@ -830,10 +830,10 @@ Partial Public Class frmKakuro
 
     End Sub
     Private Sub a0316(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(5).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(5)
 
@@ -841,10 +841,10 @@ Partial Public Class frmKakuro
         a0245()
     End Sub
     Private Sub a0317(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(6).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(6)
 
@@ -852,10 +852,10 @@ Partial Public Class frmKakuro
         a0245()
     End Sub
     Private Sub a0318(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(7).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(7)
 
@@ -863,10 +863,10 @@ Partial Public Class frmKakuro
         a0245()
     End Sub
     Private Sub a0319(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(8).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(8)
 
@@ -875,10 +875,10 @@ Partial Public Class frmKakuro
         a0245()
     End Sub
     Private Sub a0320(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(9).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(9)
 
@@ -887,10 +887,10 @@ Partial Public Class frmKakuro
         a0245()
     End Sub
     Private Sub a0321(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(10).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(10)
 
@@ -898,10 +898,10 @@ Partial Public Class frmKakuro
         a0245()
     End Sub
     Private Sub a0322(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(11).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(11)
 
@@ -909,10 +909,10 @@ Partial Public Class frmKakuro
         a0245()
     End Sub
     Private Sub a0323(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(12).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(12)
 
@@ -920,10 +920,10 @@ Partial Public Class frmKakuro
         a0245()
     End Sub
     Private Sub a0324(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(13).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(13)
 
@@ -931,10 +931,10 @@ Partial Public Class frmKakuro
         a0245()
     End Sub
     Private Sub a0325(ByVal sender As Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1007(14).Checked = True Then Exit Sub
-        a0906 = True
+        m_bIgnoreClick = True
 
         a0374(14)
 

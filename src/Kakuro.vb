@@ -317,7 +317,7 @@ Partial Public Class frmKakuro
     Dim a0976(,) As Byte
         Dim a As Integer
         Dim s As Integer
-        Dim a0906 As Boolean
+        Dim m_bIgnoreClick As Boolean
         Dim a0907 As System.Drawing.Font
         Dim a0909 As System.Drawing.Font
         Dim a1050 As System.Drawing.Graphics
@@ -425,14 +425,14 @@ Partial Public Class frmKakuro
 
     Private Sub frmKakuro_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Every key press, ignored ones included, stops tmrHintPlayback and starts tmrClock.
-        a0906 = False
+        m_bIgnoreClick = False
         tmrHintPlayback.Enabled = False
         tmrClock.Enabled = True
         ' Keys are ignored when the selected cell is marked 1 in a0976. That is the same mark
         ' a0566 uses for cells that carry clue sums. The timer switch above still happens for
         ' ignored keys. intKeypada0501 and intKeypada0502 must lie within a0976's bounds, or this
         ' line throws.
-        If a0976(intKeypada0501, intKeypada0502) = 1 Then a0906 = False : Exit Sub
+        If a0976(intKeypada0501, intKeypada0502) = 1 Then m_bIgnoreClick = False : Exit Sub
         Select Case e.KeyChar
             ' "0" and "?" go to a0495 instead of a0499. Any key not listed here does nothing
             ' beyond the timer switch at the top.
@@ -716,7 +716,7 @@ Partial Public Class frmKakuro
         Else
             HideComboList()
         End If
-        a0906 = False
+        m_bIgnoreClick = False
     End Sub
 
     ''' <summary>

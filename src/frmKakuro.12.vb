@@ -135,7 +135,7 @@ Partial Public Class frmKakuro
 	Private Sub a0247()
 		' draw internal cells and top numbers
 
-		If a1040 = True Then Exit Sub
+		If m_bHintAnimation = True Then Exit Sub
 
 		' The grid is 1-based, 9 by 9, so a0977, a0886 and a0887 must all allow index 9. cX and cY
 		' are fields, so a callee that changes them would upset this loop.

@@ -11,13 +11,13 @@ Partial Public Class frmKakuro
     Private Sub a0326(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Clicks are dropped while a hint animation runs or while an earlier selection is still
         ' being applied.
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         ' Clicking the entry that is already ticked changes nothing.
         If Not a1007(15).Checked = True Then
 
             ' Set before the change. a0374 clears it once the menus are updated.
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(15)
@@ -30,11 +30,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0327(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(16).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(16)
@@ -45,11 +45,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0328(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(17).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(17)
@@ -60,11 +60,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0329(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(18).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(18)
@@ -75,11 +75,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0330(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(19).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(19)
@@ -90,11 +90,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0331(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(20).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(20)
@@ -105,11 +105,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0332(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(21).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(21)
@@ -120,11 +120,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0333(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(22).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(22)
@@ -135,11 +135,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0334(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(23).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(23)
@@ -150,11 +150,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0335(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(24).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(24)
@@ -165,11 +165,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0336(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(25).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(25)
@@ -180,11 +180,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0337(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(26).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(26)
@@ -195,11 +195,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0338(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(27).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(27)
@@ -210,11 +210,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0339(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(28).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(28)
@@ -225,11 +225,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0340(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(29).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(29)
@@ -240,11 +240,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0341(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If Not a1007(30).Checked = True Then
 
-            a0906 = True
+            m_bIgnoreClick = True
 
 
             a0374(30)
@@ -258,12 +258,12 @@ Partial Public Class frmKakuro
     Private Sub a0472(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Same guard as the O handlers: no clicks during a hint animation or while a selection is
         ' being applied.
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(1).Checked = False Then
 
             ' Set before the change. SetSkins clears it at its end.
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(1)
             ' Runs after SetSkins so the board is redrawn with the borders just cut from the new
             ' sheet.
@@ -274,11 +274,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0473(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(2).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(2)
             a0378()
             a0245()
@@ -287,11 +287,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0474(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(3).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(3)
             a0378()
             a0245()
@@ -300,11 +300,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0342(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(4).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(4)
             a0378()
             a0245()
@@ -313,11 +313,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0343(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(5).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(5)
             a0378()
             a0245()
@@ -326,11 +326,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0344(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(6).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(6)
             a0378()
             a0245()
@@ -339,11 +339,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0345(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(7).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(7)
             a0378()
             a0245()
@@ -352,11 +352,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0346(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(8).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(8)
             a0378()
             a0245()
@@ -365,11 +365,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0347(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(9).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(9)
             a0378()
             a0245()
@@ -378,11 +378,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0348(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(10).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(10)
             a0378()
             a0245()
@@ -391,11 +391,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0349(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(11).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(11)
             a0378()
             a0245()
@@ -404,11 +404,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0350(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(12).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(12)
             a0378()
             a0245()
@@ -417,11 +417,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0351(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(13).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(13)
             a0378()
             a0245()
@@ -430,11 +430,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0352(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(14).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(14)
             a0378()
             a0245()
@@ -443,11 +443,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0353(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(15).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(15)
             a0378()
             a0245()
@@ -456,11 +456,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0354(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(16).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(16)
             a0378()
             a0245()
@@ -469,11 +469,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0355(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(17).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(17)
             a0378()
             a0245()
@@ -482,11 +482,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0356(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(18).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(18)
             a0378()
             a0245()
@@ -495,11 +495,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0357(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(19).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(19)
             a0378()
             a0245()
@@ -508,11 +508,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0358(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(20).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(20)
             a0378()
             a0245()
@@ -521,11 +521,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0359(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(21).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(21)
             a0378()
             a0245()
@@ -534,11 +534,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0360(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(22).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(22)
             a0378()
             a0245()
@@ -547,11 +547,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0361(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(23).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(23)
             a0378()
             a0245()
@@ -560,11 +560,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0362(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(24).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(24)
             a0378()
             a0245()
@@ -573,11 +573,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0363(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(25).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(25)
             a0378()
             a0245()
@@ -586,11 +586,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0364(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(26).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(26)
             a0378()
             a0245()
@@ -599,11 +599,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0365(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(27).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(27)
             a0378()
             a0245()
@@ -612,11 +612,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0366(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(28).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(28)
             a0378()
             a0245()
@@ -625,11 +625,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0367(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(29).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(29)
             a0378()
             a0245()
@@ -638,11 +638,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub a0368(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If a1040 = True Or a0906 = True Then Exit Sub
+        If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
 
         If a1008(30).Checked = False Then
 
-            a0906 = True
+            m_bIgnoreClick = True
             SetSkins(30)
             a0378()
             a0245()
@@ -664,7 +664,7 @@ Partial Public Class frmKakuro
         ' SetPicMenuCheck re-ticks a matching set.
         ChecksOff_Numbers()
         a1006(iNum).Checked = True
-        a0906 = False
+        m_bIgnoreClick = False
         ChecksOff_Skins()
         SetPicMenuCheck()
         ' The Number Styles handlers do not redraw, so the board is redrawn here.
@@ -721,7 +721,7 @@ Partial Public Class frmKakuro
         Cursor.Current = System.Windows.Forms.Cursors.Default
         ' Cleared last. From the moment a click is accepted until this line, the flag blocks every
         ' handler here.
-        a0906 = False
+        m_bIgnoreClick = False
     End Sub
     'Use sparingly
     Private Sub a0374(ByVal iNum As Integer)
@@ -743,7 +743,7 @@ Partial Public Class frmKakuro
         ' it.
         ChecksOff_Pics()
         a1007(iNum).Checked = True
-        a0906 = False
+        m_bIgnoreClick = False
         ChecksOff_Skins()
         SetPicMenuCheck()
     End Sub

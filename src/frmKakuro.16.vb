@@ -213,9 +213,9 @@ Partial Public Class frmKakuro
         GC.Collect()
         Kakuroa0839.a0731 = True
         a0260()
-        ' a0906 blocks re-entry while generation runs. The normal path clears it only at the end.
-        If a0906 = True Then Exit Sub
-        a0906 = True
+        ' m_bIgnoreClick blocks re-entry while generation runs. The normal path clears it only at the end.
+        If m_bIgnoreClick = True Then Exit Sub
+        m_bIgnoreClick = True
         Kakuroa0839.a0792 = level
         Kakuroa0839.a0772 = False
         a0226()
@@ -237,7 +237,7 @@ Partial Public Class frmKakuro
         a0399()
         a0245()
         Cursor.Current = Cursors.Default
-        a0906 = False
+        m_bIgnoreClick = False
         flga0891 = True
         ' The starting score grows with the cube of level + 1 and the square of a0574. For level 2
         ' with a0574 = 3 it is 27 * 9 * 10 + 500 = 2930.

@@ -491,7 +491,7 @@ Partial Public Class frmKakuro
         Dim fntCell = New Font("Times New Roman", 14, FontStyle.Bold)
 
         a0964 = a0831.MeasureString(CStr(a1009.Cell), a0944)
-        a0906 = True
+        m_bIgnoreClick = True
         ' a0963 steps 0..6: even values draw the cell, odd values blank it, and 6 stops the timer.
         ' That gives three blinks before a0245 redraws.
         Select Case a0963
@@ -532,7 +532,7 @@ Partial Public Class frmKakuro
             Case 6
                 ' Stop the blink timer
                 a0021.Enabled = False
-                a0906 = False
+                m_bIgnoreClick = False
                 a0245()
         End Select
 

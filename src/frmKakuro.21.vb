@@ -71,23 +71,23 @@ Partial Public Class frmKakuro
     Private Sub a0003_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a0003.Click
         tmrHintPlayback.Enabled = False
         tmrClock.Enabled = True
-        ' A click that arrives while a0906 is True only clears it. Otherwise a0906 is held True
+        ' A click that arrives while m_bIgnoreClick is True only clears it. Otherwise m_bIgnoreClick is held True
         ' while the undo runs and always ends False.
-        If a0906 = True Then
-            a0906 = False
+        If m_bIgnoreClick = True Then
+            m_bIgnoreClick = False
         Else
-            a0906 = True
+            m_bIgnoreClick = True
             ' When a0780 is True the undo stack is left untouched and only the message is shown.
             If Kakuroa0839.a0780 = True Then
                 Kakuroa0839.a0781 = True
                 MsgBox("This Kakuro is over. Please create a new one.", MsgBoxStyle.Exclamation, "Kakuro")
                 Kakuroa0839.a0781 = False
-                a0906 = False
+                m_bIgnoreClick = False
             Else
                 ' a0245 runs before the undo as well as inside a0503 after it.
                 a0245()
                 a0503(True) ' True here to enable sound
-                a0906 = False
+                m_bIgnoreClick = False
             End If
         End If
     End Sub

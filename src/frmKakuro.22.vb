@@ -227,9 +227,9 @@ Partial Public Class frmKakuro
 	End Sub
 	
     Private Sub a0023_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0023.Click
-        ' While a1040 is True the click is ignored. The check mark, flag and stored value all stay
+        ' While m_bHintAnimation is True the click is ignored. The check mark, flag and stored value all stay
         ' as they were.
-        If a1040 Then Exit Sub
+        If m_bHintAnimation Then Exit Sub
 
         ' This toggle branches on the menu check mark itself. It keeps Kakuroa0839.a0793 and the
         ' stored "0"/"1" in a0662 matching it.
@@ -317,7 +317,7 @@ Partial Public Class frmKakuro
 	End Sub
 	
     Private Sub a0039_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0039.Click
-        If a1040 Then Exit Sub
+        If m_bHintAnimation Then Exit Sub
 
         If a0039.Checked Then
             a0039.Checked = False
@@ -337,7 +337,7 @@ Partial Public Class frmKakuro
 	End Sub
 	
     Private Sub a0034_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0034.Click
-        If a1040 Then Exit Sub
+        If m_bHintAnimation Then Exit Sub
         If a0034.Checked Then
             a0034.Checked = False
             Kakuroa0839.a0782 = False
@@ -354,7 +354,7 @@ Partial Public Class frmKakuro
 	End Sub
 	
     Private Sub a0035_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0035.Click
-        If a1040 Then Exit Sub
+        If m_bHintAnimation Then Exit Sub
 
         If a0035.Checked Then
             a0035.Checked = False
@@ -394,9 +394,9 @@ Partial Public Class frmKakuro
 	End Sub
 	
     Private Sub a0037_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0037.Click
-        If a1040 Then Exit Sub
+        If m_bHintAnimation Then Exit Sub
 
-        ' This toggle is skipped while a1040 is True. Otherwise the a0840 flag decides the
+        ' This toggle is skipped while m_bHintAnimation is True. Otherwise the a0840 flag decides the
         ' direction, and a0646 stores the result as "0" or "1".
         If Kakuroa0839.a0840 Then
             Kakuroa0839.a0840 = False
@@ -859,7 +859,7 @@ Partial Public Class frmKakuro
             Next
         Next
         a0245()
-        a0906 = False
+        m_bIgnoreClick = False
     End Sub
 
     ''' <summary>

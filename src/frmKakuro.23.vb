@@ -83,8 +83,8 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
             Kakuroa0839.a0781 = False
         End If
 
-        ' a0906 ends False whether or not anything was cleared.
-        a0906 = False
+        ' m_bIgnoreClick ends False whether or not anything was cleared.
+        m_bIgnoreClick = False
     End Sub
 
     Private Sub a0068RED_Click( _
@@ -256,7 +256,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
             Kakuroa0839.a0781 = False
         End If
 
-        a0906 = False
+        m_bIgnoreClick = False
     End Sub
 
     Private Sub a0069_Click( _
@@ -280,13 +280,13 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
             Exit Sub
         End If
 
-        ' a0533 runs before the search. a0906 is raised only for the span of a0544 and is False
+        ' a0533 runs before the search. m_bIgnoreClick is raised only for the span of a0544 and is False
         ' again when the handler ends.
         a0533("Hint", 0)
-        a0906 = True
+        m_bIgnoreClick = True
         ' "CELL" is passed through to a0559 as the hint type; a0070 passes "NUMBER".
         a0544("CELL")
-        a0906 = False
+        m_bIgnoreClick = False
     End Sub
 
     Private Sub a0070_Click( _
@@ -311,9 +311,9 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
         End If
 
         a0533("Hint", 0)
-        a0906 = True
+        m_bIgnoreClick = True
         a0544("NUMBER")
-        a0906 = False
+        m_bIgnoreClick = False
     End Sub
 
     ''' <summary>
@@ -342,7 +342,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
         End If
 
         a0533("Hint", 0)
-        a0906 = True
+        m_bIgnoreClick = True
         If sender Is a0073 Then
             a0540()
         Else
@@ -401,7 +401,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
             Kakuroa0839.a0781 = False
         End If
 
-        a0906 = False
+        m_bIgnoreClick = False
     End Sub
 
     ''' <summary>
@@ -426,7 +426,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
 
         ' True asks a0553 for every match, so a0552 can play the whole set.
         If a0553(True, showValues) Then
-            a0906 = False
+            m_bIgnoreClick = False
             a0552()
         Else
             ' On failure a0245 still runs before the message.
@@ -437,7 +437,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
                     MsgBoxStyle.Exclamation, _
                     "Wizard")
             Kakuroa0839.a0781 = False
-            a0906 = False
+            m_bIgnoreClick = False
         End If
 
     End Sub
@@ -449,7 +449,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
     Private Sub a0540()
 
         If a0541(True) Then
-            a0906 = False
+            m_bIgnoreClick = False
             a0552()
         Else
             a0245()
@@ -459,7 +459,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
                     MsgBoxStyle.Exclamation, _
                     "Wizard")
             Kakuroa0839.a0781 = False
-            a0906 = False
+            m_bIgnoreClick = False
         End If
 
     End Sub
@@ -659,7 +659,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
         End If
 
         Cursor.Current = Cursors.Default
-        a0906 = False
+        m_bIgnoreClick = False
 
         If found Then
             Cursor.Current = Cursors.Default
@@ -1268,7 +1268,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
 
         ' The shown callers pass "CELL" and "NUMBER" in upper case, and the text is stored
         ' unchanged in a1009.Type.
-        a0906 = True
+        m_bIgnoreClick = True
         a1009.Cell = cellValue
         a1009.Type = [Type]
         a1009.X = Hxx

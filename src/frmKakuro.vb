@@ -566,7 +566,7 @@ Partial Public Class frmKakuro
 
     Private a0849 As String
 
-    Private a1040 As Boolean
+    Private m_bHintAnimation As Boolean
     Private stW As String, stX As String, stY As String, stZ As String
     Private a0846 As String
     Private a0838 As Boolean

@@ -18,7 +18,7 @@ Namespace Kakuro.Tests
             Assert.True(Pick(form, "a1006", "Plain").Checked)
             Assert.False(Pick(form, "a1006", "Pastel").Checked)
             Assert.Equal("ForegroundNumbersPlain.gif", Line(30))
-            Assert.False(CBool(GetField(form, "a0906")))
+            Assert.False(CBool(GetField(form, "m_bIgnoreClick")))
             form.Dispose()
 
             form = Start()
