@@ -313,8 +313,8 @@ Partial Public Class frmKakuro
             i = i + 1
         Next
 
-        ' Sorting fixes the menu order, and the menu position is the number passed to a0369 and
-        ' a0374. Adding a file can therefore shift the number that existing entries pass.
+        ' Sorting fixes the menu order, and the menu position is the number passed to SetForegroundNumbers and
+        ' SetSkinsNoDraw. Adding a file can therefore shift the number that existing entries pass.
         System.Array.Sort(filecontent)
 
         intCounterLanguage = 0
@@ -510,7 +510,7 @@ Partial Public Class frmKakuro
         ' Set before the call so a second click during the call is ignored.
         m_bIgnoreClick = True
 
-        a0369(1)
+        SetForegroundNumbers(1)
 
     End Sub
     Private Sub a0467(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -519,7 +519,7 @@ Partial Public Class frmKakuro
         If a1006(2).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(2)
+        SetForegroundNumbers(2)
 
     End Sub
     Private Sub a0468(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -528,7 +528,7 @@ Partial Public Class frmKakuro
         If a1006(3).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(3)
+        SetForegroundNumbers(3)
 
     End Sub
     Private Sub a0288(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -537,7 +537,7 @@ Partial Public Class frmKakuro
         If a1006(4).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(4)
+        SetForegroundNumbers(4)
 
     End Sub
     Private Sub a0289(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -546,7 +546,7 @@ Partial Public Class frmKakuro
         If a1006(5).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(5)
+        SetForegroundNumbers(5)
 
     End Sub
     Private Sub a0290(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -555,7 +555,7 @@ Partial Public Class frmKakuro
         If a1006(6).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(6)
+        SetForegroundNumbers(6)
 
     End Sub
     Private Sub a0291(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -564,7 +564,7 @@ Partial Public Class frmKakuro
         If a1006(7).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(7)
+        SetForegroundNumbers(7)
 
     End Sub
     Private Sub a0292(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -573,7 +573,7 @@ Partial Public Class frmKakuro
         If a1006(8).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(8)
+        SetForegroundNumbers(8)
 
     End Sub
     Private Sub a0293(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -582,7 +582,7 @@ Partial Public Class frmKakuro
         If a1006(9).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(9)
+        SetForegroundNumbers(9)
 
     End Sub
     Private Sub a0294(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -591,7 +591,7 @@ Partial Public Class frmKakuro
         If a1006(10).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(10)
+        SetForegroundNumbers(10)
 
     End Sub
     Private Sub a0295(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -600,7 +600,7 @@ Partial Public Class frmKakuro
         If a1006(11).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(11)
+        SetForegroundNumbers(11)
 
     End Sub
     Private Sub a0296(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -609,7 +609,7 @@ Partial Public Class frmKakuro
         If a1006(12).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(12)
+        SetForegroundNumbers(12)
 
     End Sub
     Private Sub a0297(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -618,7 +618,7 @@ Partial Public Class frmKakuro
         If a1006(13).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(13)
+        SetForegroundNumbers(13)
 
     End Sub
     Private Sub a0298(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -627,7 +627,7 @@ Partial Public Class frmKakuro
         If a1006(14).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(14)
+        SetForegroundNumbers(14)
 
     End Sub
     Private Sub a0299(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -636,7 +636,7 @@ Partial Public Class frmKakuro
         If a1006(15).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(15)
+        SetForegroundNumbers(15)
 
     End Sub
     Private Sub a0300(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -645,7 +645,7 @@ Partial Public Class frmKakuro
         If a1006(16).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(16)
+        SetForegroundNumbers(16)
 
     End Sub
     Private Sub a0301(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -654,7 +654,7 @@ Partial Public Class frmKakuro
         If a1006(17).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(17)
+        SetForegroundNumbers(17)
 
     End Sub
     Private Sub a0302(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -663,7 +663,7 @@ Partial Public Class frmKakuro
         If a1006(18).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(18)
+        SetForegroundNumbers(18)
 
     End Sub
     Private Sub a0303(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -672,7 +672,7 @@ Partial Public Class frmKakuro
         If a1006(19).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(19)
+        SetForegroundNumbers(19)
 
     End Sub
     Private Sub a0304(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -681,7 +681,7 @@ Partial Public Class frmKakuro
         If a1006(20).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(20)
+        SetForegroundNumbers(20)
 
     End Sub
     Private Sub a0305(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -690,7 +690,7 @@ Partial Public Class frmKakuro
         If a1006(21).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(21)
+        SetForegroundNumbers(21)
 
     End Sub
     Private Sub a0306(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -699,7 +699,7 @@ Partial Public Class frmKakuro
         If a1006(22).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(22)
+        SetForegroundNumbers(22)
 
     End Sub
     Private Sub a0307(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -708,7 +708,7 @@ Partial Public Class frmKakuro
         If a1006(23).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(23)
+        SetForegroundNumbers(23)
 
     End Sub
     Private Sub a0308(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -717,7 +717,7 @@ Partial Public Class frmKakuro
         If a1006(24).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(24)
+        SetForegroundNumbers(24)
 
     End Sub
     Private Sub a0309(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -726,7 +726,7 @@ Partial Public Class frmKakuro
         If a1006(25).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(25)
+        SetForegroundNumbers(25)
 
     End Sub
     Private Sub a0310(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -735,7 +735,7 @@ Partial Public Class frmKakuro
         If a1006(26).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(26)
+        SetForegroundNumbers(26)
 
     End Sub
     Private Sub a0311(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -744,7 +744,7 @@ Partial Public Class frmKakuro
         If a1006(27).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(27)
+        SetForegroundNumbers(27)
 
     End Sub
     Private Sub a0312(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -753,7 +753,7 @@ Partial Public Class frmKakuro
         If a1006(28).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(28)
+        SetForegroundNumbers(28)
 
     End Sub
     Private Sub a0313(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -762,7 +762,7 @@ Partial Public Class frmKakuro
         If a1006(29).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(29)
+        SetForegroundNumbers(29)
 
     End Sub
     Private Sub a0314(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -771,13 +771,13 @@ Partial Public Class frmKakuro
         If a1006(30).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0369(30)
+        SetForegroundNumbers(30)
 
     End Sub
 
 
     ''' <summary>
-    ''' Each skin handler calls a0374 with its item number, then a0378 and a0245 in that order.
+    ''' Each skin handler calls SetSkinsNoDraw with its item number, then a0378 and a0245 in that order.
     ''' </summary>
     Private Sub a0469(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
@@ -785,7 +785,7 @@ Partial Public Class frmKakuro
         If a1007(1).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(1)
+        SetSkinsNoDraw(1)
 
 
         a0378()
@@ -798,7 +798,7 @@ Partial Public Class frmKakuro
         If a1007(2).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(2)
+        SetSkinsNoDraw(2)
 
         a0378()
         a0245()
@@ -810,7 +810,7 @@ Partial Public Class frmKakuro
         If a1007(3).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(3)
+        SetSkinsNoDraw(3)
 
         a0378()
         a0245()
@@ -822,7 +822,7 @@ Partial Public Class frmKakuro
         If a1007(4).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(4)
+        SetSkinsNoDraw(4)
 
 
         a0378()
@@ -835,7 +835,7 @@ Partial Public Class frmKakuro
         If a1007(5).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(5)
+        SetSkinsNoDraw(5)
 
         a0378()
         a0245()
@@ -846,7 +846,7 @@ Partial Public Class frmKakuro
         If a1007(6).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(6)
+        SetSkinsNoDraw(6)
 
         a0378()
         a0245()
@@ -857,7 +857,7 @@ Partial Public Class frmKakuro
         If a1007(7).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(7)
+        SetSkinsNoDraw(7)
 
         a0378()
         a0245()
@@ -868,7 +868,7 @@ Partial Public Class frmKakuro
         If a1007(8).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(8)
+        SetSkinsNoDraw(8)
 
 
         a0378()
@@ -880,7 +880,7 @@ Partial Public Class frmKakuro
         If a1007(9).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(9)
+        SetSkinsNoDraw(9)
 
 
         a0378()
@@ -892,7 +892,7 @@ Partial Public Class frmKakuro
         If a1007(10).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(10)
+        SetSkinsNoDraw(10)
 
         a0378()
         a0245()
@@ -903,7 +903,7 @@ Partial Public Class frmKakuro
         If a1007(11).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(11)
+        SetSkinsNoDraw(11)
 
         a0378()
         a0245()
@@ -914,7 +914,7 @@ Partial Public Class frmKakuro
         If a1007(12).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(12)
+        SetSkinsNoDraw(12)
 
         a0378()
         a0245()
@@ -925,7 +925,7 @@ Partial Public Class frmKakuro
         If a1007(13).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(13)
+        SetSkinsNoDraw(13)
 
         a0378()
         a0245()
@@ -936,7 +936,7 @@ Partial Public Class frmKakuro
         If a1007(14).Checked = True Then Exit Sub
         m_bIgnoreClick = True
 
-        a0374(14)
+        SetSkinsNoDraw(14)
 
         a0378()
         a0245()

@@ -16,11 +16,11 @@ Partial Public Class frmKakuro
         ' Clicking the entry that is already ticked changes nothing.
         If Not a1007(15).Checked = True Then
 
-            ' Set before the change. a0374 clears it once the menus are updated.
+            ' Set before the change. SetSkinsNoDraw clears it once the menus are updated.
             m_bIgnoreClick = True
 
 
-            a0374(15)
+            SetSkinsNoDraw(15)
             ' The totals and board are redrawn after the background change, so GraphicalHints uses
             ' the new board background and a0987.
             a0378()
@@ -37,7 +37,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(16)
+            SetSkinsNoDraw(16)
             a0378()
             a0245()
 
@@ -52,7 +52,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(17)
+            SetSkinsNoDraw(17)
             a0378()
             a0245()
 
@@ -67,7 +67,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(18)
+            SetSkinsNoDraw(18)
             a0378()
             a0245()
 
@@ -82,7 +82,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(19)
+            SetSkinsNoDraw(19)
             a0378()
             a0245()
 
@@ -97,7 +97,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(20)
+            SetSkinsNoDraw(20)
             a0378()
             a0245()
 
@@ -112,7 +112,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(21)
+            SetSkinsNoDraw(21)
             a0378()
             a0245()
 
@@ -127,7 +127,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(22)
+            SetSkinsNoDraw(22)
             a0378()
             a0245()
 
@@ -142,7 +142,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(23)
+            SetSkinsNoDraw(23)
             a0378()
             a0245()
 
@@ -157,7 +157,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(24)
+            SetSkinsNoDraw(24)
             a0378()
             a0245()
 
@@ -172,7 +172,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(25)
+            SetSkinsNoDraw(25)
             a0378()
             a0245()
 
@@ -187,7 +187,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(26)
+            SetSkinsNoDraw(26)
             a0378()
             a0245()
 
@@ -202,7 +202,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(27)
+            SetSkinsNoDraw(27)
             a0378()
             a0245()
 
@@ -217,7 +217,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(28)
+            SetSkinsNoDraw(28)
             a0378()
             a0245()
 
@@ -232,7 +232,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(29)
+            SetSkinsNoDraw(29)
             a0378()
             a0245()
 
@@ -247,7 +247,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
 
 
-            a0374(30)
+            SetSkinsNoDraw(30)
             a0378()
             a0245()
 
@@ -650,11 +650,11 @@ Partial Public Class frmKakuro
         End If
     End Sub
 
-    Private Sub a0369(ByVal iNum As Integer)
+    Private Sub SetForegroundNumbers(ByVal iNum As Integer)
         ' The file name is built from the B menu text. For example, text "Blue" gives
         ' "ForegroundNumbersBlue.gif".
         Dim strPic As String = "ForegroundNumbers" & a1006(iNum).Text & ".gif"
-        a0389(AppFolder & "/Skins/" & strPic)
+        ImageLoad(AppFolder & "/Skins/" & strPic)
         a0226()
         a0567.a0688 = strPic
         a0225()
@@ -711,12 +711,12 @@ Partial Public Class frmKakuro
 
         ' Both file names are already stored in a0567 and Kakuroa0839 before the images load.
         Call BitmapBackground(AppFolder & "/Skins/" & strBackground)
-        Call a0389(AppFolder & "/Skins/" & strPic)
+        Call ImageLoad(AppFolder & "/Skins/" & strPic)
         a0225()
 
         a1008(iNum).Checked = True
-        a0393()
-        a0392()
+        SetSkinMenuCheck()
+        SetNumberMenuCheck()
 
         Cursor.Current = System.Windows.Forms.Cursors.Default
         ' Cleared last. From the moment a click is accepted until this line, the flag blocks every
@@ -724,7 +724,7 @@ Partial Public Class frmKakuro
         m_bIgnoreClick = False
     End Sub
     'Use sparingly
-    Private Sub a0374(ByVal iNum As Integer)
+    Private Sub SetSkinsNoDraw(ByVal iNum As Integer)
         Dim strBackground As String
 
         strBackground = "Background" & a1007(iNum).Text & ".gif"

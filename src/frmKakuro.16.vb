@@ -6,7 +6,7 @@ Partial Public Class frmKakuro
 	Inherits System.Windows.Forms.Form
 
 #Region " Drawing Images "
-    Private Sub a0389(ByVal fileName As String)
+    Private Sub ImageLoad(ByVal fileName As String)
         Dim sheet As Bitmap
         sheet = Nothing
         Try
@@ -169,7 +169,7 @@ Partial Public Class frmKakuro
         a0821 = Color.FromArgb(a1044, a1045, a1046)
     End Sub
 #End Region
-    Private Sub a0392()
+    Private Sub SetNumberMenuCheck()
         Dim index As Integer
         Dim lenFG As Integer
         lenFG = Len(Kakuroa0839.a0844)
@@ -185,7 +185,7 @@ Partial Public Class frmKakuro
             Next
         End If
     End Sub
-    Private Sub a0393()
+    Private Sub SetSkinMenuCheck()
         Dim index As Integer
         Dim lenBG As Integer
         lenBG = Len(Kakuroa0839.a0845)

@@ -12,10 +12,10 @@ Partial Public Class frmKakuro
         a0261()
         a0242()
         a1394()
-        a0389(AppFolder & "/Skins/" & Kakuroa0839.a0844)
+        ImageLoad(AppFolder & "/Skins/" & Kakuroa0839.a0844)
         BitmapBackground(AppFolder & "/Skins/" & Kakuroa0839.a0845)
-        a0392()
-        a0393()
+        SetNumberMenuCheck()
+        SetSkinMenuCheck()
         SetPicMenuCheck()
         a0250()
 
