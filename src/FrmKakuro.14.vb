@@ -777,7 +777,7 @@ Partial Public Class frmKakuro
 
 
     ''' <summary>
-    ''' Each skin handler calls SetSkinsNoDraw with its item number, then a0378 and a0245 in that order.
+    ''' Each skin handler calls SetSkinsNoDraw with its item number, then GetTotal and a0245 in that order.
     ''' </summary>
     Private Sub a0469(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
@@ -788,7 +788,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(1)
 
 
-        a0378()
+        GetTotal()
         a0245()
 
     End Sub
@@ -800,7 +800,7 @@ Partial Public Class frmKakuro
 
         SetSkinsNoDraw(2)
 
-        a0378()
+        GetTotal()
         a0245()
 
     End Sub
@@ -812,7 +812,7 @@ Partial Public Class frmKakuro
 
         SetSkinsNoDraw(3)
 
-        a0378()
+        GetTotal()
         a0245()
 
     End Sub
@@ -825,7 +825,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(4)
 
 
-        a0378()
+        GetTotal()
         a0245()
 
     End Sub
@@ -837,7 +837,7 @@ Partial Public Class frmKakuro
 
         SetSkinsNoDraw(5)
 
-        a0378()
+        GetTotal()
         a0245()
     End Sub
     Private Sub a0317(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -848,7 +848,7 @@ Partial Public Class frmKakuro
 
         SetSkinsNoDraw(6)
 
-        a0378()
+        GetTotal()
         a0245()
     End Sub
     Private Sub a0318(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -859,7 +859,7 @@ Partial Public Class frmKakuro
 
         SetSkinsNoDraw(7)
 
-        a0378()
+        GetTotal()
         a0245()
     End Sub
     Private Sub a0319(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -871,7 +871,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(8)
 
 
-        a0378()
+        GetTotal()
         a0245()
     End Sub
     Private Sub a0320(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -883,7 +883,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(9)
 
 
-        a0378()
+        GetTotal()
         a0245()
     End Sub
     Private Sub a0321(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -894,7 +894,7 @@ Partial Public Class frmKakuro
 
         SetSkinsNoDraw(10)
 
-        a0378()
+        GetTotal()
         a0245()
     End Sub
     Private Sub a0322(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -905,7 +905,7 @@ Partial Public Class frmKakuro
 
         SetSkinsNoDraw(11)
 
-        a0378()
+        GetTotal()
         a0245()
     End Sub
     Private Sub a0323(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -916,7 +916,7 @@ Partial Public Class frmKakuro
 
         SetSkinsNoDraw(12)
 
-        a0378()
+        GetTotal()
         a0245()
     End Sub
     Private Sub a0324(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -927,7 +927,7 @@ Partial Public Class frmKakuro
 
         SetSkinsNoDraw(13)
 
-        a0378()
+        GetTotal()
         a0245()
     End Sub
     Private Sub a0325(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -938,7 +938,7 @@ Partial Public Class frmKakuro
 
         SetSkinsNoDraw(14)
 
-        a0378()
+        GetTotal()
         a0245()
     End Sub
 

@@ -301,18 +301,18 @@ Partial Public Class frmKakuro
     Dim a0573 As String
     Dim a0576 As String
     ''' <summary>
-    ''' Clue sums indexed by (col, row), read for 1 to 9 by a0566.
+    ''' Clue sums indexed by (col, row), read for 1 to 9 by DrawBoard.
     ''' </summary>
     Dim TotGrid(,) As Tot
     Dim a0987 As System.Drawing.Bitmap
     Dim a0959 As Boolean
     Dim a0964 As System.Drawing.SizeF
-    Dim a0965 As System.Drawing.SolidBrush
+    Dim brushBoardBack As System.Drawing.SolidBrush
     Dim intKeypada0501 As Integer
     Dim intKeypada0502 As Integer
     ''' <summary>
     ''' Cell marks indexed by (col, row), read for 1 to 9. A cell marked 1 has its sums drawn by
-    ''' a0566 and takes no digit in KeyPress.
+    ''' DrawBoard and takes no digit in KeyPress.
     ''' </summary>
     Dim a0976(,) As Byte
         Dim a As Integer
@@ -320,7 +320,7 @@ Partial Public Class frmKakuro
         Dim m_bIgnoreClick As Boolean
         Dim a0907 As System.Drawing.Font
         Dim a0909 As System.Drawing.Font
-        Dim a1050 As System.Drawing.Graphics
+        Dim gBoard As System.Drawing.Graphics
         Dim a1055 As Boolean
         Dim CellPitch As Integer
         Dim f As Integer
@@ -429,7 +429,7 @@ Partial Public Class frmKakuro
         tmrHintPlayback.Enabled = False
         tmrClock.Enabled = True
         ' Keys are ignored when the selected cell is marked 1 in a0976. That is the same mark
-        ' a0566 uses for cells that carry clue sums. The timer switch above still happens for
+        ' DrawBoard uses for cells that carry clue sums. The timer switch above still happens for
         ' ignored keys. intKeypada0501 and intKeypada0502 must lie within a0976's bounds, or this
         ' line throws.
         If a0976(intKeypada0501, intKeypada0502) = 1 Then m_bIgnoreClick = False : Exit Sub
@@ -598,7 +598,7 @@ Partial Public Class frmKakuro
         End Select
     End Sub
 
-    Private Sub a0566()
+    Private Sub DrawBoard()
         ' Walks columns and rows 1 to 9, so a0976 and TotGrid must allow index 9 in both dimensions.
         ' Index 0 is never read here. Neighbors are read only when col < 9 or row < 9, so the last
         ' column and row never look past index 9.
@@ -617,9 +617,9 @@ Partial Public Class frmKakuro
                             If Display.Landscape = True Then
                                 ' The image goes at the cell's top-left corner. With CellPitch = 25
                                 ' and col = 3, x = 50, or 51 when Display.Landscape is True.
-                                a1050.DrawImage(a0987, ((col - 1) * CellPitch) + 1, ((row - 1) * CellPitch) + 1)
+                                gBoard.DrawImage(a0987, ((col - 1) * CellPitch) + 1, ((row - 1) * CellPitch) + 1)
                             Else
-                                a1050.DrawImage(a0987, (col - 1) * CellPitch, (row - 1) * CellPitch)
+                                gBoard.DrawImage(a0987, (col - 1) * CellPitch, (row - 1) * CellPitch)
                             End If
                         End If
                     End If
@@ -628,9 +628,9 @@ Partial Public Class frmKakuro
                     If (row < 9) Then
                         If (a0976(col, row + 1) = 0) Then
                             If Display.Landscape = True Then
-                                a1050.DrawImage(a0987, ((col - 1) * CellPitch) + 1, ((row - 1) * CellPitch) + 1)
+                                gBoard.DrawImage(a0987, ((col - 1) * CellPitch) + 1, ((row - 1) * CellPitch) + 1)
                             Else
-                                a1050.DrawImage(a0987, (col - 1) * CellPitch, (row - 1) * CellPitch)
+                                gBoard.DrawImage(a0987, (col - 1) * CellPitch, (row - 1) * CellPitch)
                             End If
                         End If
                     End If
@@ -642,17 +642,17 @@ Partial Public Class frmKakuro
                     If (col < 9) Then
                         If (a0976(col + 1, row) = 0) Then
                             If Display.Landscape = True Then
-                                a0964 = a1050.MeasureString(CStr(TotGrid(col, row).Across), a0907)
+                                a0964 = gBoard.MeasureString(CStr(TotGrid(col, row).Across), a0907)
                                 ' The text is centered in the cell, then moved 6 pixels right and
                                 ' aligned to the top. With CellPitch = 24, a text width of 10 and col
                                 ' = 1, x = 0 + 6 + 7 = 13.
-                                a1050.DrawString(CStr(TotGrid(col, row).Across), a0907, _
-                                a0965, (col - 1) * CellPitch + 6 + (CellPitch - a0964.Width) / 2, _
+                                gBoard.DrawString(CStr(TotGrid(col, row).Across), a0907, _
+                                brushBoardBack, (col - 1) * CellPitch + 6 + (CellPitch - a0964.Width) / 2, _
                                 (row - 1) * CellPitch + 0)
                             Else
-                                a0964 = a1050.MeasureString(CStr(TotGrid(col, row).Across), a0909)
-                                a1050.DrawString(CStr(TotGrid(col, row).Across), a0909, _
-                                a0965, (col - 1) * CellPitch + 6 + (CellPitch - a0964.Width) / 2, _
+                                a0964 = gBoard.MeasureString(CStr(TotGrid(col, row).Across), a0909)
+                                gBoard.DrawString(CStr(TotGrid(col, row).Across), a0909, _
+                                brushBoardBack, (col - 1) * CellPitch + 6 + (CellPitch - a0964.Width) / 2, _
                                 (row - 1) * CellPitch)
                             End If
                         End If
@@ -664,14 +664,14 @@ Partial Public Class frmKakuro
                     If (row < 9) Then
                         If (a0976(col, row + 1) = 0) Then
                             If Display.Landscape = True Then
-                                a0964 = a1050.MeasureString(CStr(TotGrid(col, row).Down), a0907)
-                                a1050.DrawString(CStr(TotGrid(col, row).Down), a0907, _
-                                a0965, (col - 1) * CellPitch - 2 + (CellPitch - a0964.Width) / 2, _
+                                a0964 = gBoard.MeasureString(CStr(TotGrid(col, row).Down), a0907)
+                                gBoard.DrawString(CStr(TotGrid(col, row).Down), a0907, _
+                                brushBoardBack, (col - 1) * CellPitch - 2 + (CellPitch - a0964.Width) / 2, _
                                 (row - 1) * CellPitch + 7)
                             Else
-                                a0964 = a1050.MeasureString(CStr(TotGrid(col, row).Down), a0909)
-                                a1050.DrawString(CStr(TotGrid(col, row).Down), a0909, _
-                                a0965, (col - 1) * CellPitch - 5 + (CellPitch - a0964.Width) / 2, _
+                                a0964 = gBoard.MeasureString(CStr(TotGrid(col, row).Down), a0909)
+                                gBoard.DrawString(CStr(TotGrid(col, row).Down), a0909, _
+                                brushBoardBack, (col - 1) * CellPitch - 5 + (CellPitch - a0964.Width) / 2, _
                                 (row - 1) * CellPitch + 12)
                             End If
                         End If

@@ -76,7 +76,7 @@ Partial Public Class frmKakuro
 				a0147.Height = 29 : a0150.Height = 29 : a0149.Width = 29 : a0148.Width = 29
 			End If
 			' define an empty bitmap for the edit image and a background bitmap for the no-edit image
-			a0832 = New Bitmap(240, 240) : a1049 = New Bitmap(240, 240)
+			a0832 = New Bitmap(240, 240) : bmpBoard = New Bitmap(240, 240)
 			' define a bitmap for the notification image
 			a0955 = New Bitmap(240, 125)
 			If Display.Landscape = True Then
@@ -127,9 +127,9 @@ Partial Public Class frmKakuro
 		' initialise graphics object for background raster and fill with rectangle
 		' draw external grid to background bitmap
 		a0831 = Graphics.FromImage(a0832)
-		a0831.FillRectangle(a0965, 0, 0, 240, 240)
-		' The fill goes first so that any transparent parts of a1049 show the a0965 colour.
-		a0831.DrawImage(a1049, 0, 0)
+		a0831.FillRectangle(brushBoardBack, 0, 0, 240, 240)
+		' The fill goes first so that any transparent parts of bmpBoard show the brushBoardBack colour.
+		a0831.DrawImage(bmpBoard, 0, 0)
 	End Sub
 
 	Private Sub a0247()

@@ -23,7 +23,7 @@ Partial Public Class frmKakuro
             SetSkinsNoDraw(15)
             ' The totals and board are redrawn after the background change, so GraphicalHints uses
             ' the new board background and a0987.
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -38,7 +38,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(16)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -53,7 +53,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(17)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -68,7 +68,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(18)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -83,7 +83,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(19)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -98,7 +98,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(20)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -113,7 +113,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(21)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -128,7 +128,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(22)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -143,7 +143,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(23)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -158,7 +158,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(24)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -173,7 +173,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(25)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -188,7 +188,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(26)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -203,7 +203,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(27)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -218,7 +218,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(28)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -233,7 +233,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(29)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -248,7 +248,7 @@ Partial Public Class frmKakuro
 
 
             SetSkinsNoDraw(30)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -267,7 +267,7 @@ Partial Public Class frmKakuro
             SetSkins(1)
             ' Runs after SetSkins so the board is redrawn with the borders just cut from the new
             ' sheet.
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -280,7 +280,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(2)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -293,7 +293,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(3)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -306,7 +306,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(4)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -319,7 +319,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(5)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -332,7 +332,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(6)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -345,7 +345,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(7)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -358,7 +358,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(8)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -371,7 +371,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(9)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -384,7 +384,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(10)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -397,7 +397,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(11)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -410,7 +410,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(12)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -423,7 +423,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(13)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -436,7 +436,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(14)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -449,7 +449,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(15)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -462,7 +462,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(16)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -475,7 +475,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(17)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -488,7 +488,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(18)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -501,7 +501,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(19)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -514,7 +514,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(20)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -527,7 +527,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(21)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -540,7 +540,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(22)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -553,7 +553,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(23)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -566,7 +566,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(24)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -579,7 +579,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(25)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -592,7 +592,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(26)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -605,7 +605,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(27)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -618,7 +618,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(28)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -631,7 +631,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(29)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -644,7 +644,7 @@ Partial Public Class frmKakuro
 
             m_bIgnoreClick = True
             SetSkins(30)
-            a0378()
+            GetTotal()
             a0245()
 
         End If
@@ -779,7 +779,7 @@ Partial Public Class frmKakuro
             End Try
         Next
     End Sub
-    Private Sub a0378()
+    Private Sub GetTotal()
         ResetDownAcross()
         ' Across and Down write separate fields and read only a0976 and a0891Kakuro, so their order
         ' does not matter. Both must run after the reset and before the redraw.
@@ -846,7 +846,7 @@ Partial Public Class frmKakuro
     Private Sub GraphicalHints()
         ' The board background is repainted first, so borders from the previous layout are covered
         ' before the new ones go on.
-        a1050.DrawImage(a1047, 0, 0)
+        gBoard.DrawImage(a1047, 0, 0)
         Dim x, y As Integer
 
         For x = 1 To 9
@@ -855,15 +855,15 @@ Partial Public Class frmKakuro
                     ' On the small board each border is drawn one pixel right and down. With x = 1
                     ' the border starts at 0 on the large board and at 1 on the small one.
                     If Display.Landscape = True Then
-                        a1050.DrawImage(a0987, (x - 1) * CellPitch + 1, (y - 1) * CellPitch + 1)
+                        gBoard.DrawImage(a0987, (x - 1) * CellPitch + 1, (y - 1) * CellPitch + 1)
                     Else
-                        a1050.DrawImage(a0987, (x - 1) * CellPitch, (y - 1) * CellPitch)
+                        gBoard.DrawImage(a0987, (x - 1) * CellPitch, (y - 1) * CellPitch)
                     End If
 
                 End If
             Next
         Next
-        a0566()
+        DrawBoard()
     End Sub
 
     'New Color Menu Picture Checks----------------------------------------
@@ -907,8 +907,8 @@ Partial Public Class frmKakuro
         Try
             bmpSource = New Bitmap(strFile)
         Catch ex As Exception
-            a0244 = a0243.GetManifestResourceStream("Kakuro.DefaultBackground.gif")
-            bmpSource = New Bitmap(a0244)
+            ResourceStream = CurrentAssembly.GetManifestResourceStream("Kakuro.DefaultBackground.gif")
+            bmpSource = New Bitmap(ResourceStream)
         End Try
 
         If Display.Landscape Then
@@ -983,12 +983,12 @@ Partial Public Class frmKakuro
         g.DrawImage(bmpSource, New Rectangle(0, 0, 73, 14), New Rectangle(1, 588, 73, 14), GraphicsUnit.Pixel)
         a0972FixedShadow.Color = Color.White
 
-        a1050 = Graphics.FromImage(a1049)
+        gBoard = Graphics.FromImage(bmpBoard)
         ' The board bitmap is filled to 240 by 240 before the background goes on. The large
-        ' background is 237 wide, which leaves a 3 pixel strip of a0965. The small one is
+        ' background is 237 wide, which leaves a 3 pixel strip of brushBoardBack. The small one is
         ' 167, which leaves 73.
-        a1050.FillRectangle(a0965, 0, 0, 240, 240)
-        a1050.DrawImage(a1047, 0, 0)
+        gBoard.FillRectangle(brushBoardBack, 0, 0, 240, 240)
+        gBoard.DrawImage(a1047, 0, 0)
     End Sub
 
 End Class

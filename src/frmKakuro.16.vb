@@ -14,8 +14,8 @@ Partial Public Class frmKakuro
             ' resource is missing too, the exception leaves this method.
             sheet = New Bitmap(fileName)
         Catch ex As Exception
-            a0244 = a0243.GetManifestResourceStream("Kakuro.DefaultForeground.gif")
-            sheet = New Bitmap(a0244)
+            ResourceStream = CurrentAssembly.GetManifestResourceStream("Kakuro.DefaultForeground.gif")
+            sheet = New Bitmap(ResourceStream)
         End Try
         attr = New ImageAttributes
         ' The colour at pixel (1, 1) becomes transparent wherever attr is used, so that spot must
@@ -393,9 +393,9 @@ Partial Public Class frmKakuro
         Next
 
 
-        ' a0378 runs while a0977 still holds the transformed layout. a0977 is zeroed right after,
+        ' GetTotal runs while a0977 still holds the transformed layout. a0977 is zeroed right after,
         ' so later code must read a0891Kakuro instead.
-        a0378()
+        GetTotal()
 
         For d = 1 To 9
             For f = 1 To 9

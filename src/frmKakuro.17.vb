@@ -501,10 +501,10 @@ Partial Public Class frmKakuro
                         ' The landscape cell is inset by 2 px and is 17 px square. The portrait
                         ' cell is inset by 1 px and is 25 px square, which keeps the grid lines
                         ' visible.
-                        a0831.FillRectangle(a0965, (a1009.X - 1) * CellPitch + 2, (a1009.Y - 1) * CellPitch + 2, 17, 17)
+                        a0831.FillRectangle(brushBoardBack, (a1009.X - 1) * CellPitch + 2, (a1009.Y - 1) * CellPitch + 2, 17, 17)
                         a0831.DrawImage(a0874(CInt(a1009.Cell), 0), New Rectangle((a1009.X - 1) * CellPitch + 2, (a1009.Y - 1) * CellPitch + 2, 17, 17), 0, 0, 17, 17, GraphicsUnit.Pixel, attr)
                     Else
-                        a0831.FillRectangle(a0965, (a1009.X - 1) * CellPitch + 1, (a1009.Y - 1) * CellPitch + 1, 25, 25)
+                        a0831.FillRectangle(brushBoardBack, (a1009.X - 1) * CellPitch + 1, (a1009.Y - 1) * CellPitch + 1, 25, 25)
                         a0831.DrawImage(a0874(CInt(a1009.Cell), 0), New Rectangle((a1009.X - 1) * CellPitch + 1, (a1009.Y - 1) * CellPitch + 1, 25, 25), 0, 0, 25, 25, GraphicsUnit.Pixel, attr)
                     End If
                 Else
@@ -518,9 +518,9 @@ Partial Public Class frmKakuro
             Case 1, 3, 5 ' Hide
                 If a1009.Type = "NUMBER" Then
                     If Display.Landscape = True Then
-                        a0831.FillRectangle(a0965, (a1009.X - 1) * CellPitch + 2, (a1009.Y - 1) * CellPitch + 2, 17, 17)
+                        a0831.FillRectangle(brushBoardBack, (a1009.X - 1) * CellPitch + 2, (a1009.Y - 1) * CellPitch + 2, 17, 17)
                     Else
-                        a0831.FillRectangle(a0965, (a1009.X - 1) * CellPitch + 1, (a1009.Y - 1) * CellPitch + 1, 25, 25)
+                        a0831.FillRectangle(brushBoardBack, (a1009.X - 1) * CellPitch + 1, (a1009.Y - 1) * CellPitch + 1, 25, 25)
                     End If
                 Else
                     ' Hides the blinking cell by repainting its original colour instead

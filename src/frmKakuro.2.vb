@@ -62,10 +62,10 @@ Partial Public Class frmKakuro
         a0962 = New SolidBrush(Color.Black)
         ' Gives the assembly that contains this form's code, whichever assembly called the
         ' constructor.
-        a0243 = System.Reflection.Assembly.GetExecutingAssembly()
+        CurrentAssembly = System.Reflection.Assembly.GetExecutingAssembly()
         stE = "e"
         stH = "h"
-        a0965 = New SolidBrush(Color.White)
+        brushBoardBack = New SolidBrush(Color.White)
         a0966 = New Pen(Color.White)
         a0967 = New SolidBrush(Color.Gray)
         stF = "f"

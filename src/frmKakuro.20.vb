@@ -697,9 +697,9 @@ Partial Public Class frmKakuro
                     ' leaves a one-pixel strip of each cell unfilled. Example: CellPitch = 30 and cX =
                     ' 2 give a left edge of 31, or 32 when Landscape is set.
                     If Display.Landscape Then
-                        a0831.FillRectangle(a0965, (cX - 1) * CellPitch + 2, (cY - 1) * _
+                        a0831.FillRectangle(brushBoardBack, (cX - 1) * CellPitch + 2, (cY - 1) * _
                         CellPitch + 2, CellPitch - 1, CellPitch - 1)
-                    Else : a0831.FillRectangle(a0965, (cX - 1) * CellPitch + 1, (cY - 1) * _
+                    Else : a0831.FillRectangle(brushBoardBack, (cX - 1) * CellPitch + 1, (cY - 1) * _
                         CellPitch + 1, CellPitch - 1, CellPitch - 1)
                     End If
                     Possibilities(cX, cY)

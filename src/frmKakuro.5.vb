@@ -26,7 +26,7 @@ Partial Public Class frmKakuro
         End If
 
         a0260()
-        a0378()
+        GetTotal()
         a0245()
         a0270()
         a0560()

@@ -388,8 +388,8 @@ Partial Public Class frmKakuro
     Private a0962 As System.Drawing.SolidBrush
     Dim a0963 As Integer
 
-    Private a0243 As System.Reflection.Assembly
-    Private a0244 As System.IO.Stream
+    Private CurrentAssembly As System.Reflection.Assembly
+    Private ResourceStream As System.IO.Stream
     Private stE As String
     Private stH As String
 
@@ -506,7 +506,7 @@ Partial Public Class frmKakuro
     Private a1044 As Integer
     Private a1045 As Integer
     Private a1046 As Integer
-    Private a1047 As Bitmap, a1048 As Bitmap, a1049 As Bitmap
+    Private a1047 As Bitmap, a1048 As Bitmap, bmpBoard As Bitmap
     Private a1051 As Bitmap
     Private a1052 As Bitmap
     Private a1053 As Graphics, a0831 As Graphics, a0832 As Bitmap, a0853 As Integer

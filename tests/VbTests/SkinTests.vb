@@ -29,7 +29,7 @@ Namespace Kakuro.Tests
         <Fact>
         Public Sub ABackgroundChosenFromItsMenuIsTickedStoredAndKeptAfterARestart()
             Dim form = FirstStart()
-            Dim board = CType(GetField(form, "a1049"), Bitmap)
+            Dim board = CType(GetField(form, "bmpBoard"), Bitmap)
             Pick(form, "a1007", "Pastel").PerformClick()
             Assert.True(Pick(form, "a1007", "Pastel").Checked)
             Assert.Equal("BackgroundPastel.gif", Line(18))
@@ -76,7 +76,7 @@ Namespace Kakuro.Tests
                 blocks(values(k, 0), values(k, 1)) = 0
                 solution(values(k, 0), values(k, 1)) = CByte(values(k, 2))
             Next
-            CallMethod(form, "a0378")
+            CallMethod(form, "GetTotal")
             Dim totals = CType(GetField(form, "TotGrid"), Array)
             Dim total = Function(x As Integer, y As Integer, name As String) CInt(GetField(totals.GetValue(x, y), name))
             Assert.Equal(3, total(7, 8, "Across"))
