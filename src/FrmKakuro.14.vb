@@ -24,7 +24,7 @@ Partial Public Class frmKakuro
     ''' Formats a count of seconds as DD:HH:MM:SS or HH:MM:SS. Fix truncates, so fractions of a
     ''' second are dropped. It overwrites the shared counter fields on every call.
     ''' </summary>
-    Private Function a0274(ByVal dblTime As Double) As String
+    Private Function FormatTime(ByVal dblTime As Double) As String
         Dim So As String
 
         a0878 = dblTime

@@ -371,14 +371,14 @@ Partial Public Class frmKakuro
         If Kakuroa0839.a0729 = True Or Kakuroa0839.a0730 = True Then
             If Kakuroa0839.a0729 = True Then
                 If Display.Landscape = True Then
-                    a0954.DrawString(CType(a0274(dblTIME), String), a0961, a0962, 25, 0)
+                    a0954.DrawString(CType(FormatTime(dblTIME), String), a0961, a0962, 25, 0)
                     If Kakuroa0839.a0731 = False Then
                         a0954.DrawImage(a0870, 4, 4)
                     Else
                         a0954.DrawImage(a0871, 4, 4)
                     End If
                 Else
-                    a0954.DrawString(CType(a0274(dblTIME), String), a0961, a0962, 25, 0)
+                    a0954.DrawString(CType(FormatTime(dblTIME), String), a0961, a0962, 25, 0)
 
                     If Kakuroa0839.a0731 = False Then
                         a0954.DrawImage(a0870, 2, 2)

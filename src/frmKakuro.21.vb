@@ -401,10 +401,10 @@ Partial Public Class frmKakuro
             msg = msg & "Average Score: " & averageScore & vbLf & vbCr
 
             msg = msg & "" & vbLf & vbCr
-            ' a0274 formats the stored time for display; the raw values are passed in unchanged.
-            msg = msg & "Fastest Time: " & a0274(CDbl(fastestTime)) & vbLf & vbCr
-            msg = msg & "Slowest Time: " & a0274(CDbl(slowestTime)) & vbLf & vbCr
-            msg = msg & "Average Time: " & a0274(CDbl(averageTime)) & vbLf & vbCr
+            ' FormatTime formats the stored time for display; the raw values are passed in unchanged.
+            msg = msg & "Fastest Time: " & FormatTime(CDbl(fastestTime)) & vbLf & vbCr
+            msg = msg & "Slowest Time: " & FormatTime(CDbl(slowestTime)) & vbLf & vbCr
+            msg = msg & "Average Time: " & FormatTime(CDbl(averageTime)) & vbLf & vbCr
             Kakuroa0839.a0781 = True
             MsgBox(msg, MsgBoxStyle.Information, "Advanced Statistics")
             Kakuroa0839.a0781 = False
@@ -453,9 +453,9 @@ Partial Public Class frmKakuro
             msg = msg & "Average Score: " & averageScore & vbLf & vbCr
 
             msg = msg & "" & vbLf & vbCr
-            msg = msg & "Fastest Time: " & a0274(CDbl(fastestTime)) & vbLf & vbCr
-            msg = msg & "Slowest Time: " & a0274(CDbl(slowestTime)) & vbLf & vbCr
-            msg = msg & "Average Time: " & a0274(CDbl(averageTime)) & vbLf & vbCr
+            msg = msg & "Fastest Time: " & FormatTime(CDbl(fastestTime)) & vbLf & vbCr
+            msg = msg & "Slowest Time: " & FormatTime(CDbl(slowestTime)) & vbLf & vbCr
+            msg = msg & "Average Time: " & FormatTime(CDbl(averageTime)) & vbLf & vbCr
             Kakuroa0839.a0781 = True
             MsgBox(msg, MsgBoxStyle.Information, "Advanced Statistics")
             Kakuroa0839.a0781 = False
@@ -501,9 +501,9 @@ Partial Public Class frmKakuro
             msg = msg & "Average Score: " & averageScore & vbLf & vbCr
 
             msg = msg & "" & vbLf & vbCr
-            msg = msg & "Fastest Time: " & a0274(CDbl(fastestTime)) & vbLf & vbCr
-            msg = msg & "Slowest Time: " & a0274(CDbl(slowestTime)) & vbLf & vbCr
-            msg = msg & "Average Time: " & a0274(CDbl(averageTime)) & vbLf & vbCr
+            msg = msg & "Fastest Time: " & FormatTime(CDbl(fastestTime)) & vbLf & vbCr
+            msg = msg & "Slowest Time: " & FormatTime(CDbl(slowestTime)) & vbLf & vbCr
+            msg = msg & "Average Time: " & FormatTime(CDbl(averageTime)) & vbLf & vbCr
             Kakuroa0839.a0781 = True
             MsgBox(msg, MsgBoxStyle.Information, "Advanced Statistics")
             Kakuroa0839.a0781 = False
@@ -548,9 +548,9 @@ Partial Public Class frmKakuro
             msg = msg & "Average Score: " & averageScore & vbLf & vbCr
 
             msg = msg & "" & vbLf & vbCr
-            msg = msg & "Fastest Time: " & a0274(CDbl(fastestTime)) & vbLf & vbCr
-            msg = msg & "Slowest Time: " & a0274(CDbl(slowestTime)) & vbLf & vbCr
-            msg = msg & "Average Time: " & a0274(CDbl(averageTime)) & vbLf & vbCr
+            msg = msg & "Fastest Time: " & FormatTime(CDbl(fastestTime)) & vbLf & vbCr
+            msg = msg & "Slowest Time: " & FormatTime(CDbl(slowestTime)) & vbLf & vbCr
+            msg = msg & "Average Time: " & FormatTime(CDbl(averageTime)) & vbLf & vbCr
             Kakuroa0839.a0781 = True
             MsgBox(msg, MsgBoxStyle.Information, "Advanced Statistics")
             Kakuroa0839.a0781 = False

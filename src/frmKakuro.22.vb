@@ -52,9 +52,9 @@ Partial Public Class frmKakuro
 		varMessage = varMessage & "Worst Score: " & CStr(varWorstScore) & Chr(10) & Chr(13)
 		varMessage = varMessage & "Average Score: " & CStr(varAverageScore) & Chr(10) & Chr(13)
 		varMessage = varMessage & "" & Chr(10) & Chr(13)
-		varMessage = varMessage & "Fastest Time: " & a0274(varBestTIme) & Chr(10) & Chr(13)
-		varMessage = varMessage & "Slowest Time: " & a0274(varPrevGameTime) & Chr(10) & Chr(13)
-		varMessage = varMessage & "Average Time: " & a0274(varAverageTime) & Chr(10) & Chr(13)
+		varMessage = varMessage & "Fastest Time: " & FormatTime(varBestTIme) & Chr(10) & Chr(13)
+		varMessage = varMessage & "Slowest Time: " & FormatTime(varPrevGameTime) & Chr(10) & Chr(13)
+		varMessage = varMessage & "Average Time: " & FormatTime(varAverageTime) & Chr(10) & Chr(13)
 		
 		Kakuroa0839.a0781 = True
 		MsgBox(varMessage, 64, "Advanced Statistics")
@@ -102,9 +102,9 @@ Partial Public Class frmKakuro
 		varMessage = varMessage & "Worst Score: " & CStr(varWorstScore) & Chr(10) & Chr(13)
 		varMessage = varMessage & "Average Score: " & CStr(varAverageScore) & Chr(10) & Chr(13)
 		varMessage = varMessage & "" & Chr(10) & Chr(13)
-		varMessage = varMessage & "Fastest Time: " & a0274(varBestTIme) & Chr(10) & Chr(13)
-		varMessage = varMessage & "Slowest Time: " & a0274(varPrevGameTime) & Chr(10) & Chr(13)
-		varMessage = varMessage & "Average Time: " & a0274(varAverageTime) & Chr(10) & Chr(13)
+		varMessage = varMessage & "Fastest Time: " & FormatTime(varBestTIme) & Chr(10) & Chr(13)
+		varMessage = varMessage & "Slowest Time: " & FormatTime(varPrevGameTime) & Chr(10) & Chr(13)
+		varMessage = varMessage & "Average Time: " & FormatTime(varAverageTime) & Chr(10) & Chr(13)
 		
 		Kakuroa0839.a0781 = True
 		MsgBox(varMessage, 64, "Advanced Statistics")

@@ -154,9 +154,9 @@ Namespace Kakuro.Tests
             Click(form, "a0036")
             Assert.NotEqual(withScore, shown())
 
-            Assert.Equal("00:01:02:05", CStr(CallMethod(form, "a0274", 3725.0)))
+            Assert.Equal("00:01:02:05", CStr(CallMethod(form, "FormatTime", 3725.0)))
             SetMember(form, "Kakuroa0839", "a0840", False)
-            Assert.Equal("01:02:05", CStr(CallMethod(form, "a0274", 3725.0)))
+            Assert.Equal("01:02:05", CStr(CallMethod(form, "FormatTime", 3725.0)))
             SetField(form, "a0879", 1234.0)
             Assert.Equal("0001234", CStr(CallMethod(form, "FormatScore")))
         End Sub
