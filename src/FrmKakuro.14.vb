@@ -111,7 +111,7 @@ Partial Public Class frmKakuro
                 a0954.DrawString("Result " & a1031 & "/" & a1030, a0912, a0837, 113, 1)
             End If
 
-            a0146.Image = a0955
+            StatusPanel.Image = a0955
 
         Catch e As Exception
             MsgBox("Error: Display Media Panel")

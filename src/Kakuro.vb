@@ -66,7 +66,7 @@ Partial Public Class frmKakuro
             Dim a0787 As Double
             Dim a0788 As Double
             Dim a0789 As Double
-            Dim Disablea0146ExceptForTimerButton As Boolean
+            Dim DisableStatusPanelExceptForTimerButton As Boolean
             Dim a0791 As Boolean
             Dim a0792 As Integer
             Dim a0793 As Boolean 'if picture was modified

@@ -99,10 +99,10 @@ Partial Public Class frmKakuro
 				a0141.Left = 38 : a0141.Top = 187 : a0141.Width = 164 : a0141.Height = 22
 			End If
 			If Display.Landscape = True Then
-				a0146.Width = 125 : a0146.Height = 125
+				StatusPanel.Width = 125 : StatusPanel.Height = 125
 			Else
 				' notification images are 240 * 32
-				a0146.Width = 240 : a0146.Height = 32
+				StatusPanel.Width = 240 : StatusPanel.Height = 32
 			End If
 		Catch ex As Exception
 			Kakuroa0839.a0781 = True

@@ -455,7 +455,7 @@ Partial Public Class frmKakuro
                     a0954.DrawString(FormatScore(), a0961, a0834, 147, 0)
                 End If
             End If
-            Me.a0146.Image = a0955
+            Me.StatusPanel.Image = a0955
         End If
     End Sub
 

@@ -261,29 +261,29 @@ Partial Public Class frmKakuro
     End Sub
 
     ''' <summary>
-    ''' a0586 is 1-based (1..9). The vertical bars sit on the cell's left edge and one pitch to the
+    ''' CursorCell is 1-based (1..9). The vertical bars sit on the cell's left edge and one pitch to the
     ''' right, and the horizontal bars on its top edge and one pitch down. Example, landscape with X
     ''' = 3: Left = 10 + 2 × 18 = 46.
     ''' </summary>
     Private Sub a0426()
         If Display.Landscape = True Then
-            a0147.Left = 10 + (a0586.X - 1) * 18
-            a0147.Top = 10 + (a0586.Y - 1) * 18
-            a0149.Left = 10 + (a0586.X - 1) * 18
-            a0149.Top = 10 + (a0586.Y - 1) * 18
-            a0150.Left = 28 + (a0586.X - 1) * 18
-            a0150.Top = 10 + (a0586.Y - 1) * 18
-            a0148.Left = 10 + (a0586.X - 1) * 18
-            a0148.Top = 28 + (a0586.Y - 1) * 18
+            a0147.Left = 10 + (CursorCell.X - 1) * 18
+            a0147.Top = 10 + (CursorCell.Y - 1) * 18
+            a0149.Left = 10 + (CursorCell.X - 1) * 18
+            a0149.Top = 10 + (CursorCell.Y - 1) * 18
+            a0150.Left = 28 + (CursorCell.X - 1) * 18
+            a0150.Top = 10 + (CursorCell.Y - 1) * 18
+            a0148.Left = 10 + (CursorCell.X - 1) * 18
+            a0148.Top = 28 + (CursorCell.Y - 1) * 18
         Else
-            a0147.Left = 0 + (a0586.X - 1) * 26
-            a0147.Top = 0 + (a0586.Y - 1) * 26
-            a0149.Left = 0 + (a0586.X - 1) * 26
-            a0149.Top = 0 + (a0586.Y - 1) * 26
-            a0150.Left = 27 + (a0586.X - 1) * 26
-            a0150.Top = 0 + (a0586.Y - 1) * 26
-            a0148.Left = 0 + (a0586.X - 1) * 26
-            a0148.Top = 27 + (a0586.Y - 1) * 26
+            a0147.Left = 0 + (CursorCell.X - 1) * 26
+            a0147.Top = 0 + (CursorCell.Y - 1) * 26
+            a0149.Left = 0 + (CursorCell.X - 1) * 26
+            a0149.Top = 0 + (CursorCell.Y - 1) * 26
+            a0150.Left = 27 + (CursorCell.X - 1) * 26
+            a0150.Top = 0 + (CursorCell.Y - 1) * 26
+            a0148.Left = 0 + (CursorCell.X - 1) * 26
+            a0148.Top = 27 + (CursorCell.Y - 1) * 26
         End If
 
     End Sub
@@ -354,7 +354,7 @@ Partial Public Class frmKakuro
 
                     ' a0500 is called before a0732 is flipped, so it sees the mode that was active
                     ' when Enter was pressed.
-                    a0500(a0586.X, a0586.Y)
+                    a0500(CursorCell.X, CursorCell.Y)
                     If Kakuroa0839.a0732 Then
                         Kakuroa0839.a0732 = False
                     Else
@@ -386,11 +386,11 @@ Partial Public Class frmKakuro
                     End If
                     ' Moves are clamped to the 9×9 grid, so pressing a key at an edge does
                     ' nothing.
-                    If a0586.Y > 1 Then
-                        a0586.Y = a0586.Y - 1
+                    If CursorCell.Y > 1 Then
+                        CursorCell.Y = CursorCell.Y - 1
                     End If
 
-                    a0500(a0586.X, a0586.Y)
+                    a0500(CursorCell.X, CursorCell.Y)
 
                     ' Reposition
                     a0426()
@@ -416,11 +416,11 @@ Partial Public Class frmKakuro
                         Kakuroa0839.a0773 = False
                         a0245()
                     End If
-                    If a0586.Y < 9 Then
-                        a0586.Y = a0586.Y + 1
+                    If CursorCell.Y < 9 Then
+                        CursorCell.Y = CursorCell.Y + 1
                     End If
 
-                    a0500(a0586.X, a0586.Y)
+                    a0500(CursorCell.X, CursorCell.Y)
 
                     ' Reposition
                     a0426()
@@ -445,11 +445,11 @@ Partial Public Class frmKakuro
                         Kakuroa0839.a0773 = False
                         a0245()
                     End If
-                    If a0586.X > 1 Then
-                        a0586.X = a0586.X - 1
+                    If CursorCell.X > 1 Then
+                        CursorCell.X = CursorCell.X - 1
                     End If
 
-                    a0500(a0586.X, a0586.Y)
+                    a0500(CursorCell.X, CursorCell.Y)
 
                     ' Reposition
                     a0426()
@@ -474,11 +474,11 @@ Partial Public Class frmKakuro
                         Kakuroa0839.a0773 = False
                         a0245()
                     End If
-                    If a0586.X < 9 Then
-                        a0586.X = a0586.X + 1
+                    If CursorCell.X < 9 Then
+                        CursorCell.X = CursorCell.X + 1
                     End If
 
-                    a0500(a0586.X, a0586.Y)
+                    a0500(CursorCell.X, CursorCell.Y)
 
                     ' Reposition
                     a0426()

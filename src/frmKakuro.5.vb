@@ -31,9 +31,9 @@ Partial Public Class frmKakuro
         a0270()
         a0560()
 
-        a0586.X = 1
-        a0586.Y = 1
-        a0500(a0586.X, a0586.Y)
+        CursorCell.X = 1
+        CursorCell.Y = 1
+        a0500(CursorCell.X, CursorCell.Y)
         a0426()
         a0881 = Now
         tmrClock.Enabled = True

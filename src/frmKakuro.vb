@@ -215,7 +215,7 @@ Partial Public Class frmKakuro
     Friend WithEvents a0159 As System.Windows.Forms.MenuItem
     Friend WithEvents picBoard As System.Windows.Forms.PictureBox
     Friend WithEvents a0147 As System.Windows.Forms.PictureBox
-    Friend WithEvents a0146 As System.Windows.Forms.PictureBox
+    Friend WithEvents StatusPanel As System.Windows.Forms.PictureBox
     Friend WithEvents a0145 As System.Windows.Forms.Panel
     Friend WithEvents a0154 As System.Windows.Forms.MenuItem
 
@@ -267,7 +267,7 @@ Partial Public Class frmKakuro
     Private a0584 As String
     Private a0585 As Boolean
 
-    Private a0586 As sele
+    Private CursorCell As sele
 
     Private a0588 As Boolean
 

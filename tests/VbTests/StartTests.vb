@@ -24,7 +24,7 @@ Namespace Kakuro.Tests
 
             Dim cell = FirstWhite(form)
             MoveTo(form, cell.X, cell.Y)
-            Dim cursor = GetField(form, "a0586")
+            Dim cursor = GetField(form, "CursorCell")
             Assert.Equal(cell.X, CInt(GetField(cursor, "X")))
             Type(form, "5"c)
             Assert.Equal(5, Cells(form)(cell.X, cell.Y))
@@ -137,10 +137,10 @@ Namespace Kakuro.Tests
             CallMethod(form, "tmrClock_Tick", form, EventArgs.Empty)
             Assert.InRange(CDbl(GetField(form, "dblTIME")) - before, 5, 6)
             Assert.Equal(score - 1, CDbl(GetField(form, "a0879")))
-            Assert.Same(GetField(form, "a0955"), CType(GetField(form, "a0146"), PictureBox).Image)
+            Assert.Same(GetField(form, "a0955"), CType(GetField(form, "StatusPanel"), PictureBox).Image)
 
             ' The score and its badge are drawn below the time line, in the part of the image the panel shows.
-            Dim panel = CType(GetField(form, "a0146"), PictureBox)
+            Dim panel = CType(GetField(form, "StatusPanel"), PictureBox)
             Dim shown = Function()
                             Dim pixels As New List(Of Integer)
                             For x = 0 To panel.Width - 1
