@@ -777,7 +777,7 @@ Partial Public Class frmKakuro
 
 
     ''' <summary>
-    ''' Each skin handler calls SetSkinsNoDraw with its item number, then GetTotal and a0245 in that order.
+    ''' Each skin handler calls SetSkinsNoDraw with its item number, then GetTotal and RedrawBoard in that order.
     ''' </summary>
     Private Sub a0469(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
@@ -789,7 +789,7 @@ Partial Public Class frmKakuro
 
 
         GetTotal()
-        a0245()
+        RedrawBoard()
 
     End Sub
     Private Sub a0470(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -801,7 +801,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(2)
 
         GetTotal()
-        a0245()
+        RedrawBoard()
 
     End Sub
     Private Sub a0471(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -813,7 +813,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(3)
 
         GetTotal()
-        a0245()
+        RedrawBoard()
 
     End Sub
     Private Sub a0315(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -826,7 +826,7 @@ Partial Public Class frmKakuro
 
 
         GetTotal()
-        a0245()
+        RedrawBoard()
 
     End Sub
     Private Sub a0316(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -838,7 +838,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(5)
 
         GetTotal()
-        a0245()
+        RedrawBoard()
     End Sub
     Private Sub a0317(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
@@ -849,7 +849,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(6)
 
         GetTotal()
-        a0245()
+        RedrawBoard()
     End Sub
     Private Sub a0318(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
@@ -860,7 +860,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(7)
 
         GetTotal()
-        a0245()
+        RedrawBoard()
     End Sub
     Private Sub a0319(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
@@ -872,7 +872,7 @@ Partial Public Class frmKakuro
 
 
         GetTotal()
-        a0245()
+        RedrawBoard()
     End Sub
     Private Sub a0320(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
@@ -884,7 +884,7 @@ Partial Public Class frmKakuro
 
 
         GetTotal()
-        a0245()
+        RedrawBoard()
     End Sub
     Private Sub a0321(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
@@ -895,7 +895,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(10)
 
         GetTotal()
-        a0245()
+        RedrawBoard()
     End Sub
     Private Sub a0322(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
@@ -906,7 +906,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(11)
 
         GetTotal()
-        a0245()
+        RedrawBoard()
     End Sub
     Private Sub a0323(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
@@ -917,7 +917,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(12)
 
         GetTotal()
-        a0245()
+        RedrawBoard()
     End Sub
     Private Sub a0324(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
@@ -928,7 +928,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(13)
 
         GetTotal()
-        a0245()
+        RedrawBoard()
     End Sub
     Private Sub a0325(ByVal sender As Object, ByVal e As System.EventArgs)
         If m_bHintAnimation = True Or m_bIgnoreClick = True Then Exit Sub
@@ -939,7 +939,7 @@ Partial Public Class frmKakuro
         SetSkinsNoDraw(14)
 
         GetTotal()
-        a0245()
+        RedrawBoard()
     End Sub
 
 

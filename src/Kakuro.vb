@@ -452,9 +452,9 @@ Partial Public Class frmKakuro
                     MsgBox("This Kakuro is over. Please create a new one.", 48 + 0, "Kakuro")
                     Kakuroa0839.a0781 = False
                 Else
-                    ' a0773 is cleared before a0245 runs, so a0245 is called once, on the first
+                    ' a0773 is cleared before RedrawBoard runs, so RedrawBoard is called once, on the first
                     ' accepted key after the flag was set.
-                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : a0245()
+                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : RedrawBoard()
                     a0495()
                 End If
             ' Each digit also has a letter, so it can be typed without a number row. W E R give 1
@@ -472,7 +472,7 @@ Partial Public Class frmKakuro
                     MsgBox("This Kakuro is over. Please create a new one.", 48 + 0, "Kakuro")
                     Kakuroa0839.a0781 = False
                 Else
-                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : a0245()
+                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : RedrawBoard()
                     a0499(1)
                 End If
             Case "2"c, "E"c, "e"c
@@ -487,7 +487,7 @@ Partial Public Class frmKakuro
                     MsgBox("This Kakuro is over. Please create a new one.", 48 + 0, "Kakuro")
                     Kakuroa0839.a0781 = False
                 Else
-                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : a0245()
+                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : RedrawBoard()
                     a0499(2)
                 End If
             Case "3"c, "R"c, "r"c
@@ -502,7 +502,7 @@ Partial Public Class frmKakuro
                     MsgBox("This Kakuro is over. Please create a new one.", 48 + 0, "Kakuro")
                     Kakuroa0839.a0781 = False
                 Else
-                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : a0245()
+                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : RedrawBoard()
                     a0499(3)
                 End If
             Case "4"c, "S"c, "s"c
@@ -517,7 +517,7 @@ Partial Public Class frmKakuro
                     MsgBox("This Kakuro is over. Please create a new one.", 48 + 0, "Kakuro")
                     Kakuroa0839.a0781 = False
                 Else
-                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : a0245()
+                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : RedrawBoard()
                     a0499(4)
                 End If
             Case "5"c, "D"c, "d"c
@@ -532,7 +532,7 @@ Partial Public Class frmKakuro
                     MsgBox("This Kakuro is over. Please create a new one.", 48 + 0, "Kakuro")
                     Kakuroa0839.a0781 = False
                 Else
-                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : a0245()
+                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : RedrawBoard()
                     a0499(5)
                 End If
             Case "6"c, "F"c, "f"c
@@ -547,7 +547,7 @@ Partial Public Class frmKakuro
                     MsgBox("This Kakuro is over. Please create a new one.", 48 + 0, "Kakuro")
                     Kakuroa0839.a0781 = False
                 Else
-                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : a0245()
+                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : RedrawBoard()
                     a0499(6)
                 End If
             Case "7"c, "Z"c, "z"c
@@ -562,7 +562,7 @@ Partial Public Class frmKakuro
                     MsgBox("This Kakuro is over. Please create a new one.", 48 + 0, "Kakuro")
                     Kakuroa0839.a0781 = False
                 Else
-                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : a0245()
+                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : RedrawBoard()
                     a0499(7)
                 End If
             Case "8"c, "X"c, "x"c
@@ -577,7 +577,7 @@ Partial Public Class frmKakuro
                     MsgBox("This Kakuro is over. Please create a new one.", 48 + 0, "Kakuro")
                     Kakuroa0839.a0781 = False
                 Else
-                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : a0245()
+                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : RedrawBoard()
                     a0499(8)
                 End If
             Case "9"c, "C"c, "c"c
@@ -592,7 +592,7 @@ Partial Public Class frmKakuro
                     MsgBox("This Kakuro is over. Please create a new one.", 48 + 0, "Kakuro")
                     Kakuroa0839.a0781 = False
                 Else
-                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : a0245()
+                    If Kakuroa0839.a0773 = True Then Kakuroa0839.a0773 = False : RedrawBoard()
                     a0499(9)
                 End If
         End Select
@@ -684,19 +684,19 @@ Partial Public Class frmKakuro
     End Sub
 
     ''' <summary>
-    ''' Opening or clicking this menu stops tmrHintPlayback, starts tmrClock and calls a0245 every time, without
+    ''' Opening or clicking this menu stops tmrHintPlayback, starts tmrClock and calls RedrawBoard every time, without
     ''' the a0773 check that KeyPress applies.
     ''' </summary>
     Private Sub a0206_Popup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a0206.Popup
         tmrHintPlayback.Enabled = False
         tmrClock.Enabled = True
-        a0245()
+        RedrawBoard()
     End Sub
 
     Private Sub a0206_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a0206.Click
         tmrHintPlayback.Enabled = False
         tmrClock.Enabled = True
-        a0245()
+        RedrawBoard()
     End Sub
 
     Private Sub a0079_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a0079.Click

@@ -117,7 +117,7 @@ Partial Public Class frmKakuro
 		If flgAlternateBranding = True Then a0140.Text = strAlternate
 	End Sub
 
-	Private Sub a0245()
+	Private Sub RedrawBoard()
 		' Order matters: the background is drawn first so the cells are painted on top of it.
 		a0246()
 		a0247()

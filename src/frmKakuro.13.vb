@@ -347,7 +347,7 @@ Partial Public Class frmKakuro
     ''' <summary>
     ''' While hints play back (tmrHintPlayback running), the media panel is shown; otherwise time and score.
     ''' </summary>
-    Private Sub a0270()
+    Private Sub DrawStatus()
         ClearStatus()
         If tmrHintPlayback.Enabled = True Then
             Call initMediaPanel()

@@ -24,7 +24,7 @@ Partial Public Class frmKakuro
             ' The totals and board are redrawn after the background change, so GraphicalHints uses
             ' the new board background and a0987.
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -39,7 +39,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(16)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -54,7 +54,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(17)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -69,7 +69,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(18)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -84,7 +84,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(19)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -99,7 +99,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(20)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -114,7 +114,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(21)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -129,7 +129,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(22)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -144,7 +144,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(23)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -159,7 +159,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(24)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -174,7 +174,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(25)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -189,7 +189,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(26)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -204,7 +204,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(27)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -219,7 +219,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(28)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -234,7 +234,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(29)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -249,7 +249,7 @@ Partial Public Class frmKakuro
 
             SetSkinsNoDraw(30)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -268,7 +268,7 @@ Partial Public Class frmKakuro
             ' Runs after SetSkins so the board is redrawn with the borders just cut from the new
             ' sheet.
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -281,7 +281,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(2)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -294,7 +294,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(3)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -307,7 +307,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(4)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -320,7 +320,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(5)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -333,7 +333,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(6)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -346,7 +346,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(7)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -359,7 +359,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(8)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -372,7 +372,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(9)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -385,7 +385,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(10)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -398,7 +398,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(11)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -411,7 +411,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(12)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -424,7 +424,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(13)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -437,7 +437,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(14)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -450,7 +450,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(15)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -463,7 +463,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(16)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -476,7 +476,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(17)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -489,7 +489,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(18)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -502,7 +502,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(19)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -515,7 +515,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(20)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -528,7 +528,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(21)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -541,7 +541,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(22)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -554,7 +554,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(23)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -567,7 +567,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(24)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -580,7 +580,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(25)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -593,7 +593,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(26)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -606,7 +606,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(27)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -619,7 +619,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(28)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -632,7 +632,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(29)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -645,7 +645,7 @@ Partial Public Class frmKakuro
             m_bIgnoreClick = True
             SetSkins(30)
             GetTotal()
-            a0245()
+            RedrawBoard()
 
         End If
     End Sub
@@ -668,7 +668,7 @@ Partial Public Class frmKakuro
         ChecksOff_Skins()
         SetPicMenuCheck()
         ' The Number Styles handlers do not redraw, so the board is redrawn here.
-        a0245()
+        RedrawBoard()
     End Sub
 
     ''' <summary>

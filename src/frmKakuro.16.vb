@@ -235,7 +235,7 @@ Partial Public Class frmKakuro
         a0592 = CInt(Rnd() * 29999 + 1)
         ' a0399 reads ia0890, so the draws above must come first.
         a0399()
-        a0245()
+        RedrawBoard()
         Cursor.Current = Cursors.Default
         m_bIgnoreClick = False
         flga0891 = True

@@ -220,7 +220,7 @@ Partial Public Class frmKakuro
         ' This is updated even while paused, so time spent paused is never added on the next tick.
         a0881 = a0880
 
-        a0270()
+        DrawStatus()
     End Sub
 
     Private Sub frmKakuro_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
@@ -346,10 +346,10 @@ Partial Public Class frmKakuro
                     MsgBox("This Kakuro is over. Please create a new one.", MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "Kakuro")
                     Kakuroa0839.a0781 = False
                 Else
-                    ' A pending a0245 call runs once, before the cursor moves.
+                    ' A pending RedrawBoard call runs once, before the cursor moves.
                     If Kakuroa0839.a0773 Then
                         Kakuroa0839.a0773 = False
-                        a0245()
+                        RedrawBoard()
                     End If
 
                     ' a0500 is called before a0732 is flipped, so it sees the mode that was active
@@ -382,7 +382,7 @@ Partial Public Class frmKakuro
                 Else
                     If Kakuroa0839.a0773 Then
                         Kakuroa0839.a0773 = False
-                        a0245()
+                        RedrawBoard()
                     End If
                     ' Moves are clamped to the 9×9 grid, so pressing a key at an edge does
                     ' nothing.
@@ -414,7 +414,7 @@ Partial Public Class frmKakuro
                 Else
                     If Kakuroa0839.a0773 Then
                         Kakuroa0839.a0773 = False
-                        a0245()
+                        RedrawBoard()
                     End If
                     If CursorCell.Y < 9 Then
                         CursorCell.Y = CursorCell.Y + 1
@@ -443,7 +443,7 @@ Partial Public Class frmKakuro
                 Else
                     If Kakuroa0839.a0773 Then
                         Kakuroa0839.a0773 = False
-                        a0245()
+                        RedrawBoard()
                     End If
                     If CursorCell.X > 1 Then
                         CursorCell.X = CursorCell.X - 1
@@ -472,7 +472,7 @@ Partial Public Class frmKakuro
                 Else
                     If Kakuroa0839.a0773 Then
                         Kakuroa0839.a0773 = False
-                        a0245()
+                        RedrawBoard()
                     End If
                     If CursorCell.X < 9 Then
                         CursorCell.X = CursorCell.X + 1
@@ -493,7 +493,7 @@ Partial Public Class frmKakuro
         a0964 = a0831.MeasureString(CStr(a1009.Cell), a0944)
         m_bIgnoreClick = True
         ' a0963 steps 0..6: even values draw the cell, odd values blank it, and 6 stops the timer.
-        ' That gives three blinks before a0245 redraws.
+        ' That gives three blinks before RedrawBoard redraws.
         Select Case a0963
             Case 0, 2, 4 ' Show
                 If a1009.Type = "NUMBER" Then
@@ -533,7 +533,7 @@ Partial Public Class frmKakuro
                 ' Stop the blink timer
                 a0021.Enabled = False
                 m_bIgnoreClick = False
-                a0245()
+                RedrawBoard()
         End Select
 
         ' a0963 still increments after step 6, but the timer is off by then, so no further case

@@ -191,13 +191,13 @@ Partial Public Class frmKakuro
         End Select
 
 
-        a0245()
+        RedrawBoard()
 
         If a1029(a1031).a0740 Then
             a0491()
         End If
 
-        a0270()
+        DrawStatus()
 
 
         ' A step can change up to eight cells. Each block holds an enable flag, a colour name, X

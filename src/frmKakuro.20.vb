@@ -771,7 +771,7 @@ Partial Public Class frmKakuro
             a0262("", "STANDARD")
             a0977(intKeypada0501, intKeypada0502) = 0
             a0886(intKeypada0501, intKeypada0502) = 0
-            a0245()
+            RedrawBoard()
         Else 'Candidate Grid = Remove All
             a0262("", "CANDIDATE")
             ' Slot 0 of the third index is left alone, because candidates use slots 1 to 9.
@@ -784,7 +784,7 @@ Partial Public Class frmKakuro
             a0887(intKeypada0501, intKeypada0502, 7) = 0
             a0887(intKeypada0501, intKeypada0502, 8) = 0
             a0887(intKeypada0501, intKeypada0502, 9) = 0
-            a0245()
+            RedrawBoard()
         End If
 
     End Sub
@@ -840,7 +840,7 @@ Partial Public Class frmKakuro
             ' a0886 records a0391a0888elected with each entered digit and is reset to 0 when the
             ' cell is cleared.
             a0886(intKeypada0501, intKeypada0502) = a0391a0888elected
-            a0245()
+            RedrawBoard()
             'Pressure sensitive check key pad and entry
             a0496(intKeypada0501, intKeypada0502)
         Else 'Candidate Grid
@@ -851,7 +851,7 @@ Partial Public Class frmKakuro
             Else
                 a0887(intKeypada0501, intKeypada0502, iNum) = 1
             End If
-            a0245()
+            RedrawBoard()
         End If
     End Sub
 

@@ -84,8 +84,8 @@ Partial Public Class frmKakuro
                 Kakuroa0839.a0781 = False
                 m_bIgnoreClick = False
             Else
-                ' a0245 runs before the undo as well as inside a0503 after it.
-                a0245()
+                ' RedrawBoard runs before the undo as well as inside a0503 after it.
+                RedrawBoard()
                 a0503(True) ' True here to enable sound
                 m_bIgnoreClick = False
             End If
@@ -109,7 +109,7 @@ Partial Public Class frmKakuro
             Exit Sub
         End If
 
-        ' a0958 stays True for the whole restore, including the a0245 call below, and is only
+        ' a0958 stays True for the whole restore, including the RedrawBoard call below, and is only
         ' cleared after it returns.
         a0958 = True
         With Undo(a0952)
@@ -184,7 +184,7 @@ Partial Public Class frmKakuro
             End Select
         End With
 
-        a0245()
+        RedrawBoard()
         a0958 = False
 
     End Sub
@@ -192,18 +192,18 @@ Partial Public Class frmKakuro
 
 #Region "Scoring and Stats Event Handlers"
     Private Sub a0041_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a0041.Click
-        ' The same order is used before every score or rating box: tmrHintPlayback off, tmrClock on, then a0245
+        ' The same order is used before every score or rating box: tmrHintPlayback off, tmrClock on, then RedrawBoard
         ' before the message is shown.
         tmrHintPlayback.Enabled = False
         tmrClock.Enabled = True
-        a0245()
+        RedrawBoard()
         a0505()
     End Sub
 
     Private Sub a0042_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a0042.Click
         tmrHintPlayback.Enabled = False
         tmrClock.Enabled = True
-        a0245()
+        RedrawBoard()
         a0506()
     End Sub
 

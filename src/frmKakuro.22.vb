@@ -370,8 +370,8 @@ Partial Public Class frmKakuro
 			a0225()
 		End If
 		
-		' a0270 runs after either branch, once the new a0686 value has been stored.
-		Call a0270()
+		' DrawStatus runs after either branch, once the new a0686 value has been stored.
+		Call DrawStatus()
 	End Sub
 	
     Private Sub a0036_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0036.Click
@@ -389,8 +389,8 @@ Partial Public Class frmKakuro
 			a0225()
 		End If
 		
-		' a0270 runs after either branch, once a0687 has been stored.
-		Call a0270()
+		' DrawStatus runs after either branch, once a0687 has been stored.
+		Call DrawStatus()
 	End Sub
 	
     Private Sub a0037_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles a0037.Click
@@ -858,7 +858,7 @@ Partial Public Class frmKakuro
                 If a0976(d, f) = 0 And a0977(d, f) = digit Then a0886(d, f) = item.Index + 1
             Next
         Next
-        a0245()
+        RedrawBoard()
         m_bIgnoreClick = False
     End Sub
 
@@ -876,7 +876,7 @@ Partial Public Class frmKakuro
                 a0887(d, f, n) = 0
             Next
         Next
-        a0245()
+        RedrawBoard()
     End Sub
 
     ''' <summary>
@@ -890,13 +890,13 @@ Partial Public Class frmKakuro
                 If a0976(d, f) = 0 Then a0977(d, f) = 0 : a0886(d, f) = 0
             Next
         Next
-        a0245()
+        RedrawBoard()
     End Sub
 
     Private Sub a0524()
         a0262("", "CANDIDATE")
         a0398()
-        a0245()
+        RedrawBoard()
     End Sub
 
     ' Clear Numbers by Color: the colour codes of a0886 are 1 Dark Gray, 2 Red, 3 Orange,
@@ -933,7 +933,7 @@ Partial Public Class frmKakuro
                 If a0976(d, f) = 0 And a0977(d, f) > 0 And a0886(d, f) = colour Then a0977(d, f) = 0 : a0886(d, f) = 0
             Next
         Next
-        a0245()
+        RedrawBoard()
     End Sub
 
     ''' <summary>
@@ -947,7 +947,7 @@ Partial Public Class frmKakuro
                 If a0976(d, f) = 0 And a0977(d, f) = n Then a0977(d, f) = 0 : a0886(d, f) = 0
             Next
         Next
-        a0245()
+        RedrawBoard()
     End Sub
  End Class
 End Namespace

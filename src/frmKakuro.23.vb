@@ -72,7 +72,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
         End If
 
         If WithValues Then
-            a0245()
+            RedrawBoard()
             a0533("Hint", 0)
         Else
             Kakuroa0839.a0781 = True
@@ -245,7 +245,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
         Next i
 
         If found Then
-            a0245()
+            RedrawBoard()
             a0533("Hint", 0)
         Else
             Kakuroa0839.a0781 = True
@@ -378,7 +378,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
             Kakuroa0839.a0781 = False
             Exit Sub
         End If
-        a0245()
+        RedrawBoard()
         For i = 1 To 9
             For j = 1 To 9
                 If a0976(i, j) = 0 And a0977(i, j) > 0 And a0977(i, j) <> a0891Kakuro(i, j) Then
@@ -413,7 +413,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
         a0226()
         a0567.a0695 = "1"
         a0225()
-        a0270()
+        DrawStatus()
     End Sub
 
 #End Region
@@ -429,8 +429,8 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
             m_bIgnoreClick = False
             a0552()
         Else
-            ' On failure a0245 still runs before the message.
-            a0245()
+            ' On failure RedrawBoard still runs before the message.
+            RedrawBoard()
             Kakuroa0839.a0781 = True
             MsgBox( _
                     "No Unique Combos were found.", _
@@ -452,7 +452,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
             m_bIgnoreClick = False
             a0552()
         Else
-            a0245()
+            RedrawBoard()
             Kakuroa0839.a0781 = True
             MsgBox( _
                     "No Naked Singles were found.", _

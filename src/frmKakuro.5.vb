@@ -27,8 +27,8 @@ Partial Public Class frmKakuro
 
         a0260()
         GetTotal()
-        a0245()
-        a0270()
+        RedrawBoard()
+        DrawStatus()
         a0560()
 
         CursorCell.X = 1
