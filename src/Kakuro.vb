@@ -46,8 +46,8 @@ Partial Public Class frmKakuro
             Dim a0841 As Boolean 'exit pressed, exiting
             Dim a0842 As Boolean 'go ahead showing mes always
             Dim a0843 As Integer 'picture was edited
-            Dim a0844 As String ' current folder
-            Dim a0845 As String 'user answered to save the file ?
+            Dim ForegroundNumbers As String ' file name of the digit sheet in Skins
+            Dim Background As String ' file name of the background sheet in Skins
             Dim a0772 As Boolean 'timer submenu checked
             Dim a0773 As Boolean 'if the timer is clicked and that is the first click...to save current time......need because we change language and the current time must be this new time
             Dim a0774 As Boolean 'kakuro name is imported from file and then + 2 to current folder

@@ -243,8 +243,8 @@ Partial Public Class frmKakuro
             a0879 = CType(a0567.a0667, Double)
             a0863 = CType(a0567.a0594, Double)
             Kakuroa0839.a0789 = CType(a0567.a0692, Double)
-            Kakuroa0839.a0844 = a0567.a0688
-            Kakuroa0839.a0845 = a0567.a0593
+            Kakuroa0839.ForegroundNumbers = a0567.a0688
+            Kakuroa0839.Background = a0567.a0593
         Catch ex As Exception
             MsgBox("a0261 Error 1:" & ex.Message)
         End Try

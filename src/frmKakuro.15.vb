@@ -658,7 +658,7 @@ Partial Public Class frmKakuro
         a0226()
         a0567.a0688 = strPic
         a0225()
-        Kakuroa0839.a0844 = strPic
+        Kakuroa0839.ForegroundNumbers = strPic
         a0225()
         ' The numbers menu is cleared before a1006(iNum) is ticked. A is cleared before
         ' SetPicMenuCheck re-ticks a matching set.
@@ -706,8 +706,8 @@ Partial Public Class frmKakuro
         ChecksOff_Numbers()
         ChecksOff_Skins()
 
-        Kakuroa0839.a0844 = strPic
-        Kakuroa0839.a0845 = strBackground
+        Kakuroa0839.ForegroundNumbers = strPic
+        Kakuroa0839.Background = strBackground
 
         ' Both file names are already stored in a0567 and Kakuroa0839 before the images load.
         Call BitmapBackground(AppFolder & "/Skins/" & strBackground)
@@ -728,7 +728,7 @@ Partial Public Class frmKakuro
         Dim strBackground As String
 
         strBackground = "Background" & a1007(iNum).Text & ".gif"
-        Kakuroa0839.a0845 = strBackground
+        Kakuroa0839.Background = strBackground
 
         a0226()
         a0567.a0593 = strBackground
@@ -870,23 +870,23 @@ Partial Public Class frmKakuro
     Private Sub SetPicMenuCheck()
         Dim I As Integer
         Dim intLen As Integer
-        intLen = Len(Kakuroa0839.a0845) 'Determine The Total Length Of Background.gif
+        intLen = Len(Kakuroa0839.Background) 'Determine The Total Length Of Background.gif
         ' This local B hides the form's B menu array for the rest of the method, so the menu loop
         ' below has to go through Me.A.
         Dim B As String 'Extract B Which Is The Name Of The Menu Item To Be Checked Off.
         ' "Background" is 10 characters and ".gif" is 4, so the name starts at character 11 and is
         ' 14 shorter than the file name. For example, "BackgroundBlue.gif" has 18 characters and
         ' gives Mid(, 11, 4) = "Blue".
-        B = Mid(Kakuroa0839.a0845, 11, intLen - 14) 'Extract B
-        intLen = Len(Kakuroa0839.a0844)
+        B = Mid(Kakuroa0839.Background, 11, intLen - 14) 'Extract B
+        intLen = Len(Kakuroa0839.ForegroundNumbers)
         Dim C As String
         ' "ForegroundNumbers" is 17 characters, so the name starts at 18 and is 21 shorter than
         ' the file name. "ForegroundPictures" below is one longer, giving 19 and 22.
-        If Mid(Kakuroa0839.a0844, 1, 17) = "ForegroundNumbers" Then
-            C = Mid(Kakuroa0839.a0844, 18, intLen - 21)
+        If Mid(Kakuroa0839.ForegroundNumbers, 1, 17) = "ForegroundNumbers" Then
+            C = Mid(Kakuroa0839.ForegroundNumbers, 18, intLen - 21)
         End If
-        If Mid(Kakuroa0839.a0844, 1, 18) = "ForegroundPictures" Then
-            C = Mid(Kakuroa0839.a0844, 19, intLen - 22)
+        If Mid(Kakuroa0839.ForegroundNumbers, 1, 18) = "ForegroundPictures" Then
+            C = Mid(Kakuroa0839.ForegroundNumbers, 19, intLen - 22)
         End If
         ' An A entry is ticked only when background and foreground carry the same set name. For a
         ' mixed choice this method ticks nothing.

@@ -172,12 +172,12 @@ Partial Public Class frmKakuro
     Private Sub SetNumberMenuCheck()
         Dim index As Integer
         Dim lenFG As Integer
-        lenFG = Len(Kakuroa0839.a0844)
-        If Mid(Kakuroa0839.a0844, 1, 17) = "ForegroundNumbers" Then
+        lenFG = Len(Kakuroa0839.ForegroundNumbers)
+        If Mid(Kakuroa0839.ForegroundNumbers, 1, 17) = "ForegroundNumbers" Then
             Dim menuText As String
             ' Skips the 17-character prefix and drops the last 4 characters. A value of 17 to 20
             ' characters makes the length negative, which Mid rejects.
-            menuText = Mid(Kakuroa0839.a0844, 18, lenFG - 21)
+            menuText = Mid(Kakuroa0839.ForegroundNumbers, 18, lenFG - 21)
             For index = 1 To 30
                 ' Only the first match among entries 1 to 30 is checked. Entries already checked
                 ' are not cleared, and a miss checks nothing.
@@ -188,11 +188,11 @@ Partial Public Class frmKakuro
     Private Sub SetSkinMenuCheck()
         Dim index As Integer
         Dim lenBG As Integer
-        lenBG = Len(Kakuroa0839.a0845)
+        lenBG = Len(Kakuroa0839.Background)
         Dim menuText As String
         ' Skips the first 10 characters without testing them and drops the last 4. Below 14
         ' characters the length is negative.
-        menuText = Mid(Kakuroa0839.a0845, 11, lenBG - 14)
+        menuText = Mid(Kakuroa0839.Background, 11, lenBG - 14)
         For index = 1 To 30
             ' Entries 1 to 30 are read, so a1007 needs at least 31 slots.
             If a1007(index).Text = menuText Then a1007(index).Checked = True : Exit For

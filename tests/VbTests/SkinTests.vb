@@ -23,7 +23,7 @@ Namespace Kakuro.Tests
 
             form = Start()
             Assert.True(Pick(form, "a1006", "Plain").Checked)
-            Assert.Equal("ForegroundNumbersPlain.gif", CStr(Member(form, "Kakuroa0839", "a0844")))
+            Assert.Equal("ForegroundNumbersPlain.gif", CStr(Member(form, "Kakuroa0839", "ForegroundNumbers")))
         End Sub
 
         <Fact>
