@@ -92,6 +92,8 @@ Partial Public Class frmKakuro
             fileStream = A.GetManifestResourceStream("Kakuro.MediaQVGA.gif")
             image1 = New System.Drawing.Bitmap(fileStream)
             a0954.DrawImage(image1, 0, 0)
+            image1.Dispose()
+            fileStream.Dispose()
 
 
             'Play and Pause
