@@ -12,6 +12,15 @@ Namespace Kakuro
 		Private Declare Unicode Function PlaySoundW Lib "coredll.dll" ( _
 				ByVal szSound() As Byte, ByVal hMod As IntPtr, ByVal playSoundFlags As Integer) As Integer
 
+		Private Shared soundHandle As GCHandle
+
+		Private Shared Sub PlayPinned(ByVal data() As Byte)
+			Dim h As GCHandle = GCHandle.Alloc(data, GCHandleType.Pinned)
+			PlaySoundW(data, IntPtr.Zero, 5)
+			If soundHandle.IsAllocated Then soundHandle.Free()
+			soundHandle = h
+		End Sub
+
 		Public Shared Sub MenuPop()
 			Dim asm As Assembly = Assembly.GetExecutingAssembly()
 			' The name must match the embedded resource's namespace-qualified name. Otherwise the
@@ -21,9 +30,10 @@ Namespace Kakuro
 			' 1001-byte array whose last byte stays zero.
 			Dim data(CInt(s.Length)) As Byte
 			s.Read(data, 0, CInt(s.Length))
+			s.Close()
 			' Flags 5 are SND_ASYNC (1) plus SND_MEMORY (4). The call returns at once, and the
 			' bytes are a whole wave file image rather than a file name.
-			PlaySoundW(data, IntPtr.Zero, 5)
+			PlayPinned(data)
 		End Sub
 
 		Public Shared Sub ClickItem()
@@ -31,7 +41,8 @@ Namespace Kakuro
 			Dim s As Stream = asm.GetManifestResourceStream("Kakuro.hwandsw.wav")
 			Dim data(CInt(s.Length)) As Byte
 			s.Read(data, 0, CInt(s.Length))
-			PlaySoundW(data, IntPtr.Zero, 5)
+			s.Close()
+			PlayPinned(data)
 		End Sub
 
 		Public Shared Sub PressDown()
@@ -39,7 +50,8 @@ Namespace Kakuro
 			Dim s As Stream = asm.GetManifestResourceStream("Kakuro.PressDown.wav")
 			Dim data(CInt(s.Length)) As Byte
 			s.Read(data, 0, CInt(s.Length))
-			PlaySoundW(data, IntPtr.Zero, 5)
+			s.Close()
+			PlayPinned(data)
 		End Sub
 
 		Public Shared Sub ClickGrid()
@@ -48,7 +60,8 @@ Namespace Kakuro
 			Dim s As Stream = asm.GetManifestResourceStream("Kakuro.hwandsw.wav")
 			Dim data(CInt(s.Length)) As Byte
 			s.Read(data, 0, CInt(s.Length))
-			PlaySoundW(data, IntPtr.Zero, 5)
+			s.Close()
+			PlayPinned(data)
 		End Sub
 
 		Public Shared Sub Startup()
@@ -56,7 +69,8 @@ Namespace Kakuro
 			Dim s As Stream = asm.GetManifestResourceStream("Kakuro.Startup.wav")
 			Dim data(CInt(s.Length)) As Byte
 			s.Read(data, 0, CInt(s.Length))
-			PlaySoundW(data, IntPtr.Zero, 5)
+			s.Close()
+			PlayPinned(data)
 		End Sub
 
 		Public Shared Sub Close()
@@ -64,7 +78,8 @@ Namespace Kakuro
 			Dim s As Stream = asm.GetManifestResourceStream("Kakuro.Close.wav")
 			Dim data(CInt(s.Length)) As Byte
 			s.Read(data, 0, CInt(s.Length))
-			PlaySoundW(data, IntPtr.Zero, 5)
+			s.Close()
+			PlayPinned(data)
 		End Sub
 
 		Public Shared Sub Undo()
@@ -72,7 +87,8 @@ Namespace Kakuro
 			Dim s As Stream = asm.GetManifestResourceStream("Kakuro.PencilShort1.wav")
 			Dim data(CInt(s.Length)) As Byte
 			s.Read(data, 0, CInt(s.Length))
-			PlaySoundW(data, IntPtr.Zero, 5)
+			s.Close()
+			PlayPinned(data)
 		End Sub
 
 		Public Shared Sub SolvedIt()
@@ -80,7 +96,8 @@ Namespace Kakuro
 			Dim s As Stream = asm.GetManifestResourceStream("Kakuro.SolvedIt.wav")
 			Dim data(CInt(s.Length)) As Byte
 			s.Read(data, 0, CInt(s.Length))
-			PlaySoundW(data, IntPtr.Zero, 5)
+			s.Close()
+			PlayPinned(data)
 		End Sub
 
 		Public Shared Sub TickTock()
@@ -88,7 +105,8 @@ Namespace Kakuro
 			Dim s As Stream = asm.GetManifestResourceStream("Kakuro.TickTock.wav")
 			Dim data(CInt(s.Length)) As Byte
 			s.Read(data, 0, CInt(s.Length))
-			PlaySoundW(data, IntPtr.Zero, 5)
+			s.Close()
+			PlayPinned(data)
 		End Sub
 
 	End Class
