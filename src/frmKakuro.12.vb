@@ -126,6 +126,7 @@ Partial Public Class frmKakuro
 	Private Sub a0246()
 		' initialise graphics object for background raster and fill with rectangle
 		' draw external grid to background bitmap
+		If a0831 IsNot Nothing Then a0831.Dispose()
 		a0831 = Graphics.FromImage(a0832)
 		a0831.FillRectangle(brushBoardBack, 0, 0, 240, 240)
 		' The fill goes first so that any transparent parts of bmpBoard show the brushBoardBack colour.

@@ -357,6 +357,7 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub ClearStatus()
+        If a0954 IsNot Nothing Then a0954.Dispose()
         a0954 = System.Drawing.Graphics.FromImage(a0955)
         ' Clears the whole 240 by 125 strip before anything is redrawn.
         a0954.FillRectangle(a0960, 0, 0, 240, 125)

@@ -983,6 +983,7 @@ Partial Public Class frmKakuro
         g.DrawImage(bmpSource, New Rectangle(0, 0, 73, 14), New Rectangle(1, 588, 73, 14), GraphicsUnit.Pixel)
         a0972FixedShadow.Color = Color.White
 
+        If gBoard IsNot Nothing Then gBoard.Dispose()
         gBoard = Graphics.FromImage(bmpBoard)
         ' The board bitmap is filled to 240 by 240 before the background goes on. The large
         ' background is 237 wide, which leaves a 3 pixel strip of brushBoardBack. The small one is
