@@ -30,26 +30,27 @@ Partial Public Class frmKakuro
                     ' Small cells are 17 pixels on an 18-pixel pitch. For example, b = 3, column =
                     ' 2 comes from (413, 343). In this mode both arrays get the small set, and
                     ' both must already be sized to at least (9, 6).
-                    a0874(b, column) = New Bitmap(17, 17) : gfx = Graphics.FromImage(a0874(b, column)) : gfx.DrawImage(sheet, New Rectangle(0, 0, 17, 17), New Rectangle(377 + column * 18, 307 + (b - 1) * 18, 17, 17), GraphicsUnit.Pixel)
-                    a0875(b, column) = New Bitmap(17, 17) : gfx = Graphics.FromImage(a0875(b, column)) : gfx.DrawImage(sheet, New Rectangle(0, 0, 17, 17), New Rectangle(377 + column * 18, 307 + (b - 1) * 18, 17, 17), GraphicsUnit.Pixel)
+                    a0874(b, column) = New Bitmap(17, 17) : gfx = Graphics.FromImage(a0874(b, column)) : gfx.DrawImage(sheet, New Rectangle(0, 0, 17, 17), New Rectangle(377 + column * 18, 307 + (b - 1) * 18, 17, 17), GraphicsUnit.Pixel) : gfx.Dispose()
+                    a0875(b, column) = New Bitmap(17, 17) : gfx = Graphics.FromImage(a0875(b, column)) : gfx.DrawImage(sheet, New Rectangle(0, 0, 17, 17), New Rectangle(377 + column * 18, 307 + (b - 1) * 18, 17, 17), GraphicsUnit.Pixel) : gfx.Dispose()
                 Next
             Next
             ' The marker strips are 53x5 at x 455 in this mode and 71x7 at x 377 in the other.
-            a0877 = New Bitmap(53, 5) : gfx = Graphics.FromImage(a0877) : gfx.DrawImage(sheet, New Rectangle(0, 0, 53, 5), New Rectangle(455, 284, 53, 5), GraphicsUnit.Pixel)
-            a0876 = New Bitmap(53, 5) : gfx = Graphics.FromImage(a0876) : gfx.DrawImage(sheet, New Rectangle(0, 0, 53, 5), New Rectangle(455, 290, 53, 5), GraphicsUnit.Pixel)
+            a0877 = New Bitmap(53, 5) : gfx = Graphics.FromImage(a0877) : gfx.DrawImage(sheet, New Rectangle(0, 0, 53, 5), New Rectangle(455, 284, 53, 5), GraphicsUnit.Pixel) : gfx.Dispose()
+            a0876 = New Bitmap(53, 5) : gfx = Graphics.FromImage(a0876) : gfx.DrawImage(sheet, New Rectangle(0, 0, 53, 5), New Rectangle(455, 290, 53, 5), GraphicsUnit.Pixel) : gfx.Dispose()
         Else
             For b = 1 To 9
                 For column = 0 To 6
                     ' Large cells are 25 pixels on a 26-pixel pitch starting at (377, 1), so b =
                     ' 3, column = 2 comes from (429, 53). a0875 keeps the small set in either
                     ' mode.
-                    a0874(b, column) = New Bitmap(25, 25) : gfx = Graphics.FromImage(a0874(b, column)) : gfx.DrawImage(sheet, New Rectangle(0, 0, 25, 25), New Rectangle(377 + column * 26, 1 + (b - 1) * 26, 25, 25), GraphicsUnit.Pixel)
-                    a0875(b, column) = New Bitmap(17, 17) : gfx = Graphics.FromImage(a0875(b, column)) : gfx.DrawImage(sheet, New Rectangle(0, 0, 17, 17), New Rectangle(377 + column * 18, 307 + (b - 1) * 18, 17, 17), GraphicsUnit.Pixel)
+                    a0874(b, column) = New Bitmap(25, 25) : gfx = Graphics.FromImage(a0874(b, column)) : gfx.DrawImage(sheet, New Rectangle(0, 0, 25, 25), New Rectangle(377 + column * 26, 1 + (b - 1) * 26, 25, 25), GraphicsUnit.Pixel) : gfx.Dispose()
+                    a0875(b, column) = New Bitmap(17, 17) : gfx = Graphics.FromImage(a0875(b, column)) : gfx.DrawImage(sheet, New Rectangle(0, 0, 17, 17), New Rectangle(377 + column * 18, 307 + (b - 1) * 18, 17, 17), GraphicsUnit.Pixel) : gfx.Dispose()
                 Next
             Next
-            a0877 = New Bitmap(71, 7) : gfx = Graphics.FromImage(a0877) : gfx.DrawImage(sheet, New Rectangle(0, 0, 71, 7), New Rectangle(377, 284, 71, 7), GraphicsUnit.Pixel)
-            a0876 = New Bitmap(71, 7) : gfx = Graphics.FromImage(a0876) : gfx.DrawImage(sheet, New Rectangle(0, 0, 71, 7), New Rectangle(377, 292, 71, 7), GraphicsUnit.Pixel)
+            a0877 = New Bitmap(71, 7) : gfx = Graphics.FromImage(a0877) : gfx.DrawImage(sheet, New Rectangle(0, 0, 71, 7), New Rectangle(377, 284, 71, 7), GraphicsUnit.Pixel) : gfx.Dispose()
+            a0876 = New Bitmap(71, 7) : gfx = Graphics.FromImage(a0876) : gfx.DrawImage(sheet, New Rectangle(0, 0, 71, 7), New Rectangle(377, 292, 71, 7), GraphicsUnit.Pixel) : gfx.Dispose()
         End If
+        sheet.Dispose()
 
     End Sub
 #End Region
