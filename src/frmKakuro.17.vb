@@ -130,10 +130,12 @@ Partial Public Class frmKakuro
             ' Save
             a0225()
 
-            ' Any exception is swallowed, so the wait cursor below is always reset.
+            ' Any exception is caught and reported, so the wait cursor below is always reset.
             GC.Collect()
         Catch ex As Exception
-
+            Kakuroa0839.a0781 = True
+            MsgBox("Error: " & ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly, "Kakuro")
+            Kakuroa0839.a0781 = False
         End Try
 
         Cursor.Current = Cursors.Default
@@ -539,6 +541,8 @@ Partial Public Class frmKakuro
         ' a0963 still increments after step 6, but the timer is off by then, so no further case
         ' runs.
         a0963 = a0963 + 1
+
+        fntCell.Dispose()
 
     End Sub
 
