@@ -157,7 +157,21 @@ Partial Public Class frmKakuro
     End Sub
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            DisposeAll(tmrHintPlayback, tmrClock, tmrCursorBlink, a0020, a0021)
+            DisposeAll(a0972Fixed, a0972NotFixed, a0972FixedShadow, a0960, a0962, brushBoardBack, a0967, _
+                a0968, a0969, a0970, a0971, a0972, DarkUsera0972, a0833, a0834, a0835, a0836, a0837)
+            DisposeAll(a0995, a0966, a0974, a0975, a0856, a0914, a0915, a0916, a0917, a0918, _
+                a0919, a0920, a0922, a0923, Lighta0922, a1054)
+            DisposeAll(a0961, a0944, a0907, a0907Bold, a0909, a0909Bold, a0911, a0912)
+        End If
         MyBase.Dispose(disposing)
+    End Sub
+
+    Private Shared Sub DisposeAll(ByVal ParamArray items As IDisposable())
+        For Each item As IDisposable In items
+            If item IsNot Nothing Then item.Dispose()
+        Next
     End Sub
 End Class
 End Namespace
