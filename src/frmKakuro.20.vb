@@ -820,6 +820,7 @@ Partial Public Class frmKakuro
     Private Sub a0498()
         'Solved it
         If Kakuroa0839.a0793 Then PlaySound.SolvedIt()
+        picBoard.Enabled = False 'Lock down
         Kakuroa0839.a0780 = True
         a0226()
         a0567.a0684 = "1"

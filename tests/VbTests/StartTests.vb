@@ -198,6 +198,7 @@ Namespace Kakuro.Tests
                 Next
             Next
             Assert.True(CBool(Member(form, "Kakuroa0839", "a0780")))
+            Assert.False(CType(GetField(form, "picBoard"), PictureBox).Enabled)
             Assert.True(CType(GetField(form, "a0020"), Timer).Enabled)
             Dim box = Dialogs(Sub() CallMethod(form, "a0020_Tick", form, EventArgs.Empty), AddressOf Ok)
             Assert.Contains("Congratulations!", box(0))
