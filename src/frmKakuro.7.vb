@@ -11,53 +11,53 @@ Partial Public Class frmKakuro
     Private Function a0216(ByVal i As Integer)
         ' Each level owns a fixed band of the library. The result is band start + (i Mod band
         ' width) + 1, so puzzle numbers wrap around inside the band and never spill into a
-        ' neighbouring level. Levels 3 to 5 wrap every 249, levels 6 and 7 every 349, and level 8
-        ' every 649. Any a0574 value other than 3 to 8 matches no case here, so i goes to the
+        ' neighbouring level. Levels 3 to 5 wrap every 250, levels 6 and 7 every 350, and level 8
+        ' every 750. Any a0574 value other than 3 to 8 matches no case here, so i goes to the
         ' lookup unchanged and is read as an absolute index.
         Select Case a0574
             ' i is passed ByVal, so reassigning it here changes only the local copy and never the
             ' caller's variable.
             Case 3
-                ' Level 3 yields indexes 1 to 249 for non-negative i. For example, i = 500 gives
-                ' 500 Mod 249 = 2, so the index is 3. The + 1 is needed because Mod can return 0
+                ' Level 3 yields indexes 1 to 250 for non-negative i. For example, i = 502 gives
+                ' 502 Mod 250 = 2, so the index is 3. The + 1 is needed because Mod can return 0
                 ' and there is no Case 0. VB's Mod keeps the sign of the dividend, so i = -1 gives
                 ' 0 + (-1) + 1 = 0, which matches no case and returns Nothing.
-                i = 0 + (i Mod 249) + 1
+                i = 0 + (i Mod 250) + 1
             Case 4
-                ' Level 4 yields indexes 251 to 499. For example, i = 0 and i = 249 both give 251,
-                ' because 249 Mod 249 = 0. A negative i drops below the band: i = -1 gives 250 +
+                ' Level 4 yields indexes 251 to 500. For example, i = 0 and i = 250 both give 251,
+                ' because 250 Mod 250 = 0. A negative i drops below the band: i = -1 gives 250 +
                 ' (-1) + 1 = 250. Callers must pass i >= 0 to stay inside the level's band.
-                i = 250 + (i Mod 249) + 1
+                i = 250 + (i Mod 250) + 1
             Case 5
-                ' Level 5 yields indexes 501 to 749. For example, i = 260 gives 260 Mod 249 = 11,
+                ' Level 5 yields indexes 501 to 750. For example, i = 261 gives 261 Mod 250 = 11,
                 ' so the index is 512. Changing the divisor here changes which stored puzzles
                 ' level 5 can reach and how often puzzle numbers repeat.
-                i = 500 + (i Mod 249) + 1
+                i = 500 + (i Mod 250) + 1
             Case 6
-                ' Level 6 uses a wider divisor, 349, so it yields indexes 751 to 1099. For
-                ' example, i = 348 gives 750 + 348 + 1 = 1099, and i = 349 wraps back to 751. The
+                ' Level 6 uses a wider divisor, 350, so it yields indexes 751 to 1100. For
+                ' example, i = 349 gives 750 + 349 + 1 = 1100, and i = 350 wraps back to 751. The
                 ' band start of 750 must stay in step with the level 5 band below it so the two
                 ' ranges do not overlap.
-                i = 750 + (i Mod 349) + 1
+                i = 750 + (i Mod 350) + 1
             Case 7
-                ' Level 7 yields indexes 1101 to 1449. For example, i = 400 gives 400 Mod 349 =
-                ' 51, so the index is 1152. Both the start (1100) and the divisor (349) must
+                ' Level 7 yields indexes 1101 to 1450. For example, i = 401 gives 401 Mod 350 =
+                ' 51, so the index is 1152. Both the start (1100) and the divisor (350) must
                 ' change together with level 6 and level 8 if the library layout changes.
-                i = 1100 + (i Mod 349) + 1
+                i = 1100 + (i Mod 350) + 1
             Case 8
-                ' Level 8 has the widest band, 649, so it yields indexes 1451 to 2099. For
-                ' example, i = 700 gives 700 Mod 649 = 51, so the index is 1502, and i = 648 gives
-                ' 2099. The largest possible sum is 1450 + 648 + 1, which is far below
+                ' Level 8 has the widest band, 750, so it yields indexes 1451 to 2200. For
+                ' example, i = 801 gives 801 Mod 750 = 51, so the index is 1502, and i = 749 gives
+                ' 2200. The largest possible sum is 1450 + 749 + 1, which is far below
                 ' Integer.MaxValue, so this addition cannot overflow.
-                i = 1450 + (i Mod 649) + 1
+                i = 1450 + (i Mod 750) + 1
         End Select
         ' The lookup must run after the remap above, since it keys on the absolute index, not on
         ' the caller's puzzle number. There is no Case Else. Any index outside 1 to 2200 falls
         ' through and the function returns Nothing, so callers must handle a missing definition.
         ' The strings are returned exactly as stored, and decoding happens elsewhere.
         Select Case i
-            ' Start of the level 3 band. Level 3 lands here for i = 0, 249, 498 and so on, because
-            ' each of these gives i Mod 249 = 0.
+            ' Start of the level 3 band. Level 3 lands here for i = 0, 250, 500 and so on, because
+            ' each of these gives i Mod 250 = 0.
             Case 1
                 Return "H21E985E21ZT"
             Case 2
@@ -554,7 +554,7 @@ Partial Public Class frmKakuro
                 Return "HpE?1E?ZT"
             Case 248
                 Return "I81D893D97ZU"
-            ' Top of the level 3 band. Level 3 reaches this index for i = 248, since 0 + 248 + 1 =
+            ' Level 3 reaches this index for i = 248, since 0 + 248 + 1 =
             ' 249.
             Case 249
                 Return "I94D6vD98ZU"
@@ -1058,12 +1058,12 @@ Partial Public Class frmKakuro
                 Return "JpD9zCs1D14ZL"
             Case 498
                 Return "H89E214E2hElZJ"
-            ' Top of the level 4 band. Level 4 reaches it for i = 248, since 250 + 248 + 1 = 499.
+            ' Level 4 reaches it for i = 248, since 250 + 248 + 1 = 499.
             Case 499
                 Return "H<E698E821E13ZJ"
             Case 500
                 Return "J97D869Co8D14ZL"
-            ' Start of the level 5 band. Level 5 lands here for i = 0 or any multiple of 249.
+            ' Start of the level 5 band. Level 5 lands here for i = 0 or any multiple of 250.
             Case 501
                 Return "Hu8D152E862E9yD7<Z@"
             Case 502
@@ -1560,13 +1560,13 @@ Partial Public Class frmKakuro
                 Return "K21D813C896C?1DiZC"
             Case 748
                 Return "K91Dh2Cj7C8<D97ZC"
-            ' Top of the level 5 band. Level 5 reaches it for i = 248, since 500 + 248 + 1 = 749.
+            ' Level 5 reaches it for i = 248, since 500 + 248 + 1 = 749.
             Case 749
                 Return "H13E893E<5E<4E13Z@"
             Case 750
                 Return "H14Eo8E7?E<5E<Z@"
-            ' Start of the level 6 band. Level 6 lands here for i = 0 or any multiple of 349. The
-            ' band holds 349 reachable puzzles instead of 249.
+            ' Start of the level 6 band. Level 6 lands here for i = 0 or any multiple of 350. The
+            ' band holds 350 reachable puzzles instead of 250.
             Case 751
                 Return "J79D9584B21@97A15@<Bm53D97T"
             Case 752
@@ -2263,12 +2263,12 @@ Partial Public Class frmKakuro
                 Return "H13E21%78C8u6Aj71C1$j1E<R"
             Case 1098
                 Return "IpE521C8&m1A62!93Cu8E13S"
-            ' Top of the level 6 band. Level 6 reaches it for i = 348, since 750 + 348 + 1 = 1099.
+            ' Level 6 reaches it for i = 348, since 750 + 348 + 1 = 1099.
             Case 1099
                 Return "I1$86B2!21C7pCj1C2!21B1e86S"
             Case 1100
                 Return "H<@pA3!3<B321E621B87g21A69@,R"
-            ' Start of the level 7 band. Level 7 lands here for i = 0 or any multiple of 349.
+            ' Start of the level 7 band. Level 7 lands here for i = 0 or any multiple of 350.
             Case 1101
                 Return "LuE14C9f86@1459873@2*76C97E89L"
             Case 1102
@@ -2965,13 +2965,13 @@ Partial Public Class frmKakuro
                 Return "J79C6498C8g68C8*68C9epC8497C98J"
             Case 1448
                 Return "L15EvC1#21@8651743@9f59C<E93L"
-            ' Top of the level 7 band. Level 7 reaches it for i = 348, since 1100 + 348 + 1 =
+            ' Level 7 reaches it for i = 348, since 1100 + 348 + 1 =
             ' 1449.
             Case 1449
                 Return "KpE86D7g21@i84?5@3!21D86E97K"
             Case 1450
                 Return "K57E89D7g98@t96m4@1&21DmE13K"
-            ' Start of the level 8 band. Level 8 lands here for i = 0 or any multiple of 649.
+            ' Start of the level 8 band. Level 8 lands here for i = 0 or any multiple of 750.
             Case 1451
                 Return "I69@97@m86,5!1f8g14@59@98A17@86@1#9f3!,876592@97@1#"
             Case 1452
@@ -4268,7 +4268,7 @@ Partial Public Class frmKakuro
                 Return "I1$97A7jt91e9*1#32B97EvB8g8&1$679k1zA8&4#"
             Case 2098
                 Return "I87@?A<@<Av#97@1e3!8g2$1#13@6f869Ao@95A97@5%"
-            ' Top of the level 8 band. Level 8 reaches it for i = 648, since 1450 + 648 + 1 =
+            ' Level 8 reaches it for i = 648, since 1450 + 648 + 1 =
             ' 2099.
             Case 2099
                 Return "I68@75@pxo7f1e8&86@2!173A74g94@1$7!9*j98r15@98@8&"
