@@ -12,40 +12,40 @@ Partial Public Class frmKakuro
 
         ' The remapping has to run before the lookup Select, because the lookup reads only the
         ' remapped i. Each branch computes base + (i Mod n) + 1. Mod binds tighter than +, so "0 +
-        ' i Mod 249" means 0 + (i Mod 249). For i >= 0 this keeps the index between base + 1 and
+        ' i Mod 250" means 0 + (i Mod 250). For i >= 0 this keeps the index between base + 1 and
         ' base + n. If a0574 is anything other than 3 to 8, no branch matches and i goes to the
         ' lookup unchanged.
         Select Case a0574
-            ' For i >= 0 this window runs from 1 to 249. For example, i = 0 gives 1, i = 248 gives
-            ' 249, and i = 249 wraps back to 1. Values of i that differ by 249 always return the
+            ' For i >= 0 this window runs from 1 to 250. For example, i = 0 gives 1, i = 249 gives
+            ' 250, and i = 250 wraps back to 1. Values of i that differ by 250 always return the
             ' same string, and consecutive i walk the window in order.
             Case 3
                 ' VB's Mod keeps the sign of the dividend, so a negative i gives a negative
-                ' remainder here. For example, i = -5 gives -5 Mod 249 = -5, so the index is -4.
+                ' remainder here. For example, i = -5 gives -5 Mod 250 = -5, so the index is -4.
                 ' No Case matches -4, so the function returns Nothing.
-                i = (0 + i Mod 249) + 1
-            ' For i >= 0 this window runs from 251 to 499. For example, i = 10 gives 250 + 10 + 1
+                i = (0 + i Mod 250) + 1
+            ' For i >= 0 this window runs from 251 to 500. For example, i = 10 gives 250 + 10 + 1
             ' = 261.
             Case 4
                 ' A negative i lands below this window's base. For example, i = -3 gives 250 - 3 +
                 ' 1 = 248, which is an entry inside the window that a0574 = 3 reaches.
-                i = (250 + i Mod 249) + 1
-            ' For i >= 0 this window runs from 501 to 749. For example, i = 300 gives 300 Mod 249
-            ' = 51, so the index is 500 + 51 + 1 = 552.
+                i = (250 + i Mod 250) + 1
+            ' For i >= 0 this window runs from 501 to 750. For example, i = 300 gives 300 Mod 250
+            ' = 50, so the index is 500 + 50 + 1 = 551.
             Case 5
-                i = (500 + i Mod 249) + 1
-            ' The divisor here is 349, so this window holds more entries: 751 to 1099 for i >= 0.
-            ' For example, i = 400 gives 400 Mod 349 = 51, so the index is 750 + 51 + 1 = 802.
+                i = (500 + i Mod 250) + 1
+            ' The divisor here is 350, so this window holds more entries: 751 to 1100 for i >= 0.
+            ' For example, i = 400 gives 400 Mod 350 = 50, so the index is 750 + 50 + 1 = 801.
             Case 6
-                i = (750 + i Mod 349) + 1
-            ' This window also uses 349, so it runs from 1101 to 1449 for i >= 0. For example, i =
-            ' 349 gives a remainder of 0, so the index is 1101.
+                i = (750 + i Mod 350) + 1
+            ' This window also uses 350, so it runs from 1101 to 1450 for i >= 0. For example, i =
+            ' 350 gives a remainder of 0, so the index is 1101.
             Case 7
-                i = (1100 + i Mod 349) + 1
-            ' This window uses 649, so it runs from 1451 to 2099 for i >= 0. For example, i = 1000
-            ' gives 1000 Mod 649 = 351, so the index is 1450 + 351 + 1 = 1802.
+                i = (1100 + i Mod 350) + 1
+            ' This window uses 750, so it runs from 1451 to 2200 for i >= 0. For example, i = 1000
+            ' gives 1000 Mod 750 = 250, so the index is 1450 + 250 + 1 = 1701.
             Case 8
-                i = (1450 + i Mod 649) + 1
+                i = (1450 + i Mod 750) + 1
         End Select
 
         ' puzzle has no initializer, so it holds Nothing until a Case assigns it. Any index that
@@ -58,7 +58,7 @@ Partial Public Class frmKakuro
         ' divisor changes which entries that a0574 value can reach. Editing one string changes the
         ' result for every i that maps to that index.
         Select Case i
-            ' This is the first entry that a0574 = 3 reaches, when i Mod 249 = 0.
+            ' This is the first entry that a0574 = 3 reaches, when i Mod 250 = 0.
             Case 1
                 puzzle = "I89D8<D92ZU"
             Case 2
@@ -555,12 +555,12 @@ Partial Public Class frmKakuro
                 puzzle = "IiD<7DjZU"
             Case 248
                 puzzle = "H95E821EwZT"
-            ' This is the last entry that a0574 = 3 reaches, when i Mod 249 = 248.
+            ' a0574 = 3 reaches this entry when i Mod 250 = 248.
             Case 249
                 puzzle = "H91E8oE68ZT"
             Case 250
                 puzzle = "I49D9tD71ZU"
-            ' This is the first entry that a0574 = 4 reaches, when i Mod 249 = 0.
+            ' This is the first entry that a0574 = 4 reaches, when i Mod 250 = 0.
             Case 251
                 puzzle = "H<5Ds9E1rDt9ZJ"
             Case 252
@@ -1057,12 +1057,12 @@ Partial Public Class frmKakuro
                 puzzle = "Iq1D896C4<D<7ZK"
             Case 498
                 puzzle = "H91E6213C85uEmZJ"
-            ' This is the last entry that a0574 = 4 reaches, when i Mod 249 = 248.
+            ' a0574 = 4 reaches this entry when i Mod 250 = 248.
             Case 499
                 puzzle = "HoE1732C5621E64ZJ"
             Case 500
                 puzzle = "JhC86oC9845C51ZL"
-            ' This is the first entry that a0574 = 5 reaches, when i Mod 249 = 0.
+            ' This is the first entry that a0574 = 5 reaches, when i Mod 250 = 0.
             Case 501
                 puzzle = "H614D849En1E753D521Z@"
             Case 502
@@ -1559,12 +1559,12 @@ Partial Public Class frmKakuro
                 puzzle = "H79E587D86149D217E?Z@"
             Case 748
                 puzzle = "H14Ep6D5n13D968EoZ@"
-            ' This is the last entry that a0574 = 5 reaches, when i Mod 249 = 248.
+            ' a0574 = 5 reaches this entry when i Mod 250 = 248.
             Case 749
                 puzzle = "J79E132B56879B<9E14ZB"
             Case 750
                 puzzle = "IrD<5Dv7lD8uD91ZA"
-            ' This is the first entry that a0574 = 6 reaches, when i Mod 349 = 0.
+            ' This is the first entry that a0574 = 6 reaches, when i Mod 350 = 0.
             Case 751
                 puzzle = "K79Cs8oB5g68A9f98B8l57ChU"
             Case 752
@@ -2261,12 +2261,12 @@ Partial Public Class frmKakuro
                 puzzle = "I3!vA58p64A9*79C9*79A7i8kA9e78S"
             Case 1098
                 puzzle = "I69D584<B1eqC9&98B43217D13S"
-            ' This is the last entry that a0574 = 6 reaches, when i Mod 349 = 348.
+            ' a0574 = 6 reaches this entry when i Mod 350 = 348.
             Case 1099
                 puzzle = "H59@pA13@15Bx<C8956B76@49A95@87R"
             Case 1100
                 puzzle = "H<@13Ap@59B5896Cv53B68@78A83@mR"
-            ' This is the first entry that a0574 = 7 reaches, when i Mod 349 = 0.
+            ' This is the first entry that a0574 = 7 reaches, when i Mod 350 = 0.
             Case 1101
                 puzzle = "L51E98C8&79@1u57l@2!89C96E21L"
             Case 1102
@@ -2963,12 +2963,12 @@ Partial Public Class frmKakuro
                 puzzle = "K69Di7Cw!79@6,n15@9!4<C879D98K"
             Case 1448
                 puzzle = "H14@21Ar@13B59*79@9h3k6@8g1,Bp@21Aj@96H"
-            ' This is the last entry that a0574 = 7 reaches, when i Mod 349 = 348.
+            ' a0574 = 7 reaches this entry when i Mod 350 = 348.
             Case 1449
                 puzzle = "Iof86@8576,9@68@13A94A98A32@17@96<573@5!i6I"
             Case 1450
                 puzzle = "J21E3jB2!432A4t5i7Aof89B4pE69J"
-            ' This is the first entry that a0574 = 8 reaches, when i Mod 649 = 0.
+            ' This is the first entry that a0574 = 8 reaches, when i Mod 750 = 0.
             Case 1451
                 puzzle = "H98@51A<@1,A<A79@5v#8&1$3<9@jA<A798@51A51@62"
             Case 1452
@@ -4265,7 +4265,7 @@ Partial Public Class frmKakuro
                 puzzle = "I3<@3!mqx1f15#13B86@86A98@?B4!79e75932h%69@14*"
             Case 2098
                 puzzle = "IwA59@8i,2e8$7<3@97B6gpB14@968#9*45891s@<A2%"
-            ' This is the last entry that a0574 = 8 reaches, when i Mod 649 = 648.
+            ' a0574 = 8 reaches this entry when i Mod 750 = 648.
             Case 2099
                 puzzle = "I1$87A<*21A7ulz1B5*9$9*79Bz61skA9f968A7g5!"
             Case 2100

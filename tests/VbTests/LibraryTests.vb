@@ -52,5 +52,26 @@ Namespace Kakuro.Tests
             Next
             Assert.True(layouts.Count >= 2)
         End Sub
+
+        ''' <summary>Simple (0) and Easy (1): the highest puzzle number of each size, 3x3 to 8x8, gives the last puzzle of its band.</summary>
+        <Fact>
+        Public Sub EachSizeReachesTheLastPuzzleOfItsBand()
+            Dim form = FirstStart()
+            Dim lastIndex = {250, 500, 750, 1100, 1450, 2200}
+            Dim bandWidth = {250, 250, 250, 350, 350, 750}
+            For level = 0 To 1
+                SetMember(form, "Kakuroa0839", "a0792", level)
+                For size = 3 To 8
+                    SetField(form, "a0574", 0)
+                    SetField(form, "a0592", lastIndex(size - 3))
+                    CallMethod(form, "a0421")
+                    Dim expected = CStr(GetField(form, "Base"))
+                    SetField(form, "a0574", size)
+                    SetField(form, "a0592", bandWidth(size - 3) - 1)
+                    CallMethod(form, "a0421")
+                    Assert.Equal(expected, CStr(GetField(form, "Base")))
+                Next
+            Next
+        End Sub
     End Class
 End Namespace
