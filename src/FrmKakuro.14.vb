@@ -91,7 +91,7 @@ Partial Public Class frmKakuro
             'Load an image into the picture box
             fileStream = A.GetManifestResourceStream("Kakuro.MediaQVGA.gif")
             image1 = New System.Drawing.Bitmap(fileStream)
-            a0954.DrawImage(image1, 0, 0)
+            gStatus.DrawImage(image1, 0, 0)
             image1.Dispose()
             fileStream.Dispose()
 
@@ -108,12 +108,12 @@ Partial Public Class frmKakuro
 
             ' The result text is placed at (4, 4) or (113, 1) depending on Display.Landscape.
             If Display.Landscape Then
-                a0954.DrawString("Result " & a1031 & "/" & a1030, a0912, a0837, 4, 4)
+                gStatus.DrawString("Result " & a1031 & "/" & a1030, a0912, a0837, 4, 4)
             Else
-                a0954.DrawString("Result " & a1031 & "/" & a1030, a0912, a0837, 113, 1)
+                gStatus.DrawString("Result " & a1031 & "/" & a1030, a0912, a0837, 113, 1)
             End If
 
-            StatusPanel.Image = a0955
+            StatusPanel.Image = bmpStatus
 
         Catch e As Exception
             MsgBox("Error: Display Media Panel")

@@ -78,7 +78,7 @@ Partial Public Class frmKakuro
 			' define an empty bitmap for the edit image and a background bitmap for the no-edit image
 			a0832 = New Bitmap(240, 240) : bmpBoard = New Bitmap(240, 240)
 			' define a bitmap for the notification image
-			a0955 = New Bitmap(240, 125)
+			bmpStatus = New Bitmap(240, 125)
 			If Display.Landscape = True Then
 				a0145.Left = 188 : a0145.Top = 10 : a0145.Width = 125 : a0145.Height = 125
 			Else

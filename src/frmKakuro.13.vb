@@ -357,11 +357,11 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub ClearStatus()
-        If a0954 IsNot Nothing Then a0954.Dispose()
-        a0954 = System.Drawing.Graphics.FromImage(a0955)
+        If gStatus IsNot Nothing Then gStatus.Dispose()
+        gStatus = System.Drawing.Graphics.FromImage(bmpStatus)
         ' Clears the whole 240 by 125 strip before anything is redrawn.
-        a0954.FillRectangle(a0960, 0, 0, 240, 125)
-        a0954.DrawImage(a0955, 0, 0)
+        gStatus.FillRectangle(a0960, 0, 0, 240, 125)
+        gStatus.DrawImage(bmpStatus, 0, 0)
     End Sub
 
     ''' <summary>
@@ -372,59 +372,59 @@ Partial Public Class frmKakuro
         If Kakuroa0839.a0729 = True Or Kakuroa0839.a0730 = True Then
             If Kakuroa0839.a0729 = True Then
                 If Display.Landscape = True Then
-                    a0954.DrawString(CType(FormatTime(dblTIME), String), a0961, a0962, 25, 0)
+                    gStatus.DrawString(CType(FormatTime(dblTIME), String), a0961, a0962, 25, 0)
                     If Kakuroa0839.a0731 = False Then
-                        a0954.DrawImage(a0870, 4, 4)
+                        gStatus.DrawImage(a0870, 4, 4)
                     Else
-                        a0954.DrawImage(a0871, 4, 4)
+                        gStatus.DrawImage(a0871, 4, 4)
                     End If
                 Else
-                    a0954.DrawString(CType(FormatTime(dblTIME), String), a0961, a0962, 25, 0)
+                    gStatus.DrawString(CType(FormatTime(dblTIME), String), a0961, a0962, 25, 0)
 
                     If Kakuroa0839.a0731 = False Then
-                        a0954.DrawImage(a0870, 2, 2)
+                        gStatus.DrawImage(a0870, 2, 2)
                     Else
-                        a0954.DrawImage(a0871, 2, 2)
+                        gStatus.DrawImage(a0871, 2, 2)
                     End If
 
                 End If
             End If
             If Kakuroa0839.a0730 = True Then
                 If Display.Landscape = True Then
-                    a0954.DrawImage(Yang, 4, 29)
+                    gStatus.DrawImage(Yang, 4, 29)
                     ' Thresholds are tested from highest to lowest, so the first match wins. The
                     ' badge is a 12 by 14 cell in the Shields strip at x = 12 times the level, so
                     ' points between a0858 and a0859 take the cell at x 24. Negative
                     ' points draw no badge.
                     Select Case a0863
                         Case Is >= a0861
-                            a0954.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(60, 0, 12, 14), GraphicsUnit.Pixel)
+                            gStatus.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(60, 0, 12, 14), GraphicsUnit.Pixel)
                         Case Is >= a0860
-                            a0954.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(48, 0, 12, 14), GraphicsUnit.Pixel)
+                            gStatus.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(48, 0, 12, 14), GraphicsUnit.Pixel)
                         Case Is >= a0859
-                            a0954.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(36, 0, 12, 14), GraphicsUnit.Pixel)
+                            gStatus.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(36, 0, 12, 14), GraphicsUnit.Pixel)
                         Case Is >= a0858
-                            a0954.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(24, 0, 12, 14), GraphicsUnit.Pixel)
+                            gStatus.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(24, 0, 12, 14), GraphicsUnit.Pixel)
                         Case Is >= a0857
-                            a0954.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(12, 0, 12, 14), GraphicsUnit.Pixel)
+                            gStatus.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(12, 0, 12, 14), GraphicsUnit.Pixel)
                         Case Is >= 0
-                            a0954.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(0, 0, 12, 14), GraphicsUnit.Pixel)
+                            gStatus.DrawImage(Shields, New Rectangle(95, 29, 12, 14), New Rectangle(0, 0, 12, 14), GraphicsUnit.Pixel)
                     End Select
                 Else
-                    a0954.DrawImage(Yang, 122, 4)
+                    gStatus.DrawImage(Yang, 122, 4)
                     Select Case a0863
                         Case Is >= a0861
-                            a0954.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(60, 0, 12, 14), GraphicsUnit.Pixel)
+                            gStatus.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(60, 0, 12, 14), GraphicsUnit.Pixel)
                         Case Is >= a0860
-                            a0954.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(48, 0, 12, 14), GraphicsUnit.Pixel)
+                            gStatus.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(48, 0, 12, 14), GraphicsUnit.Pixel)
                         Case Is >= a0859
-                            a0954.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(36, 0, 12, 14), GraphicsUnit.Pixel)
+                            gStatus.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(36, 0, 12, 14), GraphicsUnit.Pixel)
                         Case Is >= a0858
-                            a0954.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(24, 0, 12, 14), GraphicsUnit.Pixel)
+                            gStatus.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(24, 0, 12, 14), GraphicsUnit.Pixel)
                         Case Is >= a0857
-                            a0954.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(12, 0, 12, 14), GraphicsUnit.Pixel)
+                            gStatus.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(12, 0, 12, 14), GraphicsUnit.Pixel)
                         Case Is >= 0
-                            a0954.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(0, 0, 12, 14), GraphicsUnit.Pixel)
+                            gStatus.DrawImage(Shields, New Rectangle(221, 4, 12, 14), New Rectangle(0, 0, 12, 14), GraphicsUnit.Pixel)
                     End Select
                 End If
                 ' This is a Double division, so a MaxScore of zero gives Infinity or NaN instead
@@ -451,12 +451,12 @@ Partial Public Class frmKakuro
                     a0834.Color = Color.DarkGray
                 End If
                 If Display.Landscape = True Then
-                    a0954.DrawString(FormatScore(), a0961, a0834, 25, 24)
+                    gStatus.DrawString(FormatScore(), a0961, a0834, 25, 24)
                 Else
-                    a0954.DrawString(FormatScore(), a0961, a0834, 147, 0)
+                    gStatus.DrawString(FormatScore(), a0961, a0834, 147, 0)
                 End If
             End If
-            Me.StatusPanel.Image = a0955
+            Me.StatusPanel.Image = bmpStatus
         End If
     End Sub
 

@@ -471,7 +471,7 @@ Partial Public Class frmKakuro
 
     Dim a0950 As Integer, a0951 As Integer, a0952 As Integer, a0953 As Integer
 
-    Dim a0954 As Graphics, a0955 As Bitmap
+    Dim gStatus As Graphics, bmpStatus As Bitmap
     Private a1009 As Hig
     Private Undo() As Und
     Private a0904() As Und

@@ -137,7 +137,7 @@ Namespace Kakuro.Tests
             CallMethod(form, "tmrClock_Tick", form, EventArgs.Empty)
             Assert.InRange(CDbl(GetField(form, "dblTIME")) - before, 5, 6)
             Assert.Equal(score - 1, CDbl(GetField(form, "a0879")))
-            Assert.Same(GetField(form, "a0955"), CType(GetField(form, "StatusPanel"), PictureBox).Image)
+            Assert.Same(GetField(form, "bmpStatus"), CType(GetField(form, "StatusPanel"), PictureBox).Image)
 
             ' The score and its badge are drawn below the time line, in the part of the image the panel shows.
             Dim panel = CType(GetField(form, "StatusPanel"), PictureBox)
