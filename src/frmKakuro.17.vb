@@ -110,8 +110,8 @@ Partial Public Class frmKakuro
 
         ' The timers stay disabled when this returns, and they are not re-enabled here.
         tmrClock.Enabled = False
-        a0021.Enabled = False
-        a0020.Enabled = False
+        tmrCellBlink.Enabled = False
+        tmrSolved.Enabled = False
         tmrHintPlayback.Enabled = False
 
         Cursor.Current = Cursors.WaitCursor
@@ -489,7 +489,7 @@ Partial Public Class frmKakuro
 
     End Sub
 
-    Private Sub a0021_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles a0021.Tick
+    Private Sub tmrCellBlink_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrCellBlink.Tick
         Dim fntCell = New Font("Times New Roman", 14, FontStyle.Bold)
 
         a0964 = a0831.MeasureString(CStr(a1009.Cell), a0944)
@@ -533,7 +533,7 @@ Partial Public Class frmKakuro
                 picBoard.Update()
             Case 6
                 ' Stop the blink timer
-                a0021.Enabled = False
+                tmrCellBlink.Enabled = False
                 m_bIgnoreClick = False
                 RedrawBoard()
         End Select

@@ -56,11 +56,11 @@ Partial Public Class frmKakuro
         End Try
     End Sub
 
-    Private Sub a0020_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a0020.Tick
+    Private Sub tmrSolved_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrSolved.Tick
 
         ' One-shot: it is stopped first because timers still tick while the modal message boxes
         ' below are open.
-        a0020.Enabled = False
+        tmrSolved.Enabled = False
 
 
         If flga0891 = True And Kakuroa0839.a0772 = False Then

@@ -158,7 +158,7 @@ Partial Public Class frmKakuro
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
-            DisposeAll(tmrHintPlayback, tmrClock, tmrCursorBlink, a0020, a0021)
+            DisposeAll(tmrHintPlayback, tmrClock, tmrCursorBlink, tmrSolved, tmrCellBlink)
             DisposeAll(a0972Fixed, a0972NotFixed, a0972FixedShadow, a0960, a0962, brushBoardBack, a0967, _
                 a0968, a0969, a0970, a0971, a0972, DarkUsera0972, a0833, a0834, a0835, a0836, a0837)
             DisposeAll(a0995, a0966, a0974, a0975, a0856, a0914, a0915, a0916, a0917, a0918, _

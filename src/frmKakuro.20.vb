@@ -815,7 +815,7 @@ Partial Public Class frmKakuro
     End Sub
 
     ''' <summary>
-    ''' Same lock-down steps as a0492, in the same order, plus the sound and starting a0020.
+    ''' Same lock-down steps as a0492, in the same order, plus the sound and starting tmrSolved.
     ''' </summary>
     Private Sub a0498()
         'Solved it
@@ -825,7 +825,7 @@ Partial Public Class frmKakuro
         a0226()
         a0567.a0684 = "1"
         a0225()
-        a0020.Enabled = True
+        tmrSolved.Enabled = True
     End Sub
 
     'Keypad properties...........

@@ -405,7 +405,7 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
     End Sub
 
     ''' <summary>
-    ''' Called after every hint: the game is marked as helped (a0772, stored as a0695), so a0020
+    ''' Called after every hint: the game is marked as helped (a0772, stored as a0695), so tmrSolved
     ''' does not score it, and the status panel is redrawn.
     ''' </summary>
     Private Sub a0533(ByVal strType As String, ByVal intValue As Integer)
@@ -1274,9 +1274,9 @@ Partial Public Class frmKakuro : Inherits System.Windows.Forms.Form
         a1009.X = Hxx
         a1009.Y = Hyy
         picBoard.Image = a0832
-        ' a0963 is reset before a0021 is enabled, so the first tick sees it at 0.
+        ' a0963 is reset before tmrCellBlink is enabled, so the first tick sees it at 0.
         a0963 = 0
-        a0021.Enabled = True
+        tmrCellBlink.Enabled = True
 
     End Sub
 

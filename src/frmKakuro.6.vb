@@ -68,8 +68,8 @@ Partial Public Class frmKakuro
 		Me.tmrHintPlayback = New System.Windows.Forms.Timer()
 		Me.tmrClock = New System.Windows.Forms.Timer()
 		Me.tmrCursorBlink = New System.Windows.Forms.Timer()
-		Me.a0020 = New System.Windows.Forms.Timer()
-		Me.a0021 = New System.Windows.Forms.Timer()
+		Me.tmrSolved = New System.Windows.Forms.Timer()
+		Me.tmrCellBlink = New System.Windows.Forms.Timer()
 		Me.a0022 = New System.Windows.Forms.MenuItem()
 		Me.a0023 = New System.Windows.Forms.MenuItem()
 		Me.a0024 = New System.Windows.Forms.MenuItem()
@@ -291,8 +291,8 @@ Partial Public Class frmKakuro
 		Me.tmrHintPlayback.Interval = 2000
 		Me.tmrClock.Interval = 1000
 		Me.tmrCursorBlink.Interval = 250
-		Me.a0020.Interval = 1000
-		Me.a0021.Interval = 500
+		Me.tmrSolved.Interval = 1000
+		Me.tmrCellBlink.Interval = 500
 		Me.a0022.Text = "Skin Presets"
 		Me.a0023.Text = "Sounds On"
 		Me.a0024.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.a0023, Me.a0025, Me.a0026, Me.a0027, Me.a0028, Me.a0029})

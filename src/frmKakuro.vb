@@ -44,9 +44,9 @@ Partial Public Class frmKakuro
     Friend WithEvents a0015 As System.Windows.Forms.MenuItem
     Friend WithEvents a0016 As System.Windows.Forms.MenuItem
     Friend WithEvents tmrCursorBlink As System.Windows.Forms.Timer
-    Friend WithEvents a0020 As System.Windows.Forms.Timer
+    Friend WithEvents tmrSolved As System.Windows.Forms.Timer
     Friend WithEvents a0085 As System.Windows.Forms.MenuItem
-    Friend WithEvents a0021 As System.Windows.Forms.Timer
+    Friend WithEvents tmrCellBlink As System.Windows.Forms.Timer
     Friend WithEvents a0022 As System.Windows.Forms.MenuItem
     Friend WithEvents a0086 As System.Windows.Forms.MenuItem
     Friend WithEvents a0024 As System.Windows.Forms.MenuItem

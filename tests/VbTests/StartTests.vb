@@ -199,8 +199,8 @@ Namespace Kakuro.Tests
             Next
             Assert.True(CBool(Member(form, "Kakuroa0839", "a0780")))
             Assert.False(CType(GetField(form, "picBoard"), PictureBox).Enabled)
-            Assert.True(CType(GetField(form, "a0020"), Timer).Enabled)
-            Dim box = Dialogs(Sub() CallMethod(form, "a0020_Tick", form, EventArgs.Empty), AddressOf Ok)
+            Assert.True(CType(GetField(form, "tmrSolved"), Timer).Enabled)
+            Dim box = Dialogs(Sub() CallMethod(form, "tmrSolved_Tick", form, EventArgs.Empty), AddressOf Ok)
             Assert.Contains("Congratulations!", box(0))
             Assert.Equal(score, CDbl(GetField(form, "a0863")))
             Assert.Equal("1", Line(71))

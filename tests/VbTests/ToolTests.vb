@@ -129,7 +129,7 @@ Namespace Kakuro.Tests
         <Fact>
         Public Sub SuggestACellStartsItsPlayback()
             Click(form, "a0069")
-            Assert.True(CType(GetField(form, "a0021"), Timer).Enabled)
+            Assert.True(CType(GetField(form, "tmrCellBlink"), Timer).Enabled)
             Dim hint = GetField(form, "a1009")
             Assert.Equal("CELL", CStr(GetField(hint, "Type")))
             Assert.Contains(New Point(CInt(GetField(hint, "X")), CInt(GetField(hint, "Y"))), white)
