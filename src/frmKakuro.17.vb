@@ -490,8 +490,6 @@ Partial Public Class frmKakuro
     End Sub
 
     Private Sub tmrCellBlink_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrCellBlink.Tick
-        Dim fntCell = New Font("Times New Roman", 14, FontStyle.Bold)
-
         a0964 = a0831.MeasureString(CStr(a1009.Cell), a0944)
         m_bIgnoreClick = True
         ' a0963 steps 0..6: even values draw the cell, odd values blank it, and 6 stops the timer.
@@ -541,8 +539,6 @@ Partial Public Class frmKakuro
         ' a0963 still increments after step 6, but the timer is off by then, so no further case
         ' runs.
         a0963 = a0963 + 1
-
-        fntCell.Dispose()
 
     End Sub
 
